@@ -1,0 +1,64 @@
+Partial Class frmDaily
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CMU일정 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Mnu일정추가 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일정수정 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일정삭제 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CMU추진 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Mnu추진추가 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진수정 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진삭제 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CMU특기 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Mnu특기사항관리 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일정완료표시 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu완료표시 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu글자굵게 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일정링크 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu칼럼선택 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu시간 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu종료시간 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu우선순위 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu카테고리 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일정내용 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu알람 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu링크 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu반복기간 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu예고 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu완료 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu기본상태로 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진칼럼선택 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진우선순위 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진카테고리 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진내용 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진시작일시 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진예정일시 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진완료 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진상태 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu추진기본상태로복원 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일정링크1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일정링크2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일정링크3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일정링크4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일정링크5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu일정내용한줄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu오늘일정인쇄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크연결 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진링크5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진완료표시 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진글자굵게 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진내용한줄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu특기칼럼 As System.Windows.Forms.ToolStripMenuItem
+
+End Class

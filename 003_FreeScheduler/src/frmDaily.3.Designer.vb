@@ -1,0 +1,49 @@
+Partial Class frmDaily
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Mnu특기링크칼럼 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu특기칼럼기본상태 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu특기링크 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu특기링크1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu특기링크2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu특기링크3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu특기링크4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu특기링크5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu예고일이동 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CmuCalen As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MnuToday As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu이전달 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu이전해 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu다음해 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu주번호표시 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuC일정추가 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu다음달 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Cmu일메모 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Mnu일메모추가 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일메모삭제 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu일메모인쇄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Cmu월메모 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Mnu월메모추가 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu월메모삭제 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu월메모인쇄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuC일메모추가 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuC월메모추가 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuC추진사항추가 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Spc1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents PnlCalen As System.Windows.Forms.Panel
+    Friend WithEvents MCalen As System.Windows.Forms.MonthCalendar
+    Friend WithEvents txt월별메모 As System.Windows.Forms.TextBox
+    Friend WithEvents txt일별메모 As System.Windows.Forms.TextBox
+    Friend WithEvents Grd추진사항 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grd특기사항 As System.Windows.Forms.DataGridView
+End Class

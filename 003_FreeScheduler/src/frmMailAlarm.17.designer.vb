@@ -1,0 +1,60 @@
+Partial Class frmmailalarm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chk화23 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk월23 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일23 As System.Windows.Forms.CheckBox
+    Friend WithEvents txt내용23 As System.Windows.Forms.TextBox
+    Friend WithEvents dtp시간a23 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chk사용23 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnYChk22 As System.Windows.Forms.Button
+    Friend WithEvents dtp시간e22 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간d22 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간c22 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간b22 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btn소리22 As System.Windows.Forms.Button
+    Friend WithEvents chk토22 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk금22 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk목22 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk수22 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk화22 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk월22 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일22 As System.Windows.Forms.CheckBox
+    Friend WithEvents txt내용22 As System.Windows.Forms.TextBox
+    Friend WithEvents dtp시간a22 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chk사용22 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnYChk21 As System.Windows.Forms.Button
+    Friend WithEvents dtp시간e21 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간d21 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간c21 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간b21 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btn소리21 As System.Windows.Forms.Button
+    Friend WithEvents chk토21 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk금21 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk목21 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk수21 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk화21 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk월21 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일21 As System.Windows.Forms.CheckBox
+    Friend WithEvents txt내용21 As System.Windows.Forms.TextBox
+    Friend WithEvents dtp시간a21 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chk사용21 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnYChk20 As System.Windows.Forms.Button
+    Friend WithEvents dtp시간e20 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간d20 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간c20 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간b20 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btn소리20 As System.Windows.Forms.Button
+    Friend WithEvents chk토20 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk금20 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk목20 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk수20 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk화20 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk월20 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일20 As System.Windows.Forms.CheckBox
+    Friend WithEvents txt내용20 As System.Windows.Forms.TextBox
+    Friend WithEvents dtp시간a20 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chk사용20 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnYChk19 As System.Windows.Forms.Button
+
+End Class

@@ -1,0 +1,65 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuD오늘이동 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuD이전달이동 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuD이전해이동 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuD다음해이동 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuD다음달이동 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu툴바숨기기 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblLink2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Mnu주소록 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu메모관리 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu가로방향 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu이전데이타 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu선택보기 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents Mnu특기사항만 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일정만 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu추진사항만 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu화면복귀 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu일별넓이초기화 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tMnu선택보기 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tMnu특기사항만 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tMnu일정만 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tMnu추진사항만 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tMnu화면복귀 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu경구편집 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu후원안내 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu빠른날짜이동 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSeporate1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ctMnu주소록 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctMnu메모관리 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MMnu자료파일선택 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MMnu자료파일1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MMnu자료파일2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MMnu자료파일3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MMnu자료파일변경 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu새로고침 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mnu자료파일압축 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctMnuTimerAlarm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tMnuTimerAlarm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu자료정리 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Lbl경구 As System.Windows.Forms.Label
+    Friend WithEvents 경구내용처음부터시작ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMU경구 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Mnu경구내용편집 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu경구내용처음부터 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu경구내용변경정지 As System.Windows.Forms.ToolStripMenuItem
+End Class

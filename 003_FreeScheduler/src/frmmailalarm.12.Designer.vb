@@ -1,0 +1,60 @@
+Partial Class frmmailalarm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chk금8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk목8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk수8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk화8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk월8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일8 As System.Windows.Forms.CheckBox
+    Friend WithEvents txt내용8 As System.Windows.Forms.TextBox
+    Friend WithEvents dtp시간a8 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chk사용8 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnYChk7 As System.Windows.Forms.Button
+    Friend WithEvents dtp시간e7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간d7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간c7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간b7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btn소리7 As System.Windows.Forms.Button
+    Friend WithEvents chk토7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk금7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk목7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk수7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk화7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk월7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일7 As System.Windows.Forms.CheckBox
+    Friend WithEvents txt내용7 As System.Windows.Forms.TextBox
+    Friend WithEvents dtp시간a7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chk사용7 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnYChk17 As System.Windows.Forms.Button
+    Friend WithEvents dtp시간e17 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간d17 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간c17 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간b17 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btn소리17 As System.Windows.Forms.Button
+    Friend WithEvents chk토17 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk금17 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk목17 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk수17 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk화17 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk월17 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일17 As System.Windows.Forms.CheckBox
+    Friend WithEvents txt내용17 As System.Windows.Forms.TextBox
+    Friend WithEvents dtp시간a17 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chk사용17 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnYChk16 As System.Windows.Forms.Button
+    Friend WithEvents dtp시간e16 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간d16 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간c16 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp시간b16 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btn소리16 As System.Windows.Forms.Button
+    Friend WithEvents chk토16 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk금16 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk목16 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk수16 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk화16 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk월16 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk일16 As System.Windows.Forms.CheckBox
+    Friend WithEvents txt내용16 As System.Windows.Forms.TextBox
+
+End Class
