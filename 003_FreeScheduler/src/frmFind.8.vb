@@ -220,6 +220,58 @@ Partial Public Class frmFind
 
     End Sub
 
+    ''' <summary>
+    ''' Exports every row in the grid to a Word document, in the layout the print picks: a table of
+    ''' the shown columns for 일정형, the kind and day over the content for 메모형.
+    ''' </summary>
+    Private Sub MnuWordExport_Click(sender As Object, e As EventArgs) Handles MnuWordExport.Click
+        If GrdFind.Rows.Count.ToString = 0 Then
+            MsgBox("검색된 내용이 없습니다.")
+            Exit Sub
+        End If
+
+        Try
+            Dim save_file As String = My.Application.Info.DirectoryPath & "\report\통합검색.docx"
+            Dim oWord, oDoc, oTable
+            Dim i, j As Integer
+
+            oWord = CreateObject("Word.Application")
+            oWord.Visible = False
+            oDoc = oWord.Documents.Add
+
+            oWord.Selection.TypeText("통합검색 자료")
+            oWord.Selection.TypeParagraph()
+
+            If (Trim(ReadIni(IniFileName, "fsched", "bln통합검색일정형", "True"))) = "True" Then
+                Dim Cols As New List(Of Integer)
+                For j = 1 To 10
+                    If GrdFind.Columns(j).Visible = True Then Cols.Add(j)
+                Next j
+                oTable = oDoc.Tables.Add(oWord.Selection.Range, GrdFind.RowCount + 1, Cols.Count)
+                For j = 0 To Cols.Count - 1
+                    oTable.Cell(1, j + 1).Range.Text = GrdFind.Columns(Cols(j)).Name
+                    For i = 0 To GrdFind.RowCount - 1
+                        oTable.Cell(i + 2, j + 1).Range.Text = CStr(GrdFind.Item(Cols(j), i).Value)
+                    Next i
+                Next j
+            Else
+                For i = 0 To GrdFind.RowCount - 1
+                    oWord.Selection.TypeText("▶" & Trim(GrdFind.Item(1, i).Value) & " " & GrdFind.Item(2, i).Value)
+                    oWord.Selection.TypeParagraph()
+                    oWord.Selection.TypeText(Replace(CStr(GrdFind.Item(5, i).Value), vbCr, ""))
+                    oWord.Selection.TypeParagraph()
+                Next i
+            End If
+
+            oDoc.SaveAs(save_file)
+            oWord.Visible = True
+            MsgBox(save_file & " 파일로 내보냈습니다.")
+
+        Catch ex As Exception
+            MsgBox(ex.ToString())
+        End Try
+    End Sub
+
     Private Sub Mnu검색내용한줄_Click(sender As Object, e As EventArgs) Handles Mnu검색내용한줄.Click
         '검색내용1줄로 보기....
         WriteIni(IniFileName, "fsched", "bln통합검색내용한줄", Mnu검색내용한줄.Checked)
