@@ -92,14 +92,13 @@ Namespace Global.Microsoft.Reporting.WinForms
         Public Sub New()
             lblHead.Dock = DockStyle.Top
             lblHead.AutoSize = False
-            lblHead.Height = 48
+            lblHead.Height = 64
             lblHead.Name = "lblHead"
             grdRows.Dock = DockStyle.Fill
             grdRows.Name = "grdRows"
             grdRows.ReadOnly = True
             grdRows.AllowUserToAddRows = False
             grdRows.AllowUserToDeleteRows = False
-            grdRows.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
             Controls.Add(grdRows)
             Controls.Add(lblHead)
         End Sub
@@ -117,13 +116,14 @@ Namespace Global.Microsoft.Reporting.WinForms
             Dim strName As String = If(m_Local.ReportPath, m_Local.ReportEmbeddedResource)
             If strName IsNot Nothing Then head.Append(System.IO.Path.GetFileName(strName.Replace("\"c, "/"c)))
             For Each p As ReportParameter In m_Local.m_Params
-                head.Append(If(head.Length > 0, "   ", "")).Append(p.Name).Append(": ")
+                head.Append(If(head.Length > 0, vbCrLf, "")).Append(p.Name).Append(": ")
                 For Each v As String In p.Values
                     head.Append(v)
                 Next
             Next
             lblHead.Text = head.ToString()
             grdRows.DataSource = If(m_Local.DataSources.Count > 0, m_Local.DataSources(0).Value, Nothing)
+            grdRows.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         End Sub
     End Class
 
