@@ -3,7 +3,7 @@ Partial Public Class frmRecycle
 
     Private iM폼완전실행이후 As Boolean = False
 
-    Private Sub frmRecycle_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmRecycle_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         intActiveChild_Flag = 5
     End Sub
 

@@ -244,6 +244,11 @@ Partial Friend Class frmDaily
     End Sub
 
 
+    ''' <summary>
+    ''' Lets the worker thread post CalenGetday back to the calendar's thread.
+    ''' </summary>
+    Private Delegate Sub CalenGetdayHandler()
+
     Private Sub CalenGetday()
         Try
             Dim im년월일 As String

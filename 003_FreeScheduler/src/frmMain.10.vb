@@ -133,4 +133,29 @@ Partial Public Class frmMain
         PrintDocument1.Print()
     End Sub
 
+    ''' <summary>
+    ''' Copies the main window as it shows on screen into memoryImage for PrintDocument1_PrintPage.
+    ''' srcRect is the whole capture and destRect the page inside its margins, scaled so the window
+    ''' keeps its shape.
+    ''' </summary>
+    Private Sub CaptureScreen()
+        Dim myGraphics As Graphics = Me.CreateGraphics()
+        Dim s As Size = Me.Size
+        memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
+        Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
+        memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
+
+        srcRect = New Rectangle(0, 0, s.Width, s.Height)
+
+        ' Bounds already follow the Landscape setting made before this call.
+        With PrintDocument1.DefaultPageSettings
+            Dim w As Integer = .Bounds.Width - .Margins.Left - .Margins.Right
+            Dim h As Integer = .Bounds.Height - .Margins.Top - .Margins.Bottom
+            Dim 배율 As Double = Math.Min(w / s.Width, h / s.Height)
+            destRect = New Rectangle(.Margins.Left, .Margins.Top, CInt(s.Width * 배율), CInt(s.Height * 배율))
+        End With
+    End Sub
+
 End Class

@@ -1,6 +1,7 @@
 Namespace My
 
-    'The start of FreeScheduler: My.Application opens frmMain as its main form.
+    'The start of FreeScheduler: My.Application opens frmMain as its main form, with SplashScreen1
+    'shown until the first view closes it.
     Partial Friend Class MyApplication
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
@@ -15,6 +16,11 @@ Namespace My
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.FreeScheduler.frmMain
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
+        Protected Overrides Sub OnCreateSplashScreen()
+            Me.SplashScreen = Global.FreeScheduler.SplashScreen1
         End Sub
     End Class
 
