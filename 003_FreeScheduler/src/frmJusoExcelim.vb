@@ -1,6 +1,7 @@
 Partial Public Class frmJusoExcelim
     Inherits System.Windows.Forms.Form
 
+    Private components As System.ComponentModel.IContainer
     Friend WithEvents pnlExcel As System.Windows.Forms.Panel
     Friend WithEvents GrdJuso As System.Windows.Forms.DataGridView
     Friend WithEvents Cmb1 As System.Windows.Forms.ComboBox
@@ -86,14 +87,14 @@ Partial Public Class frmJusoExcelim
 
     End Sub
 
-    Private Sub frmJusoExcelim_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub frmJusoExcelim_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Disposing on close means a closed instance cannot be shown again; open a new form each
         ' time.
         Dispose()
     End Sub
 
 
-    Private Sub frmJusoExcelim_Load(sender As Object, e As EventArgs)
+    Private Sub frmJusoExcelim_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         GrdJuso.Top = 32
         GrdJuso.Left = 1
@@ -111,6 +112,48 @@ Partial Public Class frmJusoExcelim
         Cmb기본라벨존칭.Items.Add("귀하")
         Cmb기본라벨존칭.Items.Add("선생님")
 
+    End Sub
+
+    ''' <summary>
+    ''' Loads the first sheet of the chosen spreadsheet into GrdJuso from its first row: sheet
+    ''' columns 1 to 27 go to grid columns 0 to 26, one grid row per sheet row, up to the first
+    ''' empty row. Titles and headers come in as rows too; btn선택건수제거 takes them out.
+    ''' </summary>
+    Private Sub btn파일열기_Click(sender As Object, e As EventArgs) Handles btn파일열기.Click
+        Dim xlApp, xlBook, xlSheet As Object
+        Dim iRow, iCol As Integer
+        Dim 값(26) As Object
+        Dim bln빈줄 As Boolean
+
+        OFDial.FileName = ""
+        OFDial.Filter = "엑셀파일 (*.xls;*.xlsx)|*.xls;*.xlsx|모든파일 (*.*)|*.*"
+        If OFDial.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            GrdJuso.Rows.Clear()
+            xlApp = CreateObject("excel.application")
+            xlBook = xlApp.Workbooks.Open(OFDial.FileName)
+            xlSheet = xlBook.Worksheets.Item(1)
+            iRow = 1
+            Do
+                bln빈줄 = True
+                For iCol = 0 To 26
+                    값(iCol) = xlSheet.Cells(iRow, iCol + 1).Value
+                    If Trim(값(iCol) & "") <> "" Then bln빈줄 = False
+                Next
+                If bln빈줄 Then Exit Do
+                GrdJuso.Rows.Add(값)
+                iRow = iRow + 1
+            Loop
+            xlBook.Close(False)
+            xlApp.Quit()
+            lbl로딩건수.Text = "로딩된 자료 : " & GrdJuso.Rows.Count & "건"
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
     End Sub
 
 End Class

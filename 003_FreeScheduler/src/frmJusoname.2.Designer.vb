@@ -1,6 +1,7 @@
 Partial Class frmJusoname
     Inherits System.Windows.Forms.Form
 
+    Private components As System.ComponentModel.IContainer
     Friend WithEvents colordialog As System.Windows.Forms.ColorDialog
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents Panel1 As System.Windows.Forms.Panel

@@ -65,11 +65,11 @@ Partial Public Class frmJusoname
   ''' <summary>
   ''' Once this runs the instance is disposed, so each showing needs a new frmJusoname.
   ''' </summary>
-  Private Sub frmJusoname_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+  Private Sub frmJusoname_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     Me.Dispose()
   End Sub
 
-  Private Sub frmJusoname_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub frmJusoname_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Try
       ' Callers must pass exactly "이름" or "위치". Any other value leaves both panels as the designer
       ' set them.
