@@ -114,26 +114,29 @@ Partial Public Class frmJusoExcelim
 
     End Sub
 
-    ''' <summary>
-    ''' Loads the first sheet of the chosen spreadsheet into GrdJuso from its first row: sheet
-    ''' columns 1 to 27 go to grid columns 0 to 26, one grid row per sheet row, up to the first
-    ''' empty row. Titles and headers come in as rows too; btn선택건수제거 takes them out.
-    ''' </summary>
     Private Sub btn파일열기_Click(sender As Object, e As EventArgs) Handles btn파일열기.Click
+        OFDial.FileName = ""
+        OFDial.Filter = "엑셀파일 (*.xls;*.xlsx)|*.xls;*.xlsx|모든파일 (*.*)|*.*"
+        If OFDial.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+        엑셀불러오기(OFDial.FileName)
+    End Sub
+
+    ''' <summary>
+    ''' Loads the first sheet of the spreadsheet into GrdJuso from its first row: sheet columns 1
+    ''' to 27 go to grid columns 0 to 26, one grid row per sheet row, up to the first empty row.
+    ''' Titles and headers come in as rows too; btn선택건수제거 takes them out.
+    ''' </summary>
+    Sub 엑셀불러오기(ByVal strFile As String)
         Dim xlApp, xlBook, xlSheet As Object
         Dim iRow, iCol As Integer
         Dim 값(26) As Object
         Dim bln빈줄 As Boolean
 
-        OFDial.FileName = ""
-        OFDial.Filter = "엑셀파일 (*.xls;*.xlsx)|*.xls;*.xlsx|모든파일 (*.*)|*.*"
-        If OFDial.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
-
         Try
             Me.Cursor = Cursors.WaitCursor
             GrdJuso.Rows.Clear()
             xlApp = CreateObject("excel.application")
-            xlBook = xlApp.Workbooks.Open(OFDial.FileName)
+            xlBook = xlApp.Workbooks.Open(strFile)
             xlSheet = xlBook.Worksheets.Item(1)
             iRow = 1
             Do
