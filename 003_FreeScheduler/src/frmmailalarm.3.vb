@@ -91,7 +91,7 @@ Partial Public Class frmmailalarm
                     Call AlarmLd("17", chk사용17, txt내용17, chk일17, chk월17, chk화17, chk수17, chk목17, chk금17, chk토17, btn소리17, dtp시간a17, dtp시간b17, dtp시간c17, dtp시간d17, dtp시간e17)
                     ' Pending window messages are processed here, only when slot 17 loads, so user
                     ' events can run before the second tab's slots are filled.
-                    Application.DoEvents()
+                    System.Windows.Forms.Application.DoEvents()
                 Case 18
                     Call AlarmLd("18", chk사용18, txt내용18, chk일18, chk월18, chk화18, chk수18, chk목18, chk금18, chk토18, btn소리18, dtp시간a18, dtp시간b18, dtp시간c18, dtp시간d18, dtp시간e18)
                 Case 19
