@@ -112,6 +112,12 @@ Namespace Global.System.Data.OleDb
         Inherits SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             If JetFunctions.IsNull(args(0)) Then Return DBNull.Value
+            ' Jet turns a number held as text into the number first.
+            Dim d As Double
+            If TypeOf args(0) Is String Then
+                If Not Double.TryParse(CStr(args(0)), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, d) Then Return args(0)
+                Return Microsoft.VisualBasic.Conversion.Str(d)
+            End If
             Return Microsoft.VisualBasic.Conversion.Str(args(0))
         End Function
     End Class

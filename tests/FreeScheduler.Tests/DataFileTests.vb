@@ -1,0 +1,86 @@
+Imports FreeScheduler
+
+''' <summary>
+''' The data file as the program opens it: a copy of the shipped fsched.mdb, opened through
+''' mdl1.m_strConn and DbOpen (clscdb), with the Jet connection string frmFileSel builds.
+''' </summary>
+Public Class DataFileTests
+    Implements IDisposable
+
+    Private ReadOnly m_dir As String
+
+    Public Sub New()
+        m_dir = Path.Combine(Path.GetTempPath(), "fsdata_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(m_dir)
+        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
+        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+        mdl1.DbOpen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        Directory.Delete(m_dir, True)
+    End Sub
+
+    Private Shared Function Scalar(ByVal sql As String) As Object
+        Return mdl1.db.ExecuteScalar(sql)
+    End Function
+
+    <Fact>
+    Public Sub RowWrittenIsReadBackByItsId()
+        mdl1.db.ExecuteNonQuery("insert into T_Daymemo (f_년월일,f_일메모,f_입력일시,f_삭제여부) values ('20240105','회의 ''준비''','20240105093000','0')")
+        Dim id As Object = Scalar("select max(f_id) from T_Daymemo")
+        Dim dr = mdl1.db.ExecuteReader("Select * from T_Daymemo where str(f_id) = '" & Str(id) & "'")
+        Assert.True(dr.Read())
+        Assert.Equal("회의 '준비'", dr("f_일메모"))
+        Assert.IsType(Of Integer)(dr("f_id"))
+        dr.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UpgradeAddsTheCategoryTextColour()
+        ' A file from before 2015-02-01 has no f_카테고리글자색.
+        mdl1.db.ExecuteNonQuery("ALTER TABLE T_Categori DROP COLUMN f_카테고리글자색")
+        Using f As New frmMain
+            Assert.True(f.DbsuJung20150201())
+        End Using
+        ' 공휴일's colour is one of the dark ones, so its text turns white; 업무 keeps black.
+        Assert.Equal("-1", Scalar("select f_카테고리글자색 from T_Categori where f_이름 = '공휴일'"))
+        Assert.Equal("-16777216", Scalar("select f_카테고리글자색 from T_Categori where f_이름 = '업무'"))
+    End Sub
+
+    <Fact>
+    Public Sub CompactionKeepsTheRows()
+        For i As Integer = 1 To 30
+            mdl1.db.ExecuteNonQuery("insert into T_Memo (f_제목,f_본문,f_삭제여부) values ('메모" & i & "','" & New String("x"c, 2000) & "','0')")
+        Next
+        mdl1.db.ExecuteNonQuery("delete from T_Memo where f_제목 <> '메모7'")
+        Dim before As Long = New FileInfo(mdl1.DbFile_Path).Length
+        Using f As New frmRecycle
+            f.CompactRepair()
+        End Using
+        Assert.True(mdl1.Db_Open_Plag)
+        Assert.True(New FileInfo(mdl1.DbFile_Path).Length < before)
+        Assert.Equal(1, Scalar("select count(f_id) from T_Memo"))
+        Assert.Equal("메모7", Scalar("select f_제목 from T_Memo"))
+    End Sub
+
+    <Fact>
+    Public Sub JetFunctionsAndStatementsGiveJetResults()
+        ' str() puts a space before a number that isn't negative, as VB's Str does on the other side.
+        Assert.Equal(" 5", Scalar("select str(5)"))
+        Assert.Equal("-5", Scalar("select str(-5)"))
+        Assert.Equal(" 12", Scalar("select str('12')"))
+        Assert.IsType(Of DBNull)(Scalar("select str(null)"))
+        Assert.Equal("0105", Scalar("select mid('20240105',5,4)"))
+        Assert.Equal("240105", Scalar("select mid('20240105',3)"))
+        Assert.Equal("2024", Scalar("select left('20240105',4)"))
+        Assert.Equal(12.0, Scalar("select val('12abc')"))
+        ' Text compares without case, as in Jet.
+        Assert.Equal(1, Scalar("select count(f_id) from T_Categori where f_소속 = '일정' and f_코드 = 'I1'"))
+        ' Widening a text column (the upgrades do it) is nothing to SQLite, whose text has no width.
+        Assert.Equal(0, mdl1.db.ExecuteNonQuery("ALTER TABLE T_Juso ALTER COLUMN f_홈페이지 Text(240)"))
+    End Sub
+
+End Class
