@@ -43,10 +43,14 @@ Public Class frmBackup
     End Sub
 
     ''' <summary>
-    ''' The automatic backup folder from the INI, or the program folder when it does not exist.
+    ''' The folder of the last backup or restore (str백업폴더), else the automatic backup folder, else
+    ''' the program folder.
     ''' </summary>
     Private Function 백업폴더() As String
-        Dim str폴더 As String = ReadIni(IniFileName, "fsched", "str자동백업폴더", "").Replace(Chr(0), "")
+        Dim str폴더 As String = ReadIni(IniFileName, "fsched", "str백업폴더", "").Replace(Chr(0), "")
+        If Trim(str폴더) = "" OrElse My.Computer.FileSystem.DirectoryExists(str폴더) = False Then
+            str폴더 = ReadIni(IniFileName, "fsched", "str자동백업폴더", "").Replace(Chr(0), "")
+        End If
         If Trim(str폴더) = "" OrElse My.Computer.FileSystem.DirectoryExists(str폴더) = False Then
             str폴더 = My.Application.Info.DirectoryPath
         End If
@@ -95,6 +99,7 @@ Public Class frmBackup
                 자료백업(txt파일.Text)
                 MsgBox("자료파일 백업 완료" & vbCrLf & vbCrLf & txt파일.Text, MsgBoxStyle.OkOnly, Me.Text)
             End If
+            WriteIni(IniFileName, "fsched", "str백업폴더", Path.GetDirectoryName(txt파일.Text))
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
