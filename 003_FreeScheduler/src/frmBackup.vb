@@ -10,10 +10,26 @@ Public Class frmBackup
     ''' "백업" or "복구", set by ShowDialog before Load runs.
     ''' </summary>
     Private strGubun As String
+    Private bln복구 As Boolean
 
+    ''' <summary>
+    ''' After a restore the views are reopened here, once the dialog is gone: while a dialog is
+    ''' up, the windows behind it take no Close.
+    ''' </summary>
     Public Shadows Sub ShowDialog(ByVal parent As System.Windows.Forms.IWin32Window, ByVal imGubun As String)
         strGubun = imGubun
+        bln복구 = False
         MyBase.ShowDialog(parent)
+        If bln복구 Then
+            ' The open windows still show the old data, so they are closed and the start is run
+            ' again on the restored file.
+            For Each ChildForm As Form In frmMain.MdiChildren
+                ChildForm.Close()
+            Next
+            frmMain.MainSijak()
+            frmMain.grd오늘알람조회()
+            MsgBox("자료파일 복구 완료", MsgBoxStyle.OkOnly, "백업한 자료파일 복구")
+        End If
     End Sub
 
     ''' <summary>
@@ -85,16 +101,7 @@ Public Class frmBackup
                 If MsgBox("현재 자료가 [" & txt파일.Text & "]의 자료로 바뀝니다." & vbCrLf & vbCrLf & "복구하시겠습니까?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text) = MsgBoxResult.No Then Exit Sub
 
                 자료복구(txt파일.Text)
-
-                ' The open windows still show the old data, so they are closed and the start
-                ' is run again on the restored file.
-                For Each ChildForm As Form In frmMain.MdiChildren
-                    ChildForm.Close()
-                Next
-                Me.Hide()
-                frmMain.MainSijak()
-                frmMain.grd오늘알람조회()
-                MsgBox("자료파일 복구 완료", MsgBoxStyle.OkOnly, Me.Text)
+                bln복구 = True
             Else
                 자료백업(txt파일.Text)
                 MsgBox("자료파일 백업 완료" & vbCrLf & vbCrLf & txt파일.Text, MsgBoxStyle.OkOnly, Me.Text)
