@@ -54,6 +54,7 @@ Partial Class frmDataDel
         '
         'dtp기준일
         '
+        Me.dtp기준일.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dtp기준일.Location = New System.Drawing.Point(70, 55)
         Me.dtp기준일.Name = "dtp기준일"
         Me.dtp기준일.Size = New System.Drawing.Size(150, 21)

@@ -49,6 +49,7 @@ Partial Class frmDateMove
         '
         'dtp이동날짜
         '
+        Me.dtp이동날짜.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dtp이동날짜.Location = New System.Drawing.Point(90, 52)
         Me.dtp이동날짜.Name = "dtp이동날짜"
         Me.dtp이동날짜.Size = New System.Drawing.Size(218, 21)
