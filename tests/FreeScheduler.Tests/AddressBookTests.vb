@@ -1,0 +1,79 @@
+Imports FreeScheduler
+
+''' <summary>
+''' Address book: the spreadsheet export and import through frmJusoExcelEx's and frmJusoExcelim's
+''' own code, and a deleted contact in the recycle bin's detail panel. Each test works on a copy
+''' of the shipped data file with one address-book group and two contacts.
+''' </summary>
+Public Class AddressBookTests
+    Implements IDisposable
+
+    Private ReadOnly m_dir As String
+
+    Public Sub New()
+        m_dir = Path.Combine(Path.GetTempPath(), "fsjuso_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(m_dir)
+        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
+        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+        mdl1.DbOpen()
+        mdl1.db.ExecuteNonQuery("insert into T_Categori (f_소속,f_코드,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) values ('주소록','j1','친구','1','-1','-16777216',1)")
+        연락처추가("홍길동", "010-1111-2222", "19800102", "서울시 중구", "태평로 1")
+        연락처추가("김철수", "010-3333-4444", "", "부산시", "")
+    End Sub
+
+    ''' <summary>A contact as the address book's own insert writes it: every text column filled.</summary>
+    Private Shared Sub 연락처추가(ByVal 성명 As String, ByVal 휴대폰 As String, ByVal 생일 As String, ByVal 주소1 As String, ByVal 주소2 As String)
+        mdl1.db.ExecuteNonQuery("insert into T_Juso (f_그룹,f_입력일,f_수정일,f_성명,f_직책,f_회사명,f_부서,f_회사전화,f_자택전화,f_휴대폰,f_팩스,f_홈페이지,f_이메일,f_생일,f_기념일,f_생일음력,f_기념일음력,f_라벨인쇄회사,f_라벨인쇄존칭,f_주소전환회사,f_회사우편,f_회사주소1,f_회사주소2,f_자택우편,f_자택주소1,f_자택주소2,f_사용자1,f_사용자2,f_사용자3,f_사용자4,f_사용자5,f_사용자6,f_메모,f_특기연결1,f_특기연결2,f_사진주소,f_삭제여부) values " & _
+            "('j1','20240101','20240101','" & 성명 & "','과장','한빛','','','','" & 휴대폰 & "','','','','" & 생일 & "','','0','0','1','님','1','','" & 주소1 & "','" & 주소2 & "','','','','','','','','','','메모 한 줄','','','','0')")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        Directory.Delete(m_dir, True)
+    End Sub
+
+    <Fact>
+    Public Sub 엑셀로_내보낸_주소록을_가져오기_표에_불러옴()
+        Directory.CreateDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "report"))
+        Dim 파일 As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "report", "주소록출력.xls")
+        Using ex As New frmJusoExcelEx
+            ex.Show()
+            ex.Chk그룹.Checked = True
+            ex.Chk성명.Checked = True
+            ex.Chk휴대폰.Checked = True
+            ex.Chk생일.Checked = True
+            ex.Chk회사주소.Checked = True
+            ex.A그룹별출력루틴()
+        End Using
+
+        Using im As New frmJusoExcelim
+            im.Show()
+            im.엑셀불러오기(파일)
+            Dim g As DataGridView = im.GrdJuso
+            ' Title row, header row, then the contacts by name; the address takes two columns.
+            Assert.Equal(4, g.Rows.Count)
+            Assert.Equal("명함관리/주소록", g.Item(0, 0).Value)
+            Assert.Equal({"그룹", "성명", "휴대폰", "생일", "회사주소", "회사주소2"}, Enumerable.Range(0, 6).Select(Function(i) CStr(g.Item(i, 1).Value)).ToArray())
+            Assert.Equal({"친구", "김철수", "010-3333-4444", "", "부산시", ""}, Enumerable.Range(0, 6).Select(Function(i) CStr(g.Item(i, 2).Value & "")).ToArray())
+            Assert.Equal({"친구", "홍길동", "010-1111-2222", "1980.01.02", "서울시 중구", "태평로 1"}, Enumerable.Range(0, 6).Select(Function(i) CStr(g.Item(i, 3).Value & "")).ToArray())
+            Assert.Equal("로딩된 자료 : 4건", im.lbl로딩건수.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 휴지통의_주소록은_채워진_항목과_메모를_보여줌()
+        mdl1.db.ExecuteNonQuery("update T_Juso set f_삭제여부 = '20240105' where f_성명 = '홍길동'")
+        Using f As New frmRecycle
+            f.GrdRecycle조회()
+            f.GrdRecycle.ClearSelection()
+            f.GrdRecycle.Rows(0).Selected = True
+            f.BonmunLoad()
+            Assert.Equal("주소록", f.lbl종류.Text)
+            Dim 줄 = {f.lbl1, f.lbl2, f.lbl3, f.lbl4, f.lbl5, f.lbl6, f.lbl7, f.lbl8, f.lbl9}.Select(Function(l) l.Text).Where(Function(s) s <> "").ToArray()
+            Assert.Equal({"삭제일 : 2024.01.05", "그룹 : 친구", "성명 : 홍길동", "직책 : 과장", "회사명 : 한빛", "휴대폰 : 010-1111-2222", "생일 : 1980.01.02", "회사주소 : 서울시 중구 태평로 1"}, 줄)
+            Assert.Equal("메모 한 줄", f.txt22.Text)
+        End Using
+    End Sub
+
+End Class
