@@ -1,7 +1,10 @@
 -- FreeScheduler data file (fsched.mdb), made by the build with sqlite3 (see FreeScheduler.vbproj).
 -- The program opens it through the OleDb stand-in (stubs/OleDb) as it opened its Jet file: f_id is
 -- Jet's AutoNumber, the code columns that the queries read through str() are Jet's Long, every other
--- column is Jet's Text (compared without case, as Jet does). The rows are what a new file holds.
+-- column is Jet's Text (compared without case, as Jet does). The flag and colour columns that the
+-- upgrades added default to the values the upgrades give existing rows (f_삭제여부 '0', f_카테고리색
+-- '-1', ...), so rows that older inserts (frmFileTran) write without them still show. The rows at the
+-- end are what a new file holds.
 
 CREATE TABLE T_Option (
   f_id INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -126,9 +129,9 @@ CREATE TABLE T_Categori (
   f_코드 TEXT COLLATE NOCASE,
   f_이름 TEXT COLLATE NOCASE,
   f_필터 TEXT COLLATE NOCASE,
-  f_카테고리색 TEXT COLLATE NOCASE,
-  f_카테고리순서 INTEGER,
-  f_카테고리글자색 TEXT COLLATE NOCASE
+  f_카테고리색 TEXT COLLATE NOCASE DEFAULT '-1',
+  f_카테고리순서 INTEGER DEFAULT 1,
+  f_카테고리글자색 TEXT COLLATE NOCASE DEFAULT '-16777216'
 );
 CREATE TABLE T_Task (
   f_id INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -147,10 +150,10 @@ CREATE TABLE T_Task (
   f_링크유무 TEXT COLLATE NOCASE,
   f_글자굵게 TEXT COLLATE NOCASE,
   f_글자색 TEXT COLLATE NOCASE,
-  f_글자색여부 TEXT COLLATE NOCASE,
+  f_글자색여부 TEXT COLLATE NOCASE DEFAULT '0',
   f_입력일시 TEXT COLLATE NOCASE,
-  f_삭제여부 TEXT COLLATE NOCASE,
-  f_인명참여여부 TEXT COLLATE NOCASE
+  f_삭제여부 TEXT COLLATE NOCASE DEFAULT '0',
+  f_인명참여여부 TEXT COLLATE NOCASE DEFAULT '0'
 );
 CREATE TABLE T_TodoTask (
   f_id INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -165,9 +168,9 @@ CREATE TABLE T_TodoTask (
   f_링크유무 TEXT COLLATE NOCASE,
   f_글자굵게 TEXT COLLATE NOCASE,
   f_글자색 TEXT COLLATE NOCASE,
-  f_글자색여부 TEXT COLLATE NOCASE,
+  f_글자색여부 TEXT COLLATE NOCASE DEFAULT '0',
   f_입력일시 TEXT COLLATE NOCASE,
-  f_삭제여부 TEXT COLLATE NOCASE
+  f_삭제여부 TEXT COLLATE NOCASE DEFAULT '0'
 );
 CREATE TABLE T_Holiday (
   f_id INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -188,22 +191,22 @@ CREATE TABLE T_Holiday (
   f_알람예고일 TEXT COLLATE NOCASE,
   f_글자색 TEXT COLLATE NOCASE,
   f_글자굵게 TEXT COLLATE NOCASE,
-  f_글자색여부 TEXT COLLATE NOCASE,
-  f_삭제여부 TEXT COLLATE NOCASE
+  f_글자색여부 TEXT COLLATE NOCASE DEFAULT '0',
+  f_삭제여부 TEXT COLLATE NOCASE DEFAULT '0'
 );
 CREATE TABLE T_Daymemo (
   f_id INTEGER PRIMARY KEY AUTOINCREMENT,
   f_년월일 TEXT COLLATE NOCASE,
   f_일메모 TEXT COLLATE NOCASE,
   f_입력일시 TEXT COLLATE NOCASE,
-  f_삭제여부 TEXT COLLATE NOCASE
+  f_삭제여부 TEXT COLLATE NOCASE DEFAULT '0'
 );
 CREATE TABLE T_Monthmemo (
   f_id INTEGER PRIMARY KEY AUTOINCREMENT,
   f_년월 TEXT COLLATE NOCASE,
   f_월메모 TEXT COLLATE NOCASE,
   f_입력일시 TEXT COLLATE NOCASE,
-  f_삭제여부 TEXT COLLATE NOCASE
+  f_삭제여부 TEXT COLLATE NOCASE DEFAULT '0'
 );
 CREATE TABLE T_Memo (
   f_id INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -214,7 +217,7 @@ CREATE TABLE T_Memo (
   f_비밀글 TEXT COLLATE NOCASE,
   f_입력일 TEXT COLLATE NOCASE,
   f_수정일 TEXT COLLATE NOCASE,
-  f_삭제여부 TEXT COLLATE NOCASE
+  f_삭제여부 TEXT COLLATE NOCASE DEFAULT '0'
 );
 CREATE TABLE T_MemoChul (
   f_id INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -222,7 +225,7 @@ CREATE TABLE T_MemoChul (
   f_메모철제목 TEXT COLLATE NOCASE,
   f_메모철내용 TEXT COLLATE NOCASE,
   f_상위메모철 TEXT COLLATE NOCASE,
-  f_삭제여부 TEXT COLLATE NOCASE
+  f_삭제여부 TEXT COLLATE NOCASE DEFAULT '0'
 );
 CREATE TABLE T_Juso (
   f_id INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -262,7 +265,7 @@ CREATE TABLE T_Juso (
   f_주소전환회사 TEXT COLLATE NOCASE,
   f_특기연결1 TEXT COLLATE NOCASE,
   f_특기연결2 TEXT COLLATE NOCASE,
-  f_삭제여부 TEXT COLLATE NOCASE
+  f_삭제여부 TEXT COLLATE NOCASE DEFAULT '0'
 );
 CREATE TABLE T_JusoName (
   f_id INTEGER PRIMARY KEY AUTOINCREMENT,
