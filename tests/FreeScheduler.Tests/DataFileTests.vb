@@ -1,5 +1,9 @@
 Imports FreeScheduler
 
+' mdl1 (db, m_strConn, DbFile_Path) is one shared state of the program: tests that open a data file
+' through it must not run at the same time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The data file as the program opens it: a copy of the shipped fsched.mdb, opened through
 ''' mdl1.m_strConn and DbOpen (clscdb), with the Jet connection string frmFileSel builds.
