@@ -338,15 +338,11 @@ Public Class frmFilter
         If ifilterYN = "1" Then
             frmMain.FilterMenu.Text = "필터ON(&C)"
             frmMain.FilterMenu.BackColor = Color.Pink
-            Using LabelFont As Font = New Font(frmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
-                frmMain.FilterMenu.Font = LabelFont
-            End Using
+            frmMain.FilterMenu.Font = New Font(frmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
         Else
             frmMain.FilterMenu.Text = "필터(&C)"
             frmMain.FilterMenu.BackColor = Color.Transparent
-            Using LabelFont As Font = New Font(frmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
-                frmMain.FilterMenu.Font = LabelFont
-            End Using
+            frmMain.FilterMenu.Font = New Font(frmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
         End If
         ' The main window's alarm list is reloaded so it follows the new filter at once.
         frmMain.grd오늘알람조회()

@@ -135,16 +135,12 @@ Partial Public Class frmMain
 
                     Me.FilterMenu.Text = "필터ON(&C)"
                     Me.FilterMenu.BackColor = Color.Pink
-                    Using f As New Font(Me.FilterMenu.Font.FontFamily, 12.0F, FontStyle.Bold)
-                        Me.FilterMenu.Font = f
-                    End Using
+                    Me.FilterMenu.Font = New Font(Me.FilterMenu.Font.FontFamily, 12.0F, FontStyle.Bold)
 
                 Else
                     Me.FilterMenu.Text = "필터(&C)"
                     Me.FilterMenu.BackColor = Color.Transparent
-                    Using f As New Font(Me.FilterMenu.Font.FontFamily, 9.0F, FontStyle.Regular)
-                        Me.FilterMenu.Font = f
-                    End Using
+                    Me.FilterMenu.Font = New Font(Me.FilterMenu.Font.FontFamily, 9.0F, FontStyle.Regular)
 
                 End If
 

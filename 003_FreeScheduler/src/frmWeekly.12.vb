@@ -354,15 +354,11 @@ Partial Public Class frmWeekly
         If intSum = "1" Then
             frmMain.FilterMenu.Text = "필터ON(&C)"
             frmMain.FilterMenu.BackColor = Color.Pink
-            Using ft1 As New Font(frmMain.FilterMenu.Font.FontFamily, 12, System.Drawing.FontStyle.Bold)
-                frmMain.FilterMenu.Font = ft1
-            End Using
+            frmMain.FilterMenu.Font = New Font(frmMain.FilterMenu.Font.FontFamily, 12, System.Drawing.FontStyle.Bold)
         Else
             frmMain.FilterMenu.Text = "필터(&C)"
             frmMain.FilterMenu.BackColor = Color.Transparent
-            Using ft1 As New Font(frmMain.FilterMenu.Font.FontFamily, 9, System.Drawing.FontStyle.Regular)
-                frmMain.FilterMenu.Font = ft1
-            End Using
+            frmMain.FilterMenu.Font = New Font(frmMain.FilterMenu.Font.FontFamily, 9, System.Drawing.FontStyle.Regular)
         End If
 
         '메인폼의 우측메모 세팅
