@@ -339,13 +339,13 @@ Public Class frmFilter
             frmMain.FilterMenu.Text = "필터ON(&C)"
             frmMain.FilterMenu.BackColor = Color.Pink
             Using LabelFont As Font = New Font(frmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
-                frmMain.FilterMenu.Font = LabelFont
+                frmMain.FilterMenu.Font = CType(LabelFont.Clone(), Font)
             End Using
         Else
             frmMain.FilterMenu.Text = "필터(&C)"
             frmMain.FilterMenu.BackColor = Color.Transparent
             Using LabelFont As Font = New Font(frmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
-                frmMain.FilterMenu.Font = LabelFont
+                frmMain.FilterMenu.Font = CType(LabelFont.Clone(), Font)
             End Using
         End If
         ' The main window's alarm list is reloaded so it follows the new filter at once.

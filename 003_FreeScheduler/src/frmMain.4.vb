@@ -136,14 +136,14 @@ Partial Public Class frmMain
                     Me.FilterMenu.Text = "필터ON(&C)"
                     Me.FilterMenu.BackColor = Color.Pink
                     Using f As New Font(Me.FilterMenu.Font.FontFamily, 12.0F, FontStyle.Bold)
-                        Me.FilterMenu.Font = f
+                        Me.FilterMenu.Font = CType(f.Clone(), Font)
                     End Using
 
                 Else
                     Me.FilterMenu.Text = "필터(&C)"
                     Me.FilterMenu.BackColor = Color.Transparent
                     Using f As New Font(Me.FilterMenu.Font.FontFamily, 9.0F, FontStyle.Regular)
-                        Me.FilterMenu.Font = f
+                        Me.FilterMenu.Font = CType(f.Clone(), Font)
                     End Using
 
                 End If

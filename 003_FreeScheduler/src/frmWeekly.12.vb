@@ -355,13 +355,13 @@ Partial Public Class frmWeekly
             frmMain.FilterMenu.Text = "필터ON(&C)"
             frmMain.FilterMenu.BackColor = Color.Pink
             Using ft1 As New Font(frmMain.FilterMenu.Font.FontFamily, 12, System.Drawing.FontStyle.Bold)
-                frmMain.FilterMenu.Font = ft1
+                frmMain.FilterMenu.Font = CType(ft1.Clone(), Font)
             End Using
         Else
             frmMain.FilterMenu.Text = "필터(&C)"
             frmMain.FilterMenu.BackColor = Color.Transparent
             Using ft1 As New Font(frmMain.FilterMenu.Font.FontFamily, 9, System.Drawing.FontStyle.Regular)
-                frmMain.FilterMenu.Font = ft1
+                frmMain.FilterMenu.Font = CType(ft1.Clone(), Font)
             End Using
         End If
 
