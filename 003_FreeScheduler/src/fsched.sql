@@ -367,13 +367,15 @@ INSERT INTO T_Columnwv (f_name,f_col1w,f_col1v,f_col2w,f_col2v,f_col3w,f_col3v,f
 INSERT INTO T_Columnwv (f_name,f_col1w,f_col1v,f_col2w,f_col2v,f_col3w,f_col3v,f_col4w,f_col4v,f_col5w,f_col5v,f_col6w,f_col6v,f_col7w,f_col7v,f_col8w,f_col8v,f_col9w,f_col9v,f_col10w,f_col10v,f_col11w,f_col11v,f_col12w,f_col12v,f_col13w,f_col13v) VALUES ('주소록1','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1');
 INSERT INTO T_Columnwv (f_name,f_col1w,f_col1v,f_col2w,f_col2v,f_col3w,f_col3v,f_col4w,f_col4v,f_col5w,f_col5v,f_col6w,f_col6v,f_col7w,f_col7v,f_col8w,f_col8v,f_col9w,f_col9v,f_col10w,f_col10v,f_col11w,f_col11v,f_col12w,f_col12v,f_col13w,f_col13v) VALUES ('주소록2','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1','100','1');
 
--- Base categories: i0/t0 are "no category" (never listed), then the schedule and special-day ones.
+-- Base categories: i0/t0 are "no category" (never listed), then the schedule and special-day ones, and
+-- the address book's group j1 (the address book needs one; j1 is the group contacts fall back to).
 INSERT INTO T_Categori (f_소속,f_코드,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) VALUES ('일정','i0','','1','-1','-16777216',1);
 INSERT INTO T_Categori (f_소속,f_코드,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) VALUES ('일정','i1','업무','1','-198000','-16777216',2);
 INSERT INTO T_Categori (f_소속,f_코드,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) VALUES ('일정','i2','개인','1','-8859288','-16777216',3);
 INSERT INTO T_Categori (f_소속,f_코드,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) VALUES ('특기','t0','','1','-1','-16777216',1);
 INSERT INTO T_Categori (f_소속,f_코드,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) VALUES ('특기','t1','공휴일','1','-4122075','-1',2);
 INSERT INTO T_Categori (f_소속,f_코드,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) VALUES ('특기','t2','기념일','1','-410999','-16777216',3);
+INSERT INTO T_Categori (f_소속,f_코드,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) VALUES ('주소록','j1','일반','1','-1','-16777216',1);
 
 -- Address card layout: captions, colours, places (row-column) and lengths of the fields.
 INSERT INTO T_JusoName (f_구분,f_그룹,f_성명,f_직책,f_회사명,f_부서,f_회사전화,f_자택전화,f_휴대폰,f_팩스,f_홈페이지,f_이메일,f_생일,f_기념일,f_회사우편,f_회사주소,f_자택우편,f_자택주소,f_라벨인쇄,f_사용자1,f_사용자2,f_사용자3,f_사용자4,f_사용자5,f_사용자6,f_메모,f_테두리옵션) VALUES ('이름','그룹','성명','직책','회사명','부서','회사전화','자택전화','휴대폰','팩스','홈페이지','이메일','생일','기념일','회사우편','회사주소','자택우편','자택주소','라벨인쇄','사용자1','사용자2','사용자3','사용자4','사용자5','사용자6','메모','1');

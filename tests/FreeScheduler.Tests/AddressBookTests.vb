@@ -3,7 +3,7 @@ Imports FreeScheduler
 ''' <summary>
 ''' Address book: the spreadsheet export and import through frmJusoExcelEx's and frmJusoExcelim's
 ''' own code, and a deleted contact in the recycle bin's detail panel. Each test works on a copy
-''' of the shipped data file with one address-book group and two contacts.
+''' of the shipped data file (its address-book group 일반) with two contacts.
 ''' </summary>
 Public Class AddressBookTests
     Implements IDisposable
@@ -17,7 +17,6 @@ Public Class AddressBookTests
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
         mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
         mdl1.DbOpen()
-        mdl1.db.ExecuteNonQuery("insert into T_Categori (f_소속,f_코드,f_이름,f_필터,f_카테고리색,f_카테고리글자색,f_카테고리순서) values ('주소록','j1','친구','1','-1','-16777216',1)")
         연락처추가("홍길동", "010-1111-2222", "19800102", "서울시 중구", "태평로 1")
         연락처추가("김철수", "010-3333-4444", "", "부산시", "")
     End Sub
@@ -55,8 +54,8 @@ Public Class AddressBookTests
             Assert.Equal(4, g.Rows.Count)
             Assert.Equal("명함관리/주소록", g.Item(0, 0).Value)
             Assert.Equal({"그룹", "성명", "휴대폰", "생일", "회사주소", "회사주소2"}, Enumerable.Range(0, 6).Select(Function(i) CStr(g.Item(i, 1).Value)).ToArray())
-            Assert.Equal({"친구", "김철수", "010-3333-4444", "", "부산시", ""}, Enumerable.Range(0, 6).Select(Function(i) CStr(g.Item(i, 2).Value & "")).ToArray())
-            Assert.Equal({"친구", "홍길동", "010-1111-2222", "1980.01.02", "서울시 중구", "태평로 1"}, Enumerable.Range(0, 6).Select(Function(i) CStr(g.Item(i, 3).Value & "")).ToArray())
+            Assert.Equal({"일반", "김철수", "010-3333-4444", "", "부산시", ""}, Enumerable.Range(0, 6).Select(Function(i) CStr(g.Item(i, 2).Value & "")).ToArray())
+            Assert.Equal({"일반", "홍길동", "010-1111-2222", "1980.01.02", "서울시 중구", "태평로 1"}, Enumerable.Range(0, 6).Select(Function(i) CStr(g.Item(i, 3).Value & "")).ToArray())
             Assert.Equal("로딩된 자료 : 4건", im.lbl로딩건수.Text)
         End Using
     End Sub
@@ -71,7 +70,7 @@ Public Class AddressBookTests
             f.BonmunLoad()
             Assert.Equal("주소록", f.lbl종류.Text)
             Dim 줄 = {f.lbl1, f.lbl2, f.lbl3, f.lbl4, f.lbl5, f.lbl6, f.lbl7, f.lbl8, f.lbl9}.Select(Function(l) l.Text).Where(Function(s) s <> "").ToArray()
-            Assert.Equal({"삭제일 : 2024.01.05", "그룹 : 친구", "성명 : 홍길동", "직책 : 과장", "회사명 : 한빛", "휴대폰 : 010-1111-2222", "생일 : 1980.01.02", "회사주소 : 서울시 중구 태평로 1"}, 줄)
+            Assert.Equal({"삭제일 : 2024.01.05", "그룹 : 일반", "성명 : 홍길동", "직책 : 과장", "회사명 : 한빛", "휴대폰 : 010-1111-2222", "생일 : 1980.01.02", "회사주소 : 서울시 중구 태평로 1"}, 줄)
             Assert.Equal("메모 한 줄", f.txt22.Text)
         End Using
     End Sub
