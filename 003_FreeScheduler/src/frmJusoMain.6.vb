@@ -155,15 +155,16 @@ Partial Public Class frmJusoMain
 
 
             링크칼럼 = New DataGridViewLinkColumn()
+            ' Inserting shifts the text columns from 10 onward up by one, so the homepage column
+            ' at index 10 is this link column. It is in the grid before its colours are set: Mono's
+            ' link column repaints its grid when they change, and has none before.
+            GrdJuso.Columns.Insert(10, 링크칼럼)
             With 링크칼럼
                 .ActiveLinkColor = Color.White
                 .LinkBehavior = LinkBehavior.SystemDefault
                 .LinkColor = Color.Blue
                 .TrackVisitedState = True
             End With
-            ' Inserting shifts the text columns from 10 onward up by one, so the homepage column
-            ' at index 10 is this link column.
-            GrdJuso.Columns.Insert(10, 링크칼럼)
 
 
             With GrdJuso
