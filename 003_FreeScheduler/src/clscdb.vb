@@ -45,6 +45,14 @@ Public Class clscdb
     End Function
 
 
+    ''' <summary>
+    ''' A command on this object's connection, for SQL that takes its values as parameters. It runs
+    ''' on the same connection as the readers the views keep open, so its writes are not locked out.
+    ''' </summary>
+    Public Function CreateCommand(ByVal strCmd As String) As OleDbCommand
+        Return New OleDbCommand(strCmd, Me.m_con)
+    End Function
+
     Public Function ExecuteScalar(ByVal strCmd As String) As Object
         Dim cmd As OleDbCommand = New OleDbCommand(strCmd, Me.m_con)
         Return cmd.ExecuteScalar()

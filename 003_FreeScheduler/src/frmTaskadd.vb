@@ -153,7 +153,6 @@ Public Class frmTaskadd
     ''' code and the alarm code are handed back for Load to show.
     ''' </summary>
     Private Sub 일정읽기(ByRef str카테고리 As String, ByRef str알람 As String)
-        Dim con As OleDbConnection = New OleDbConnection(m_strConn)
         Dim cmd As OleDbCommand
         Dim dr As OleDbDataReader
         Dim str1 As String
@@ -162,8 +161,8 @@ Public Class frmTaskadd
         Dim cnt2 As Int16 = 0
         Dim dt년월일 As Date
 
-        con.Open()
-        cmd = New OleDbCommand("Select * from T_Task where f_id = ?", con)
+        If Db_Open_Plag = False Then DbOpen()
+        cmd = db.CreateCommand("Select * from T_Task where f_id = ?")
         cmd.Parameters.AddWithValue("@f_id", CInt(Val(Task_iD)))
         dr = cmd.ExecuteReader()
         If dr.Read = True Then
@@ -225,7 +224,7 @@ Public Class frmTaskadd
         '알람
         If str알람 <> "000n" Then
             str알람 = "000n"
-            cmd = New OleDbCommand("Select f_알람몇분전, f_알람소리 from T_Halalarm where f_일정코드 = ?", con)
+            cmd = db.CreateCommand("Select f_알람몇분전, f_알람소리 from T_Halalarm where f_일정코드 = ?")
             cmd.Parameters.AddWithValue("@f_일정코드", Trim(Str(Val(Task_iD))))
             dr = cmd.ExecuteReader()
             Do While dr.Read = True
@@ -238,7 +237,7 @@ Public Class frmTaskadd
         End If
 
         '링크 표시 : the first five rows in f_순서 order fill lbl링크1 to lbl링크5.
-        cmd = New OleDbCommand("Select f_링크 from T_Link where f_코드 = ? and f_구분 = '일정' order by f_순서", con)
+        cmd = db.CreateCommand("Select f_링크 from T_Link where f_코드 = ? and f_구분 = '일정' order by f_순서")
         cmd.Parameters.AddWithValue("@f_코드", Trim(Str(Val(Task_iD))))
         dr = cmd.ExecuteReader()
         Do While dr.Read = True
@@ -259,7 +258,7 @@ Public Class frmTaskadd
         End If
 
         '참여자 : a contact no longer in the address book is still listed with its stored name.
-        cmd = New OleDbCommand("Select f_주소록코드, f_이름, f_그룹 from T_TaskJuso where f_일정코드 = ? and f_구분 = '일정'", con)
+        cmd = db.CreateCommand("Select f_주소록코드, f_이름, f_그룹 from T_TaskJuso where f_일정코드 = ? and f_구분 = '일정'")
         cmd.Parameters.AddWithValue("@f_일정코드", Trim(Str(Val(Task_iD))))
         dr = cmd.ExecuteReader()
         Do While dr.Read = True
@@ -277,7 +276,6 @@ Public Class frmTaskadd
             End If
         Loop
         dr.Close()
-        con.Close()
     End Sub
 
     ''' <summary>
@@ -406,18 +404,18 @@ Public Class frmTaskadd
     ''' After a change the whole series, deleted rows too, takes the key with the new last day, as
     ''' the delete, move and restore jobs do. Returns the key now in use.
     ''' </summary>
-    Shared Function 연결문자정리(ByVal con As OleDbConnection, ByVal str연결문자 As String) As String
+    Shared Function 연결문자정리(ByVal str연결문자 As String) As String
         Dim cmd As OleDbCommand
         Dim obj As Object
         Dim str새연결문자 As String
         If Trim(str연결문자) = "" Or Trim(str연결문자) = "0" Then Return str연결문자
-        cmd = New OleDbCommand("select max(f_년월일) from T_Task where f_연결문자 = ? and f_삭제여부 = '0'", con)
+        cmd = db.CreateCommand("select max(f_년월일) from T_Task where f_연결문자 = ? and f_삭제여부 = '0'")
         cmd.Parameters.AddWithValue("@f_연결문자", str연결문자)
         obj = cmd.ExecuteScalar()
         If IsDBNull(obj) OrElse obj Is Nothing Then Return str연결문자
         str새연결문자 = Mid(str연결문자, 1, 20) & Mid(obj, 1, 8)
         If str새연결문자 <> str연결문자 Then
-            cmd = New OleDbCommand("Update T_Task set f_연결문자 = ? where f_연결문자 = ?", con)
+            cmd = db.CreateCommand("Update T_Task set f_연결문자 = ? where f_연결문자 = ?")
             cmd.Parameters.AddWithValue("@new", str새연결문자)
             cmd.Parameters.AddWithValue("@old", str연결문자)
             cmd.ExecuteNonQuery()
@@ -451,7 +449,6 @@ Public Class frmTaskadd
     ''' rewritten with it.
     ''' </summary>
     Sub Save일정저장()
-        Dim con As OleDbConnection
         Dim cmd As OleDbCommand
         Dim dr As OleDbDataReader
         Dim str카테고리 As String
@@ -474,58 +471,52 @@ Public Class frmTaskadd
         End If
         dr.Close()
 
-        con = New OleDbConnection(m_strConn)
-        con.Open()
-        Try
-            If btn저장.Tag = "추가" Then
-                lst일자 = 반복일자목록(Dtp년월일.Value, cmb반복.SelectedIndex, Dtp반복종료일.Value)
-                If lst일자.Count > 1 Then
-                    Randomize()
-                    str연결문자 = Format(Now, "yyyyMMddHHmmss") & "-" & Format(Int(9998 * Rnd() + 1), "0000") & "-" & Format(lst일자(lst일자.Count - 1), "yyyyMMdd")
-                Else
-                    ' A single schedule keeps a blank key, as the other inserts write it.
-                    str연결문자 = " "
-                End If
-                str완료 = IIf(chk완료.Checked, Format(Now.Date, "yyyyMMdd"), "0")
-                For Each dt As Date In lst일자
-                    Call 일정행쓰기(con, "", Format(dt, "yyyyMMdd"), str연결문자, str카테고리, str완료)
+        If btn저장.Tag = "추가" Then
+            lst일자 = 반복일자목록(Dtp년월일.Value, cmb반복.SelectedIndex, Dtp반복종료일.Value)
+            If lst일자.Count > 1 Then
+                Randomize()
+                str연결문자 = Format(Now, "yyyyMMddHHmmss") & "-" & Format(Int(9998 * Rnd() + 1), "0000") & "-" & Format(lst일자(lst일자.Count - 1), "yyyyMMdd")
+            Else
+                ' A single schedule keeps a blank key, as the other inserts write it.
+                str연결문자 = " "
+            End If
+            str완료 = IIf(chk완료.Checked, Format(Now.Date, "yyyyMMdd"), "0")
+            For Each dt As Date In lst일자
+                Call 일정행쓰기("", Format(dt, "yyyyMMdd"), str연결문자, str카테고리, str완료)
+            Next
+        Else
+            ' A completion day already stored is kept; a newly ticked one is today.
+            If chk완료.Checked Then
+                str완료 = IIf(원래완료 <> "0" And 원래완료 <> "", 원래완료, Format(Now.Date, "yyyyMMdd"))
+            Else
+                str완료 = "0"
+            End If
+            str년월일 = Format(Dtp년월일.Value, "yyyyMMdd")
+            If Task_Mode = "2" And Task_연결문자 > "0" Then
+                int이동일 = DateDiff(DateInterval.Day, New Date(Val(Mid(원래년월일, 1, 4)), Val(Mid(원래년월일, 5, 2)), Val(Mid(원래년월일, 7, 2))), Dtp년월일.Value.Date)
+                cmd = db.CreateCommand("Select f_id, f_년월일 from T_Task where f_연결문자 = ? and f_년월일 >= ? and f_삭제여부 = '0' order by f_년월일")
+                cmd.Parameters.AddWithValue("@f_연결문자", Task_연결문자)
+                cmd.Parameters.AddWithValue("@f_년월일", 원래년월일)
+                dr = cmd.ExecuteReader()
+                Do While dr.Read
+                    lstiD.Add(Trim(Str(dr.Item("f_id"))))
+                    lst년월일.Add(Trim(dr.Item("f_년월일")))
+                Loop
+                dr.Close()
+                For idx = 0 To lstiD.Count - 1
+                    Dim dt As Date = New Date(Val(Mid(lst년월일(idx), 1, 4)), Val(Mid(lst년월일(idx), 5, 2)), Val(Mid(lst년월일(idx), 7, 2))).AddDays(int이동일)
+                    If lstiD(idx) = Trim(Str(Val(Task_iD))) Then
+                        Call 일정행쓰기(lstiD(idx), Format(dt, "yyyyMMdd"), Task_연결문자, str카테고리, str완료)
+                    Else
+                        ' The other rows of the series keep their own completion.
+                        Call 일정행쓰기(lstiD(idx), Format(dt, "yyyyMMdd"), Task_연결문자, str카테고리, Nothing)
+                    End If
                 Next
             Else
-                ' A completion day already stored is kept; a newly ticked one is today.
-                If chk완료.Checked Then
-                    str완료 = IIf(원래완료 <> "0" And 원래완료 <> "", 원래완료, Format(Now.Date, "yyyyMMdd"))
-                Else
-                    str완료 = "0"
-                End If
-                str년월일 = Format(Dtp년월일.Value, "yyyyMMdd")
-                If Task_Mode = "2" And Task_연결문자 > "0" Then
-                    int이동일 = DateDiff(DateInterval.Day, New Date(Val(Mid(원래년월일, 1, 4)), Val(Mid(원래년월일, 5, 2)), Val(Mid(원래년월일, 7, 2))), Dtp년월일.Value.Date)
-                    cmd = New OleDbCommand("Select f_id, f_년월일 from T_Task where f_연결문자 = ? and f_년월일 >= ? and f_삭제여부 = '0' order by f_년월일", con)
-                    cmd.Parameters.AddWithValue("@f_연결문자", Task_연결문자)
-                    cmd.Parameters.AddWithValue("@f_년월일", 원래년월일)
-                    dr = cmd.ExecuteReader()
-                    Do While dr.Read
-                        lstiD.Add(Trim(Str(dr.Item("f_id"))))
-                        lst년월일.Add(Trim(dr.Item("f_년월일")))
-                    Loop
-                    dr.Close()
-                    For idx = 0 To lstiD.Count - 1
-                        Dim dt As Date = New Date(Val(Mid(lst년월일(idx), 1, 4)), Val(Mid(lst년월일(idx), 5, 2)), Val(Mid(lst년월일(idx), 7, 2))).AddDays(int이동일)
-                        If lstiD(idx) = Trim(Str(Val(Task_iD))) Then
-                            Call 일정행쓰기(con, lstiD(idx), Format(dt, "yyyyMMdd"), Task_연결문자, str카테고리, str완료)
-                        Else
-                            ' The other rows of the series keep their own completion.
-                            Call 일정행쓰기(con, lstiD(idx), Format(dt, "yyyyMMdd"), Task_연결문자, str카테고리, Nothing)
-                        End If
-                    Next
-                Else
-                    Call 일정행쓰기(con, Trim(Str(Val(Task_iD))), str년월일, Nothing, str카테고리, str완료)
-                End If
-                If Task_연결문자 > "0" Then Call 연결문자정리(con, Task_연결문자)
+                Call 일정행쓰기(Trim(Str(Val(Task_iD))), str년월일, Nothing, str카테고리, str완료)
             End If
-        Finally
-            con.Close()
-        End Try
+            If Task_연결문자 > "0" Then Call 연결문자정리(Task_연결문자)
+        End If
     End Sub
 
     ''' <summary>
@@ -533,7 +524,7 @@ Public Class frmTaskadd
     ''' str년월일, then rewrites its T_Halalarm, T_Link and T_TaskJuso rows. str연결문자 Nothing keeps
     ''' the stored key, str완료 Nothing the stored completion.
     ''' </summary>
-    Private Sub 일정행쓰기(ByVal con As OleDbConnection, ByVal striD As String, ByVal str년월일 As String, ByVal str연결문자 As String, ByVal str카테고리 As String, ByVal str완료 As String)
+    Private Sub 일정행쓰기(ByVal striD As String, ByVal str년월일 As String, ByVal str연결문자 As String, ByVal str카테고리 As String, ByVal str완료 As String)
         Dim cmd As OleDbCommand
         Dim dt As Date = New Date(Val(Mid(str년월일, 1, 4)), Val(Mid(str년월일, 5, 2)), Val(Mid(str년월일, 7, 2)))
         Dim str시분초 As String = Format(Dtp시작시간.Value, "HHmm") & "00"
@@ -561,7 +552,7 @@ Public Class frmTaskadd
         If str알람소리 = "" Then str알람소리 = "기본소리"
 
         If striD = "" Then
-            cmd = New OleDbCommand("insert into T_Task (f_년월일,f_시분초,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부,f_알람유무,f_링크유무,f_종료시간,f_하루종일,f_우선순위,f_입력일시,f_삭제여부,f_인명참여여부)values (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,'0',?)", con)
+            cmd = db.CreateCommand("insert into T_Task (f_년월일,f_시분초,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부,f_알람유무,f_링크유무,f_종료시간,f_하루종일,f_우선순위,f_입력일시,f_삭제여부,f_인명참여여부)values (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,'0',?)")
             cmd.Parameters.AddWithValue("@f_년월일", str년월일)
             cmd.Parameters.AddWithValue("@f_시분초", str시분초)
             cmd.Parameters.AddWithValue("@f_일정내용", txt일정내용.Text)
@@ -570,7 +561,7 @@ Public Class frmTaskadd
             cmd.Parameters.AddWithValue("@f_완료", str완료)
         Else
             ' Nothing leaves the stored key or completion as it is.
-            cmd = New OleDbCommand("Update T_Task set f_년월일 = ?,f_시분초 = ?,f_일정내용 = ?,f_카테고리 = ?" & IIf(str연결문자 Is Nothing, "", ",f_연결문자 = ?") & IIf(str완료 Is Nothing, "", ",f_완료 = ?") & ",f_이전예고일 = ?,f_이후예고일 = ?,f_글자굵게 = ?,f_글자색 = ?,f_글자색여부 = ?,f_알람유무 = ?,f_링크유무 = ?,f_종료시간 = ?,f_하루종일 = ?,f_우선순위 = ?,f_인명참여여부 = ? where f_id = ?", con)
+            cmd = db.CreateCommand("Update T_Task set f_년월일 = ?,f_시분초 = ?,f_일정내용 = ?,f_카테고리 = ?" & IIf(str연결문자 Is Nothing, "", ",f_연결문자 = ?") & IIf(str완료 Is Nothing, "", ",f_완료 = ?") & ",f_이전예고일 = ?,f_이후예고일 = ?,f_글자굵게 = ?,f_글자색 = ?,f_글자색여부 = ?,f_알람유무 = ?,f_링크유무 = ?,f_종료시간 = ?,f_하루종일 = ?,f_우선순위 = ?,f_인명참여여부 = ? where f_id = ?")
             cmd.Parameters.AddWithValue("@f_년월일", str년월일)
             cmd.Parameters.AddWithValue("@f_시분초", str시분초)
             cmd.Parameters.AddWithValue("@f_일정내용", txt일정내용.Text)
@@ -595,26 +586,26 @@ Public Class frmTaskadd
             cmd.ExecuteNonQuery()
             ' The new row's id is the largest f_id, taken on the same connection right after the
             ' insert, as the other inserts of T_Task take it.
-            cmd = New OleDbCommand("select max(f_id) from T_Task", con)
+            cmd = db.CreateCommand("select max(f_id) from T_Task")
             striD = Trim(Str(cmd.ExecuteScalar()))
         Else
             cmd.Parameters.AddWithValue("@f_인명참여여부", str인명)
             cmd.Parameters.AddWithValue("@f_id", CInt(Val(striD)))
             cmd.ExecuteNonQuery()
-            cmd = New OleDbCommand("delete from T_Halalarm where f_일정코드 = ?", con)
+            cmd = db.CreateCommand("delete from T_Halalarm where f_일정코드 = ?")
             cmd.Parameters.AddWithValue("@f_일정코드", striD)
             cmd.ExecuteNonQuery()
-            cmd = New OleDbCommand("delete from T_Link where f_코드 = ? and f_구분 = '일정'", con)
+            cmd = db.CreateCommand("delete from T_Link where f_코드 = ? and f_구분 = '일정'")
             cmd.Parameters.AddWithValue("@f_코드", striD)
             cmd.ExecuteNonQuery()
-            cmd = New OleDbCommand("delete from T_TaskJuso where f_일정코드 = ? and f_구분 = '일정'", con)
+            cmd = db.CreateCommand("delete from T_TaskJuso where f_일정코드 = ? and f_구분 = '일정'")
             cmd.Parameters.AddWithValue("@f_일정코드", striD)
             cmd.ExecuteNonQuery()
         End If
 
         '알람 입력
         If str알람 <> "000n" Then
-            cmd = New OleDbCommand("insert into T_HalAlarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리)values (?,?,?,?)", con)
+            cmd = db.CreateCommand("insert into T_HalAlarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리)values (?,?,?,?)")
             cmd.Parameters.AddWithValue("@f_일정코드", striD)
             cmd.Parameters.AddWithValue("@f_알람시간", 알람시간계산(str년월일, str시분초, str알람))
             cmd.Parameters.AddWithValue("@f_알람몇분전", str알람)
@@ -625,7 +616,7 @@ Public Class frmTaskadd
         '링크 입력 : f_순서 follows the label slot, so an empty slot leaves a gap.
         For i = 1 To 5
             If Me.Controls("lbl링크" & i).Text <> "" Then
-                cmd = New OleDbCommand("insert into T_Link (f_코드,f_링크,f_순서,f_구분)values (?,?,?,'일정')", con)
+                cmd = db.CreateCommand("insert into T_Link (f_코드,f_링크,f_순서,f_구분)values (?,?,?,'일정')")
                 cmd.Parameters.AddWithValue("@f_코드", striD)
                 cmd.Parameters.AddWithValue("@f_링크", Me.Controls("lbl링크" & i).Text)
                 cmd.Parameters.AddWithValue("@f_순서", CStr(i))
@@ -635,7 +626,7 @@ Public Class frmTaskadd
 
         '일정참여자 입력
         For Each i In lst참여자.CheckedIndices
-            cmd = New OleDbCommand("insert into T_TaskJuso (f_일정코드,f_주소록코드,f_이름,f_그룹,f_구분)values (?,?,?,?,'일정')", con)
+            cmd = db.CreateCommand("insert into T_TaskJuso (f_일정코드,f_주소록코드,f_이름,f_그룹,f_구분)values (?,?,?,?,'일정')")
             cmd.Parameters.AddWithValue("@f_일정코드", striD)
             cmd.Parameters.AddWithValue("@f_주소록코드", 참여자목록(i)(0))
             cmd.Parameters.AddWithValue("@f_이름", 참여자목록(i)(1))

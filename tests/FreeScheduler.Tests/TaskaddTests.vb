@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Imports FreeScheduler
 
 ''' <summary>
@@ -74,12 +73,8 @@ Public Class TaskaddTests
         For Each d In {"20300106", "20300113", "20300120"}
             mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부,f_알람유무,f_링크유무,f_종료시간,f_하루종일,f_우선순위,f_입력일시,f_삭제여부,f_인명참여여부)values ('" & d & "','090000','x','i0','" & 키 & "','0','0','0','0','-16777216','0','0','0','100000','0','9','20300101120000','" & IIf(d = "20300120", "20300102120000", "0") & "','0')")
         Next
-        ' The program's OleDbConnection (the stand-in) has the same name as System.Data's: made by its type.
-        Dim con = Activator.CreateInstance(GetType(clscdb).Assembly.GetType("System.Data.OleDb.OleDbConnection"), mdl1.m_strConn)
-        con.Open()
         ' The last live day is now the 13th, so every row of the series takes that tail.
-        Assert.Equal("20300101120000-1234-20300113", frmTaskadd.연결문자정리(con, 키))
-        con.Close()
+        Assert.Equal("20300101120000-1234-20300113", frmTaskadd.연결문자정리(키))
         Assert.Equal(3, CInt(mdl1.db.ExecuteScalar("select count(f_id) from T_Task where f_연결문자 = '20300101120000-1234-20300113'")))
     End Sub
 
