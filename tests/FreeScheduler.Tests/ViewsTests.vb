@@ -1,0 +1,77 @@
+Imports FreeScheduler
+
+''' <summary>
+''' The views' dialogs on a copy of the shipped data file, opened as mdl1 opens it: backup and
+''' restore (frmBackup), the clean-up of old rows (frmDataDel) and the move to a date (frmDateMove).
+''' </summary>
+Public Class ViewsTests
+    Implements IDisposable
+
+    Private ReadOnly m_dir As String
+
+    Public Sub New()
+        m_dir = Path.Combine(Path.GetTempPath(), "fsviews_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(m_dir)
+        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
+        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+        mdl1.DbOpen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        Directory.Delete(m_dir, True)
+    End Sub
+
+    Private Shared Sub 일정추가(ByVal 년월일 As String, ByVal 내용 As String)
+        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & 년월일 & "','0930','1030','0','" & 내용 & "',' ','i0','0','9','0','0','0','0','0','-16777216','0','20190101090000','0','0')")
+    End Sub
+
+    <Fact>
+    Public Sub 백업한파일을_복구하면_이전자료가_돌아온다()
+        일정추가("20240105", "백업 전 일정")
+        Dim bak As String = Path.Combine(m_dir, "1_fsched.bck")
+        Dim f As New frmBackup
+        f.자료백업(bak)
+        mdl1.db.ExecuteNonQuery("update T_Task set f_일정내용 = '바뀐 일정' where f_년월일 = '20240105'")
+
+        f.자료복구(bak)
+
+        Assert.True(mdl1.Db_Open_Plag)
+        Assert.Equal("백업 전 일정", mdl1.db.ExecuteScalar("select f_일정내용 from T_Task where f_년월일 = '20240105'"))
+    End Sub
+
+    <Fact>
+    Public Sub 자료정리는_기준일_이전만_지운다()
+        일정추가("20190305", "지울 일정")
+        일정추가("20200101", "남을 일정")
+        Dim 옛일정 As String = Str(mdl1.db.ExecuteScalar("select f_id from T_Task where f_년월일 = '20190305'"))
+        mdl1.db.ExecuteNonQuery("insert into T_Link (f_코드,f_링크,f_순서,f_구분) values ('" & Trim(옛일정) & "','a.txt','1','일정')")
+        mdl1.db.ExecuteNonQuery("insert into T_TodoTask (f_추진내용,f_완료,f_완료일시,f_삭제여부) values ('끝난 추진','1','20190401120000','0')")
+        mdl1.db.ExecuteNonQuery("insert into T_TodoTask (f_추진내용,f_완료,f_완료일시,f_삭제여부) values ('진행 추진','0','','0')")
+        mdl1.db.ExecuteNonQuery("insert into T_Monthmemo (f_년월,f_월메모,f_삭제여부) values ('201912','지울 월메모','0')")
+        mdl1.db.ExecuteNonQuery("insert into T_Monthmemo (f_년월,f_월메모,f_삭제여부) values ('202001','남을 월메모','0')")
+
+        Assert.Equal(3, New frmDataDel().자료정리("20200101", True, True, False, True))
+
+        Assert.Equal(0, mdl1.db.ExecuteScalar("select count(f_id) from T_Task where f_년월일 < '20200101'"))
+        Assert.Equal(1, mdl1.db.ExecuteScalar("select count(f_id) from T_Task where f_년월일 = '20200101'"))
+        Assert.Equal(0, mdl1.db.ExecuteScalar("select count(f_id) from T_Link where str(f_코드) = '" & 옛일정 & "'"))
+        Assert.Equal("진행 추진", mdl1.db.ExecuteScalar("select f_추진내용 from T_TodoTask"))
+        Assert.Equal("남을 월메모", mdl1.db.ExecuteScalar("select f_월메모 from T_Monthmemo"))
+    End Sub
+
+    <Fact>
+    Public Sub 날짜이동은_열린_일별보기를_그날로_옮긴다()
+        Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
+        일별.Show()
+        Application.DoEvents()
+
+        Call New frmDateMove().날짜이동(New Date(2020, 7, 15))
+        Application.DoEvents()
+
+        Assert.Equal(New Date(2020, 7, 15), 일별.MCalen.SelectionStart.Date)
+        일별.Close()
+    End Sub
+
+End Class
