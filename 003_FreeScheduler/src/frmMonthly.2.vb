@@ -17,6 +17,9 @@ Partial Public Class frmMonthly
 
         ' InitializeComponent() 호출 뒤에 초기화 코드를 추가하세요.
         Me.MdiParent = frmMain
+        ' The picker starts at the current date and time, so the form opens on today's month. It is
+        ' set here, before any Activated, which can come ahead of Load (as under Mono).
+        DtpMdate.Value = Now
         ' spcMonth1 stays hidden for the rest of the constructor while its contents are built.
         spcMonth1.Visible = False
 
@@ -426,9 +429,6 @@ Partial Public Class frmMonthly
         txtMonthMemo.WordWrap = mnuMonthWordWrap.Checked
 
         lblGrdCellTooltip.Text = ""
-
-        ' The picker starts at the current date and time, so the form opens on today's month.
-        DtpMdate.Value = Now
 
         ' The hide pictures take the background colour of the panels they sit on.
         picLeftHide.BackColor = PnlCal.BackColor
