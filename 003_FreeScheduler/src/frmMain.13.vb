@@ -454,7 +454,7 @@ Partial Public Class frmMain
 
                         ' After the updater starts, End terminates this process immediately, and
                         ' no form closing code runs.
-                        Process_Start_Link(My.Application.Info.DirectoryPath & "\AutoUpdate.exe")
+                        Process_Start_Link(IO.Path.Combine(My.Application.Info.DirectoryPath, "AutoUpdate.exe"))
                         End
                     Catch Ex As Exception
                         ' Error number 5 is taken to mean that AutoUpdate.exe was not found next

@@ -394,7 +394,7 @@ Partial Public Class frmMain
             ElseIf Me.Web알림실행 = True Then
                 If 버전확인 > "4.1.3" Then
                     Try
-                        Process.Start(My.Application.Info.DirectoryPath & "\AutoUpdate.exe", "")
+                        Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, "AutoUpdate.exe"), "")
                         SQl = "Update T_Option set f_마지막알림일 = '" & Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00") & "'"
                         a = db.ExecuteNonQuery(SQl)
 

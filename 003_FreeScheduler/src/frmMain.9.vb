@@ -219,7 +219,7 @@ Partial Public Class frmMain
 
         Try
 
-            Call Process_Start_Link(My.Application.Info.DirectoryPath & "\FsTimerAlarm.exe")
+            Call Process_Start_Link(IO.Path.Combine(My.Application.Info.DirectoryPath, "FsTimerAlarm.exe"))
         Catch ex As Exception
 
             ' Error number 5 is reported as the executable not being found. Any other failure
