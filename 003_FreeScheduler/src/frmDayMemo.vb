@@ -109,6 +109,7 @@ Public Class frmDayMemo
             Case "frmRecycle"
                 frmRecycle.GrdRecycle조회()
         End Select
+        Grd그룹1조회끝남 = False : Grd그룹2조회끝남 = False 'Mono의 DataGridView는 Dispose 중에도 SelectionChanged를 일으킴
         Me.Dispose()
     End Sub
 

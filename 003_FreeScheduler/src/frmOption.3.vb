@@ -372,8 +372,7 @@ Partial Public Class frmOption
             '윈도우시작프로그램 실행
             Dim strRegCheck As String
 
-            ' If any key along this path is missing, OpenSubKey returns Nothing and the next call
-            ' throws into the outer Catch.
+            Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run").Close() 'Mono의 레지스트리에는 Run 키가 없음
             Using regKey As Object = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
                 Using regKey1 As Object = regKey.OpenSubKey("Microsoft", True)
                     Using regKey2 As Object = regKey1.OpenSubKey("Windows", True)
