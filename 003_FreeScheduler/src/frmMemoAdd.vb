@@ -42,7 +42,7 @@ Public Class frmMemoAdd
         Dim strMemoChul, strMemoChulCode, strMemo_Memo, stralmsg As String, strCount As Integer
         Dim strLastMemoChulCode, strMemoChulId As String
         Dim dr_Memochul As OleDbDataReader
-        Dim strSql, strFind, strSangweMemoChulId, strUpdateSql, strDonghyang, strgubun, stropt_id As String
+        Dim strSql, strFind, strSangweMemoChulId, strUpdateSql, strDonghyang, str코드구분, stropt_id As String
 
         strMemoChul = "" : strMemoChulCode = "" : strFind = ""
         stralmsg = "" : strLastMemoChulCode = "" : strMemoChulId = "" : strUpdateSql = ""
@@ -103,9 +103,9 @@ Public Class frmMemoAdd
                 ' "M42", and 42 is written back after the insert.
                 dr_Memochul = db.ExecuteReader("Select f_메모코드증가번호 from T_JusoOption")
                 If dr_Memochul.Read Then
-                    strgubun = "M" '-- 메모코드
+                    str코드구분 = "M" '-- 메모코드
                     stropt_id = Trim(Str(Val(dr_Memochul("f_메모코드증가번호")) + 1))
-                    strMemoChulCode = strgubun & stropt_id
+                    strMemoChulCode = str코드구분 & stropt_id
                 End If
                 dr_Memochul.Close()
                 strSql = "insert into T_MemoChul (f_메모철코드,f_메모철제목,f_상위메모철,f_메모철내용,f_삭제여부)" & _
