@@ -87,8 +87,6 @@ Partial Class frmDaily
             txt월별메모.Font = fnt
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, Text)
-        Finally
-            fnt.Dispose()
         End Try
     End Sub
 

@@ -331,8 +331,6 @@ Partial Public Class frmMonthly
             Next
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
-        Finally
-            newFont.Dispose()
         End Try
     End Sub
     Private Sub frmMonth_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated

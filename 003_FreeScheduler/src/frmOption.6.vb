@@ -29,18 +29,10 @@ Partial Public Class frmOption
 
             If Chk경구글자굵게.Checked Then
                 FtNew = New Font(frmMain.Lbl경구.Font.FontFamily, 9.5, FontStyle.Bold)
-                Try
-                    frmMain.Lbl경구.Font = FtNew
-                Finally
-                    FtNew.Dispose()
-                End Try
+                frmMain.Lbl경구.Font = FtNew
             Else
                 FtNew = New Font(frmMain.Lbl경구.Font.FontFamily, 9.5, FontStyle.Regular)
-                Try
-                    frmMain.Lbl경구.Font = FtNew
-                Finally
-                    FtNew.Dispose()
-                End Try
+                frmMain.Lbl경구.Font = FtNew
             End If
         Catch ex As Exception
         End Try

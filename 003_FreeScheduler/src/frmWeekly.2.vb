@@ -387,8 +387,6 @@ Partial Public Class frmWeekly
             Loop
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
-        Finally
-            fFont.Dispose()
         End Try
     End Sub
 
