@@ -33,11 +33,11 @@ Public Class ResourceTests
         Next
     End Sub
 
-    ' The designers of forms with a plain constructor read their images, icons and image lists
-    ' (SetKeyName needs as many images as it names) without a resource error.
+    ' The designers of the forms with a plain constructor that read form or My.Resources images,
+    ' icons and image lists (SetKeyName needs as many images as it names) run without a resource error.
     <Fact>
     Public Sub FormDesignersReadTheirResources()
-        For Each 폼 In {"frmMemo", "frmJusoMain", "frmFileTran", "frmDayMemo", "frmJusoExcelEx"}
+        For Each 폼 In {"frmMemo", "frmJusoMain", "frmFileTran", "frmDayMemo", "frmJusoExcelEx", "frmAlarm", "frmHolidayadd", "frmLink", "frmTodoadd", "frmRecycle", "frmmailalarm"}
             Using f = CType(Activator.CreateInstance(GetType(FreeScheduler.frmMain).Assembly.GetType("FreeScheduler." & 폼, True)), Form)
                 Assert.NotNull(f)
             End Using
