@@ -183,7 +183,7 @@ Partial Public Class frmFileTran
                     ' just before the dialog, so the import continues only if something sets
                     ' blnPass_Plag to True while the dialog is open.
                     If Trim(bl_password) <> "" Then
-                        bl_password = bl_decrypt.ProtectSt(Trim(dr90("db비밀번호")), "YOUR_PROTECT_KEY")
+                        bl_password = bl_decrypt.ProtectSt(Trim(dr90("db비밀번호")), "YOUR_DES_SALT")
                         blnPass_Plag = False
                         frmLogin.ShowDialog(Me, bl_password, "tray")
 

@@ -104,7 +104,7 @@ Partial Public Class frmFileTran
                 db원본Dbc = New clsCdb(strProfile2) '틀설정된 레코드셋 초기화.
                 db원본 = True '클래스 열기,닫기 식별기호.
 
-                pwd = New Protects.DesPr("<DES_KEY>")
+                pwd = New Protects.DesPr("YOUR_DES_KEY")
 
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_Option")
                 Do While rsRecord1.Read()
@@ -154,7 +154,7 @@ Partial Public Class frmFileTran
                         '****************************************************************
                         '비밀번호 팝업form을 로드한다.
                         '****************************************************************
-                        strDeb비번 = pwd.ProtectSt(Trim(rsRecord1("db비밀번호")), "<PASSWORD_KEY>")
+                        strDeb비번 = pwd.ProtectSt(Trim(rsRecord1("db비밀번호")), "YOUR_DES_SALT")
                         blnPass_Plag = False
                         frmLogin.ShowDialog(Me, strDeb비번, "tray") '비밀번호 팝업form을 로드한다.
                         If blnPass_Plag = False Then

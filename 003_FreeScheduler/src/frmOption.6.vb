@@ -187,7 +187,7 @@ Partial Public Class frmOption
                 DbOpen()
             End If
 
-            ds = New Protects.DesPr("<DES_KEY_PLACEHOLDER>")
+            ds = New Protects.DesPr("YOUR_DES_KEY")
 
             Sqlstr = "Select f_비번 from T_Option"
             dr = db.ExecuteReader2(Sqlstr)
@@ -198,7 +198,7 @@ Partial Public Class frmOption
             dr.Close()
 
             If pass <> "" Then
-                pass = ds.UnProtectSt(pass, "<DES_SALT_PLACEHOLDER>")
+                pass = ds.UnProtectSt(pass, "YOUR_DES_SALT")
                 If txtpass1.Text <> pass Then
                     MsgBox("입력하신 현재 비밀번호가 정확하지 않습니다. 다시 입력해 주세요.")
                     txtpass1.Focus()
@@ -217,7 +217,7 @@ Partial Public Class frmOption
             If Trim(txtpass2.Text) = "" Then
                 pass = ""
             Else
-                pass = ds.ProtectSt(txtpass2.Text, "<DES_SALT_PLACEHOLDER>")
+                pass = ds.ProtectSt(txtpass2.Text, "YOUR_DES_SALT")
             End If
 
             Sqlstr = "Update T_Option set f_비번 = '" & pass.Replace("'", "''") & "'"
