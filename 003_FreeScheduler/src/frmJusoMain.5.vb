@@ -22,7 +22,9 @@ Partial Public Class frmJusoMain
 
         BonmunClear()
 
-        If CDbl(GrdJuso.Rows.Count.ToString) = 0 Then
+        ' Mono's grid also raises SelectionChanged while a click has cleared the old selection and
+        ' not yet set the new one, so no selected row means nothing to load.
+        If CDbl(GrdJuso.Rows.Count.ToString) = 0 Or GrdJuso.Rows.GetFirstRow(DataGridViewElementStates.Selected) < 0 Then
             Exit Sub
         End If
 
