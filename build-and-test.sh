@@ -7,7 +7,10 @@ export MONO_IOMAP=all
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 status=0
 for t in tests/*/bin/Debug/net48/*.Tests.dll; do
-  xvfb-run -a mono "$runner" "$t" -noshadow -parallel none -xml "${t%.dll}.xml" || status=1
+  # The runner runs from the tests' folder, beside FreeScheduler.exe, so that Application.StartupPath
+  # is the program's folder as when it runs (frmFtp looks for its downloaded file there).
+  cp "$(dirname "$runner")"/xunit.* "$(dirname "$t")"/
+  xvfb-run -a mono "$(dirname "$t")/xunit.console.exe" "$t" -noshadow -parallel none -xml "${t%.dll}.xml" || status=1
 done
 python3 - tests/*/bin/Debug/net48/*.Tests.xml <<'PY'
 import sys, xml.etree.ElementTree as ET
