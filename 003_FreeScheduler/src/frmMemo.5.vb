@@ -170,6 +170,7 @@ Partial Public Class frmMemo
         End If
 
         ' Records the node the tree selected after the removal before the body is reloaded.
+        If TreeView1.SelectedNode Is Nothing Then TreeView1.SelectedNode = TreeView1.Nodes(0) 'Mono의 TreeView는 지운 노드 대신 다른 노드를 선택하지 않음
         PreNodeKey = TreeView1.SelectedNode.Name
         ' Edits pending on the removed memo are dropped so the reload does not offer to save them.
         BonmunChange = False

@@ -55,7 +55,7 @@ Partial Class frmMemoFind
         Me.btnFind.Name = "btnFind"
         Me.btnFind.Size = New System.Drawing.Size(87, 24)
         Me.btnFind.TabIndex = 8
-        Me.btnFind.Text = "찾기"
+        Me.btnFind.Text = "찾기(&F)"
         Me.btnFind.UseVisualStyleBackColor = True
         '
         'chkMatchCase
