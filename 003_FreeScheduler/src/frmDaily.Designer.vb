@@ -978,6 +978,8 @@ Partial Class frmDaily
         Me.txt월별메모.BackColor = System.Drawing.Color.White
         Me.txt월별메모.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txt월별메모.ContextMenuStrip = Me.Cmu월메모
+        ' Mono gives a TextBox its own ContextMenu, which would be shown instead of the strip.
+        Me.txt월별메모.ContextMenu = Nothing
         Me.txt월별메모.Location = New System.Drawing.Point(212, 172)
         Me.txt월별메모.Multiline = True
         Me.txt월별메모.Name = "txt월별메모"
@@ -990,6 +992,8 @@ Partial Class frmDaily
         Me.txt일별메모.BackColor = System.Drawing.Color.White
         Me.txt일별메모.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txt일별메모.ContextMenuStrip = Me.Cmu일메모
+        ' Mono gives a TextBox its own ContextMenu, which would be shown instead of the strip.
+        Me.txt일별메모.ContextMenu = Nothing
         Me.txt일별메모.Location = New System.Drawing.Point(24, 172)
         Me.txt일별메모.Multiline = True
         Me.txt일별메모.Name = "txt일별메모"

@@ -658,6 +658,8 @@ Partial Class frmMonthly
         Me.txtMonthMemo.BackColor = System.Drawing.Color.White
         Me.txtMonthMemo.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtMonthMemo.ContextMenuStrip = Me.Cmu월메모
+        ' Mono gives a TextBox its own ContextMenu, which would be shown instead of the strip.
+        Me.txtMonthMemo.ContextMenu = Nothing
         Me.txtMonthMemo.Location = New System.Drawing.Point(599, 104)
         Me.txtMonthMemo.Multiline = True
         Me.txtMonthMemo.Name = "txtMonthMemo"
@@ -716,6 +718,8 @@ Partial Class frmMonthly
         Me.txtDayMemo.BackColor = System.Drawing.Color.White
         Me.txtDayMemo.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtDayMemo.ContextMenuStrip = Me.Cmu일메모
+        ' Mono gives a TextBox its own ContextMenu, which would be shown instead of the strip.
+        Me.txtDayMemo.ContextMenu = Nothing
         Me.txtDayMemo.Location = New System.Drawing.Point(599, 23)
         Me.txtDayMemo.Multiline = True
         Me.txtDayMemo.Name = "txtDayMemo"
