@@ -123,7 +123,6 @@ Partial Public Class frmMain
     Private Sub Tmr화면인쇄_Tick(sender As Object, e As System.EventArgs) Handles Tmr화면인쇄.Tick
         ' Disabled first so that one confirmation prints only once.
         Tmr화면인쇄.Enabled = False
-        Try 'Mono에서는 타이머의 예외가 프로그램을 끝냄(프린터가 없을 때 등)
         ' A window wider than it is tall prints in landscape.
         If Me.Width > Me.Height Then
             PrintDocument1.DefaultPageSettings.Landscape = True
@@ -132,9 +131,6 @@ Partial Public Class frmMain
         End If
         CaptureScreen()
         PrintDocument1.Print()
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
-        End Try
     End Sub
 
     ''' <summary>
