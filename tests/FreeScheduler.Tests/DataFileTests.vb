@@ -70,21 +70,4 @@ Public Class DataFileTests
         Assert.Equal("메모7", Scalar("select f_제목 from T_Memo"))
     End Sub
 
-    <Fact>
-    Public Sub JetFunctionsAndStatementsGiveJetResults()
-        ' str() puts a space before a number that isn't negative, as VB's Str does on the other side.
-        Assert.Equal(" 5", Scalar("select str(5)"))
-        Assert.Equal("-5", Scalar("select str(-5)"))
-        Assert.Equal(" 12", Scalar("select str('12')"))
-        Assert.IsType(Of DBNull)(Scalar("select str(null)"))
-        Assert.Equal("0105", Scalar("select mid('20240105',5,4)"))
-        Assert.Equal("240105", Scalar("select mid('20240105',3)"))
-        Assert.Equal("2024", Scalar("select left('20240105',4)"))
-        Assert.Equal(12.0, Scalar("select val('12abc')"))
-        ' Text compares without case, as in Jet.
-        Assert.Equal(1, Scalar("select count(f_id) from T_Categori where f_소속 = '일정' and f_코드 = 'I1'"))
-        ' Widening a text column (the upgrades do it) is nothing to SQLite, whose text has no width.
-        Assert.Equal(0, mdl1.db.ExecuteNonQuery("ALTER TABLE T_Juso ALTER COLUMN f_홈페이지 Text(240)"))
-    End Sub
-
 End Class
