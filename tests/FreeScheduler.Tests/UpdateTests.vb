@@ -1,0 +1,129 @@
+Imports System.Net
+Imports System.Net.Sockets
+
+''' <summary>
+''' The two programs FreeScheduler starts from its folder: AutoUpdate.exe run against the local update
+''' server (stubs/updateserver on 127.0.0.1, a free port, as its HTTP proxy), and FsTimerAlarm's countdown.
+''' </summary>
+Public Class UpdateTests
+    Implements IDisposable
+
+    Private ReadOnly m_dir As String = Path.Combine(Path.GetTempPath(), "fsupdate_" & Guid.NewGuid().ToString("N"))
+    Private m_server As Process
+
+    Public Sub New()
+        Directory.CreateDirectory(m_dir)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If m_server IsNot Nothing Then
+            m_server.Kill()
+            m_server.WaitForExit()
+        End If
+        Directory.Delete(m_dir, True)
+    End Sub
+
+    Private Shared Function 실행(ByVal 파일 As String, ByVal 인수 As String) As ProcessStartInfo
+        Dim psi As New ProcessStartInfo(파일, 인수)
+        psi.UseShellExecute = False
+        psi.RedirectStandardError = True
+        Return psi
+    End Function
+
+    <Fact>
+    Public Sub 새파일이_없으면_업데이트창없이_RunApplication을_실행()
+        Dim 앱 As String = Path.Combine(m_dir, "app"), 사이트 As String = Path.Combine(m_dir, "site")
+        Directory.CreateDirectory(앱)
+        Directory.CreateDirectory(사이트)
+        For Each n As String In {"AutoUpdate.exe", "AutoUpdate.exe.config", "System.Resources.Extensions.dll", "System.Memory.dll", "System.Buffers.dll", "System.Numerics.Vectors.dll", "System.Runtime.CompilerServices.Unsafe.dll"}
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, n), Path.Combine(앱, n))
+        Next
+        ' The server's notes.txt is from 2020, the local one from now: nothing to download.
+        File.WriteAllText(Path.Combine(사이트, "notes.txt"), "server")
+        File.SetLastWriteTime(Path.Combine(사이트, "notes.txt"), New Date(2020, 1, 1))
+        File.WriteAllText(Path.Combine(앱, "notes.txt"), "local")
+        ' RunApplication: a script that leaves a mark beside itself.
+        File.WriteAllText(Path.Combine(앱, "mark.sh"), "#!/bin/sh" & vbLf & "touch ""$(dirname ""$0"")/started""" & vbLf)
+        Process.Start(실행("/bin/chmod", "+x """ & Path.Combine(앱, "mark.sh") & """")).WaitForExit()
+
+        Dim 서버 As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(서버, "stubs", "updateserver", "updateserver.py"))
+            서버 = Path.GetDirectoryName(서버.TrimEnd("/"c))
+        Loop
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        m_server = Process.Start(실행("/usr/bin/python3", """" & Path.Combine(서버, "stubs", "updateserver", "updateserver.py") & """ --port " & port & " --root """ & 사이트 & """ --run mark.sh"))
+        m_server.BeginErrorReadLine()
+        For i As Integer = 1 To 100
+            Try
+                Using c As New TcpClient("127.0.0.1", port)
+                End Using
+                Exit For
+            Catch ex As SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+
+        Dim psi As ProcessStartInfo = 실행("mono", "AutoUpdate.exe")
+        psi.WorkingDirectory = 앱
+        psi.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & port
+        psi.EnvironmentVariables.Remove("no_proxy")
+        psi.EnvironmentVariables.Remove("NO_PROXY")
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using p As Process = Process.Start(psi)
+            p.BeginErrorReadLine()
+            ' An update dialog or an error box would keep it open.
+            Dim 끝남 As Boolean = p.WaitForExit(30000)
+            If Not 끝남 Then p.Kill() : p.WaitForExit()
+            Assert.True(끝남, "AutoUpdate.exe did not exit (a dialog is open)")
+            Assert.Equal(0, p.ExitCode)
+        End Using
+        For i As Integer = 1 To 50
+            If File.Exists(Path.Combine(앱, "started")) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.True(File.Exists(Path.Combine(앱, "started")), "RunApplication was not started")
+        Assert.True(File.Exists(Path.Combine(앱, "UpdateList.xml")))
+        Assert.Equal("local", File.ReadAllText(Path.Combine(앱, "notes.txt")))
+        Assert.False(File.Exists(Path.Combine(앱, "notes.tx_")))
+    End Sub
+
+    <Fact>
+    Public Sub 타이머가_0이되면_알람제목을_보여줌()
+        Dim f As New frmTimerAlarm
+        Dim 남은시간 As Label = f.Controls("lbl남은시간")
+        Dim 시작직후 As String = Nothing, 알림때 As String = Nothing
+        Dim 누름 As New Timer With {.Interval = 200}
+        AddHandler 누름.Tick, Sub()
+                                누름.Stop()
+                                f.Controls("txt알람제목").Text = "회의 시작"
+                                CType(f.Controls("nud분"), NumericUpDown).Value = 0
+                                CType(f.Controls("nud초"), NumericUpDown).Value = 2
+                                CType(f.Controls("btn시작"), Button).PerformClick()
+                                시작직후 = 남은시간.Text
+                            End Sub
+        ' A second timer answers the message box the alarm raises, then closes the window (or gives up).
+        Dim 시작 As Date = Now
+        Dim 답 As New Timer With {.Interval = 200}
+        AddHandler 답.Tick, Sub()
+                              If 알림때 IsNot Nothing OrElse (Now - 시작).TotalSeconds > 15 Then f.Close()
+                              For Each m As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                  If m.GetType().Name.Contains("MessageBox") Then
+                                      알림때 = 남은시간.Text
+                                      m.Close()
+                                  End If
+                              Next
+                          End Sub
+        누름.Start()
+        답.Start()
+        f.ShowDialog()
+        답.Stop()
+        f.Dispose()
+
+        Assert.Equal("00:01", 시작직후)
+        Assert.Equal("회의 시작", 알림때)
+    End Sub
+
+End Class
