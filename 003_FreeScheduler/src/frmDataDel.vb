@@ -23,27 +23,24 @@ Public Class frmDataDel
     Private Sub 건수표시()
         Try
             Dim str기준일 As String = Format(dtp기준일.Value.Date, "yyyyMMdd")
-            Using con As New OleDbConnection(m_strConn)
-                con.Open()
-                chk일정.Text = "일정 (" & 건수(con, "select count(f_id) from T_Task where f_년월일 < ?", str기준일) & "건)"
-                chk추진.Text = "완료된 추진사항 (" & 건수(con, "select count(f_id) from T_TodoTask where f_완료 <> '0' and mid(f_완료일시,1,8) < ?", str기준일) & "건)"
-                chk일메모.Text = "일메모 (" & 건수(con, "select count(f_id) from T_Daymemo where f_년월일 < ?", str기준일) & "건)"
-                chk월메모.Text = "월메모 (" & 건수(con, "select count(f_id) from T_Monthmemo where f_년월 < ?", Mid(str기준일, 1, 6)) & "건)"
-            End Using
+            chk일정.Text = "일정 (" & 건수("select count(f_id) from T_Task where f_년월일 < ?", str기준일) & "건)"
+            chk추진.Text = "완료된 추진사항 (" & 건수("select count(f_id) from T_TodoTask where f_완료 <> '0' and mid(f_완료일시,1,8) < ?", str기준일) & "건)"
+            chk일메모.Text = "일메모 (" & 건수("select count(f_id) from T_Daymemo where f_년월일 < ?", str기준일) & "건)"
+            chk월메모.Text = "월메모 (" & 건수("select count(f_id) from T_Monthmemo where f_년월 < ?", Mid(str기준일, 1, 6)) & "건)"
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
 
-    Private Function 건수(ByVal con As OleDbConnection, ByVal strSql As String, ByVal 값 As String) As Integer
-        Using cmd As New OleDbCommand(strSql, con)
+    Private Function 건수(ByVal strSql As String, ByVal 값 As String) As Integer
+        Using cmd As OleDbCommand = db.CreateCommand(strSql)
             cmd.Parameters.AddWithValue("?", 값)
             Return CInt(cmd.ExecuteScalar())
         End Using
     End Function
 
-    Private Function 실행(ByVal con As OleDbConnection, ByVal strSql As String, ByVal 값 As String) As Integer
-        Using cmd As New OleDbCommand(strSql, con)
+    Private Function 실행(ByVal strSql As String, ByVal 값 As String) As Integer
+        Using cmd As OleDbCommand = db.CreateCommand(strSql)
             cmd.Parameters.AddWithValue("?", 값)
             Return cmd.ExecuteNonQuery()
         End Using
@@ -52,9 +49,9 @@ Public Class frmDataDel
     ''' <summary>
     ''' Reads the ids that strSql selects for the value given, before anything is deleted.
     ''' </summary>
-    Private Function 아이디목록(ByVal con As OleDbConnection, ByVal strSql As String, ByVal 값 As String) As List(Of String)
+    Private Function 아이디목록(ByVal strSql As String, ByVal 값 As String) As List(Of String)
         Dim 목록 As New List(Of String)
-        Using cmd As New OleDbCommand(strSql, con)
+        Using cmd As OleDbCommand = db.CreateCommand(strSql)
             cmd.Parameters.AddWithValue("?", 값)
             Using rs As OleDbDataReader = cmd.ExecuteReader()
                 Do While rs.Read
@@ -73,34 +70,31 @@ Public Class frmDataDel
     Function 자료정리(ByVal str기준일 As String, ByVal bln일정 As Boolean, ByVal bln추진 As Boolean, ByVal bln일메모 As Boolean, ByVal bln월메모 As Boolean) As Integer
         Dim 삭제건수 As Integer = 0
 
-        Using con As New OleDbConnection(m_strConn)
-            con.Open()
+        ' The commands run on db's own connection, as the views' open readers lock out another one.
+        If bln일정 Then
+            ' The linked rows are matched the way the recycle bin's purge matches them.
+            For Each strId As String In 아이디목록("select f_id from T_Task where f_년월일 < ?", str기준일)
+                실행("delete from T_Halalarm where str(f_일정코드) = ?", Str(strId))
+                실행("delete from T_Link where str(f_코드) = ? and f_구분 = '일정'", Str(strId))
+                실행("delete from T_TaskJuso where str(f_일정코드) = ? and f_구분 = '일정'", Str(strId))
+                삭제건수 += 실행("delete from T_Task where str(f_id) = ?", Str(strId))
+            Next
+        End If
 
-            If bln일정 Then
-                ' The linked rows are matched the way the recycle bin's purge matches them.
-                For Each strId As String In 아이디목록(con, "select f_id from T_Task where f_년월일 < ?", str기준일)
-                    실행(con, "delete from T_Halalarm where str(f_일정코드) = ?", Str(strId))
-                    실행(con, "delete from T_Link where str(f_코드) = ? and f_구분 = '일정'", Str(strId))
-                    실행(con, "delete from T_TaskJuso where str(f_일정코드) = ? and f_구분 = '일정'", Str(strId))
-                    삭제건수 += 실행(con, "delete from T_Task where str(f_id) = ?", Str(strId))
-                Next
-            End If
+        If bln추진 Then
+            For Each strId As String In 아이디목록("select f_id from T_TodoTask where f_완료 <> '0' and mid(f_완료일시,1,8) < ?", str기준일)
+                실행("delete from T_Link where str(f_코드) = ? and f_구분 = '추진'", Str(strId))
+                삭제건수 += 실행("delete from T_Todotask where str(f_id) = ?", Str(strId))
+            Next
+        End If
 
-            If bln추진 Then
-                For Each strId As String In 아이디목록(con, "select f_id from T_TodoTask where f_완료 <> '0' and mid(f_완료일시,1,8) < ?", str기준일)
-                    실행(con, "delete from T_Link where str(f_코드) = ? and f_구분 = '추진'", Str(strId))
-                    삭제건수 += 실행(con, "delete from T_Todotask where str(f_id) = ?", Str(strId))
-                Next
-            End If
+        If bln일메모 Then
+            삭제건수 += 실행("delete from T_Daymemo where f_년월일 < ?", str기준일)
+        End If
 
-            If bln일메모 Then
-                삭제건수 += 실행(con, "delete from T_Daymemo where f_년월일 < ?", str기준일)
-            End If
-
-            If bln월메모 Then
-                삭제건수 += 실행(con, "delete from T_Monthmemo where f_년월 < ?", Mid(str기준일, 1, 6))
-            End If
-        End Using
+        If bln월메모 Then
+            삭제건수 += 실행("delete from T_Monthmemo where f_년월 < ?", Mid(str기준일, 1, 6))
+        End If
 
         Return 삭제건수
     End Function
