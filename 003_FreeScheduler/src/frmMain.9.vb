@@ -370,15 +370,7 @@ Partial Public Class frmMain
     Private Sub sub경구내용처음부터()
 
         Try
-            If Db_Open_Plag = False Then DbOpen()
-
-            Dim SqlStr As String
-            Dim RowNumber As Integer
-
-            ' This resets the stored position for every T_Option2 row, and the value is written as
-            ' text. Errors are ignored.
-            SqlStr = "Update T_Option2 set f_경구순서 = '1'"
-            RowNumber = db.ExecuteNonQuery(SqlStr)
+            WriteIni(IniFileName, "fsched", "int경구순서", "1")
 
         Catch ex As Exception
         End Try

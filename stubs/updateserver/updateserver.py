@@ -6,7 +6,8 @@ on this machine: the programs are pointed at it as their HTTP proxy (http_proxy=
 which Mono's WebClient and XmlDocument honour); the code's URLs stay as they are.
 
 Every request is answered from one folder by the last part of its path, whatever the host:
-  fsver.txt, fsjuso.txt          the version and notice texts FreeScheduler reads
+  fsver.txt, fsjuso.txt,         the version, notice and donation texts FreeScheduler reads
+  fshuwon.txt
   UpdateList.xml                 the update list Starter reads; when the folder has none, it is made
                                  from the folder's other files (RunApplication from --run; one File
                                  with Name, Path, Type, Length, LastWriteTime per file, the time in
@@ -22,7 +23,7 @@ import argparse, html, os, time, urllib.parse
 from http.server import BaseHTTPRequestHandler, ThreadingHTTPServer
 
 LIST = 'UpdateList.xml'
-TEXTS = ('fsver.txt', 'fsjuso.txt', LIST)
+TEXTS = ('fsver.txt', 'fsjuso.txt', 'fshuwon.txt', LIST)
 
 
 def published(name):
