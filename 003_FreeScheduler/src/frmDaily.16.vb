@@ -570,18 +570,12 @@ Partial Friend Class frmDaily
         End If
     End Sub
 
-    ''' <summary>
-    ''' Same as the day memo's bar, for the month memo. Like its word wrap, the state is saved as
-    ''' "True" or "False" under fsched/blnMonthMemoScrollBar and restored on activation.
-    ''' </summary>
     Private Sub MnuMonthMemoScrollBar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuMonthMemoScrollBar.Click
         If Me.MnuMonthMemoScrollBar.Checked = True Then
             txt월별메모.ScrollBars = ScrollBars.Vertical
         Else
             txt월별메모.ScrollBars = ScrollBars.None
         End If
-
-        WriteIni(IniFileName, "fsched", "blnMonthMemoScrollBar", CStr(MnuMonthMemoScrollBar.Checked))
     End Sub
 
 End Class

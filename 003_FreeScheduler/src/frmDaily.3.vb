@@ -56,9 +56,6 @@ Partial Class frmDaily
 
             mnuMonthWordWrap.Checked = CBool(ReadIni(IniFileName, "fsched", "blnMonthWordWrap", "False"))
             txt월별메모.WordWrap = mnuMonthWordWrap.Checked
-
-            MnuMonthMemoScrollBar.Checked = CBool(ReadIni(IniFileName, "fsched", "blnMonthMemoScrollBar", "False"))
-            txt월별메모.ScrollBars = IIf(MnuMonthMemoScrollBar.Checked, ScrollBars.Vertical, ScrollBars.None)
             ' RunWorkerAsync throws if the worker is still busy from Load or an earlier
             ' activation; ignoring that keeps the refresh below running.
             Try

@@ -174,6 +174,7 @@ Partial Friend Class frmDaily
     Sub Grd할일조회()
 
         Dim rs, rs2 As System.Data.OleDb.OleDbDataReader
+        Dim cmd As System.Data.OleDb.OleDbCommand
         Dim filtercheck As String = "0"
         Dim 완료보기 As String = "0"
         Dim 미완료보기 As String = "0"
@@ -237,7 +238,9 @@ Partial Friend Class frmDaily
                 완료조건 = " and f_완료 = '0'"
             End If
 
-            rs = db.ExecuteReader("Select * from T_Task where f_년월일 = '" & 날자문자열 & "' and f_삭제여부 = '0'" & 완료조건 & Strtring_Order_by)
+            cmd = db.CreateCommand("Select * from T_Task where f_년월일 = ? and f_삭제여부 = '0'" & 완료조건 & Strtring_Order_by)
+            cmd.Parameters.AddWithValue("@f_년월일", 날자문자열)
+            rs = cmd.ExecuteReader()
 
             Do While rs.Read = True
                 Dim stime As String = ""
@@ -294,7 +297,9 @@ Partial Friend Class frmDaily
 
                     ' Only the first link by f_순서 is shown in the link column.
                     If Trim(rs("f_링크유무")) = "1" Then
-                        rs2 = db.ExecuteReader2("Select * from T_Link where str(f_코드) = '" & Str(rs("f_id")) & "' and f_구분 = '일정' order by f_순서")
+                        cmd = db.CreateCommand("Select * from T_Link where str(f_코드) = ? and f_구분 = '일정' order by f_순서")
+                        cmd.Parameters.AddWithValue("@f_코드", Str(rs("f_id")))
+                        rs2 = cmd.ExecuteReader()
                         If rs2.Read Then
                             linkstr = IIf(IsDBNull(rs2("f_링크")) = True, "", Trim(rs2("f_링크")))
                         End If
@@ -306,7 +311,10 @@ Partial Friend Class frmDaily
                     ' the same f_연결문자 has a later day.
                     If Trim(rs("f_연결문자")) <> "" Then
                         skradd = Mid(rs("f_연결문자"), 23, 2) & "." & Mid(rs("f_연결문자"), 25, 2) & "." & Mid(rs("f_연결문자"), 27, 2)
-                        rs2 = db.ExecuteReader2("Select f_년월일,f_연결문자 from T_Task where f_년월일 > '" + Replace(rs("f_년월일"), "'", "''") + "' and f_연결문자 = '" + Replace(rs("f_연결문자"), "'", "''") + "' and f_삭제여부 = '0'")
+                        cmd = db.CreateCommand("Select f_년월일,f_연결문자 from T_Task where f_년월일 > ? and f_연결문자 = ? and f_삭제여부 = '0'")
+                        cmd.Parameters.AddWithValue("@f_년월일", rs("f_년월일"))
+                        cmd.Parameters.AddWithValue("@f_연결문자", rs("f_연결문자"))
+                        rs2 = cmd.ExecuteReader()
                         If rs2.Read = False Then sgro = "Y"
                         rs2.Close()
                     End If

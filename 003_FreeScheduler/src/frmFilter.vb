@@ -339,12 +339,12 @@ Public Class frmFilter
             frmMain.FilterMenu.Text = "필터ON(&C)"
             frmMain.FilterMenu.BackColor = Color.Pink
             Dim LabelFont As Font = New Font(frmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
-                frmMain.FilterMenu.Font = LabelFont
+            frmMain.FilterMenu.Font = LabelFont
         Else
             frmMain.FilterMenu.Text = "필터(&C)"
             frmMain.FilterMenu.BackColor = Color.Transparent
             Dim LabelFont As Font = New Font(frmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
-                frmMain.FilterMenu.Font = LabelFont
+            frmMain.FilterMenu.Font = LabelFont
         End If
         ' The main window's alarm list is reloaded so it follows the new filter at once.
         frmMain.grd오늘알람조회()

@@ -155,6 +155,7 @@ Partial Public Class frmJusoMain
                             GrdJuso.FirstDisplayedScrollingRowIndex = fc - 1
                         End If
                         Call BonmunLoad()
+                        Lbl건수.Text = "현위치/총건수  :  " & fc & " / " & GrdJuso.Rows.Count
                     End If
                 End If
             End If

@@ -6,8 +6,25 @@ Partial Public Class frmJusoname
     Private Const T_1 As Integer = 20
     Private Const T_2 As Integer = 40
     Private Const L_1 As Integer = 51
-    Private Const L_2 As Integer = 213, W_1 As Integer = 105, W_2 As Integer = 267, W_3 As Integer = 156
-    Private Const T_3 As Integer = 60, T_4 As Integer = 80, T_5 As Integer = 100, T_6 As Integer = 120, T_7 As Integer = 140, T_8 As Integer = 160, T_9 As Integer = 180, T_10 As Integer = 200, T_11 As Integer = 220, T_12 As Integer = 240, T_13 As Integer = 260, T_14 As Integer = 280, T_15 As Integer = 300, T_16 As Integer = 320, T_17 As Integer = 340
+    Private Const L_2 As Integer = 213
+    Private Const W_1 As Integer = 105
+    Private Const W_2 As Integer = 267
+    Private Const W_3 As Integer = 156
+    Private Const T_3 As Integer = 60
+    Private Const T_4 As Integer = 80
+    Private Const T_5 As Integer = 100
+    Private Const T_6 As Integer = 120
+    Private Const T_7 As Integer = 140
+    Private Const T_8 As Integer = 160
+    Private Const T_9 As Integer = 180
+    Private Const T_10 As Integer = 200
+    Private Const T_11 As Integer = 220
+    Private Const T_12 As Integer = 240
+    Private Const T_13 As Integer = 260
+    Private Const T_14 As Integer = 280
+    Private Const T_15 As Integer = 300
+    Private Const T_16 As Integer = 320
+    Private Const T_17 As Integer = 340
 
     ''' <summary>
     ''' Trims the text and doubles each single quote so the value stays inside the quoted SQL

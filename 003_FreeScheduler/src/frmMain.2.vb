@@ -271,7 +271,7 @@ Partial Public Class frmMain
         Me.Mnu자료정리.Name = "Mnu자료정리"
         Me.Mnu자료정리.Size = New System.Drawing.Size(254, 22)
         Me.Mnu자료정리.Text = "자료삭제"
-        Me.Mnu자료정리.Visible = True
+        Me.Mnu자료정리.Visible = False
         '
         'Mnu이전데이타
         '

@@ -56,10 +56,10 @@ Partial Public Class frmMain
 
             If CBool(ReadIni(IniFileName, "fsched", "bln경구글자굵기", "")) = True Then
                 Dim font As New System.Drawing.Font(Lbl경구.Font.FontFamily, 9.5, FontStyle.Bold)
-                    Lbl경구.Font = font
+                Lbl경구.Font = font
             Else
                 Dim font As New System.Drawing.Font(Lbl경구.Font.FontFamily, 9.5, FontStyle.Regular)
-                    Lbl경구.Font = font
+                Lbl경구.Font = font
             End If
 
             Dim Str_Today As String

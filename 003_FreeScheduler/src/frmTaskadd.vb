@@ -48,6 +48,7 @@ Public Class frmTaskadd
     End Sub
 
     Private Sub frmTaskadd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim cmd As OleDbCommand
         Dim dr As OleDbDataReader
         Dim str카테고리 As String = "i0"
         Dim str알람 As String = "000n"
@@ -130,7 +131,9 @@ Public Class frmTaskadd
 
         ' The category code is shown by its name; an unknown code falls back to "없음" at index 0.
         cnt1 = 0
-        dr = db.ExecuteReader("Select f_이름 from T_Categori where f_소속 = '일정' and f_코드 = '" & Replace(str카테고리, "'", "''") & "'")
+        cmd = db.CreateCommand("Select f_이름 from T_Categori where f_소속 = '일정' and f_코드 = ?")
+        cmd.Parameters.AddWithValue("@f_코드", str카테고리)
+        dr = cmd.ExecuteReader()
         If dr.Read Then
             For i As Int16 = 1 To cmb카테고리.Items.Count - 1
                 If Trim(cmb카테고리.Items(i)) = dr.Item("f_이름") Then
@@ -463,7 +466,9 @@ Public Class frmTaskadd
 
         If Db_Open_Plag = False Then DbOpen()
         ' The category code is looked up by its display name; a name with no match is saved as "i0".
-        dr = db.ExecuteReader("Select f_코드 from T_Categori where f_소속 = '일정' and f_이름 = '" & Replace(Trim(cmb카테고리.Text), "'", "''") & "' order by f_이름")
+        cmd = db.CreateCommand("Select f_코드 from T_Categori where f_소속 = '일정' and f_이름 = ? order by f_이름")
+        cmd.Parameters.AddWithValue("@f_이름", Trim(cmb카테고리.Text))
+        dr = cmd.ExecuteReader()
         If dr.Read Then
             str카테고리 = dr.Item("f_코드")
         Else
@@ -677,9 +682,12 @@ Public Class frmTaskadd
 
     Private Sub cmb카테고리_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb카테고리.SelectedIndexChanged
         '선택아이템에대한 태그에 코드를 입력 (frmCategori reselects it by this code)
+        Dim cmd As OleDbCommand
         Dim dr As OleDbDataReader
         If Db_Open_Plag = False Then DbOpen()
-        dr = db.ExecuteReader("Select f_코드 from T_Categori where f_소속 = '일정' and f_이름 = '" & Replace(Trim(cmb카테고리.Text), "'", "''") & "'")
+        cmd = db.CreateCommand("Select f_코드 from T_Categori where f_소속 = '일정' and f_이름 = ?")
+        cmd.Parameters.AddWithValue("@f_이름", Trim(cmb카테고리.Text))
+        dr = cmd.ExecuteReader()
         If dr.Read Then
             cmb카테고리.Tag = dr.Item("f_코드")
         Else

@@ -355,12 +355,12 @@ Partial Public Class frmWeekly
             frmMain.FilterMenu.Text = "필터ON(&C)"
             frmMain.FilterMenu.BackColor = Color.Pink
             Dim ft1 As New Font(frmMain.FilterMenu.Font.FontFamily, 12, System.Drawing.FontStyle.Bold)
-                frmMain.FilterMenu.Font = ft1
+            frmMain.FilterMenu.Font = ft1
         Else
             frmMain.FilterMenu.Text = "필터(&C)"
             frmMain.FilterMenu.BackColor = Color.Transparent
             Dim ft1 As New Font(frmMain.FilterMenu.Font.FontFamily, 9, System.Drawing.FontStyle.Regular)
-                frmMain.FilterMenu.Font = ft1
+            frmMain.FilterMenu.Font = ft1
         End If
 
         '메인폼의 우측메모 세팅

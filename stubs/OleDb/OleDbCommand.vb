@@ -41,8 +41,6 @@ Namespace Global.System.Data.OleDb
             End Set
         End Property
 
-        Public Property CommandType() As CommandType = CommandType.Text
-
         Public ReadOnly Property Parameters() As OleDbParameterCollection
             Get
                 Return m_params
@@ -81,10 +79,6 @@ Namespace Global.System.Data.OleDb
             Return r
         End Function
 
-        Public Function ExecuteReader(ByVal behavior As CommandBehavior) As OleDbDataReader
-            Return ExecuteReader()
-        End Function
-
         Public Function ExecuteScalar() As Object
             Dim cmd As SqliteCommand = Build()
             If cmd Is Nothing Then Return Nothing
@@ -97,36 +91,8 @@ Namespace Global.System.Data.OleDb
         End Sub
     End Class
 
-    ''' <summary>Jet's data types that new SQL names for its parameters.</summary>
-    Public Enum OleDbType
-        Empty = 0
-        SmallInt = 2
-        [Integer] = 3
-        [Single] = 4
-        [Double] = 5
-        Currency = 6
-        [Date] = 7
-        BSTR = 8
-        [Boolean] = 11
-        [Variant] = 12
-        [Decimal] = 14
-        TinyInt = 16
-        BigInt = 20
-        [Char] = 129
-        WChar = 130
-        Numeric = 131
-        DBDate = 133
-        DBTime = 134
-        DBTimeStamp = 135
-        VarChar = 200
-        LongVarChar = 201
-        VarWChar = 202
-        LongVarWChar = 203
-    End Enum
-
     Public Class OleDbParameter
         Public Property ParameterName() As String
-        Public Property OleDbType() As OleDbType = OleDbType.VarWChar
         Public Property Value() As Object
 
         Public Sub New()
@@ -136,37 +102,17 @@ Namespace Global.System.Data.OleDb
             ParameterName = name
             Me.Value = value
         End Sub
-
-        Public Sub New(ByVal name As String, ByVal dataType As OleDbType)
-            ParameterName = name
-            OleDbType = dataType
-        End Sub
     End Class
 
     ''' <summary>The command's parameters; Jet binds them by their order, not by name.</summary>
     Public Class OleDbParameterCollection
         Inherits Global.System.Collections.ObjectModel.Collection(Of OleDbParameter)
 
-        Public Overloads Function Add(ByVal name As String, ByVal dataType As OleDbType) As OleDbParameter
-            Dim p As New OleDbParameter(name, dataType)
-            Add(p)
-            Return p
-        End Function
-
         Public Function AddWithValue(ByVal name As String, ByVal value As Object) As OleDbParameter
             Dim p As New OleDbParameter(name, value)
             Add(p)
             Return p
         End Function
-
-        Default Public Overloads ReadOnly Property Item(ByVal name As String) As OleDbParameter
-            Get
-                For Each p As OleDbParameter In Me
-                    If String.Compare(p.ParameterName, name, True) = 0 Then Return p
-                Next
-                Throw New IndexOutOfRangeException(name)
-            End Get
-        End Property
     End Class
 
 End Namespace

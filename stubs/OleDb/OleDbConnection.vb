@@ -99,10 +99,6 @@ Namespace Global.System.Data.OleDb
             Inner = Nothing
         End Sub
 
-        Public Function CreateCommand() As OleDbCommand
-            Return New OleDbCommand("", Me)
-        End Function
-
         Public Sub Dispose() Implements IDisposable.Dispose
             Close()
         End Sub

@@ -2,8 +2,9 @@ Imports FreeScheduler
 
 ''' <summary>
 ''' Address book: the spreadsheet export and import through frmJusoExcelEx's and frmJusoExcelim's
-''' own code, and a deleted contact in the recycle bin's detail panel. Each test works on a copy
-''' of the shipped data file (its address-book group 일반) with two contacts.
+''' own code, a deleted contact in the recycle bin's detail panel, and the count label after a delete
+''' in frmJusoMain. Each test works on a copy of the shipped data file (its address-book group 일반)
+''' with two contacts.
 ''' </summary>
 Public Class AddressBookTests
     Implements IDisposable
@@ -72,6 +73,26 @@ Public Class AddressBookTests
             Dim 줄 = {f.lbl1, f.lbl2, f.lbl3, f.lbl4, f.lbl5, f.lbl6, f.lbl7, f.lbl8, f.lbl9}.Select(Function(l) l.Text).Where(Function(s) s <> "").ToArray()
             Assert.Equal({"삭제일 : 2024.01.05", "그룹 : 일반", "성명 : 홍길동", "직책 : 과장", "회사명 : 한빛", "휴대폰 : 010-1111-2222", "생일 : 1980.01.02", "회사주소 : 서울시 중구 태평로 1"}, 줄)
             Assert.Equal("메모 한 줄", f.txt22.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 세명중_한명을_지우면_건수는_2()
+        연락처추가("이영희", "010-5555-6666", "", "", "")
+        Dim 답 As New Timer With {.Interval = 200}
+        AddHandler 답.Tick, Sub()
+                              For Each m As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                  If m.GetType().Name.Contains("MessageBox") Then m.DialogResult = DialogResult.Yes
+                              Next
+                          End Sub
+        Using f As New frmJusoMain
+            f.Show()
+            f.GrdJuso.ClearSelection()
+            f.GrdJuso.Rows(1).Selected = True
+            답.Start()
+            f.btnDelete.PerformClick()
+            답.Stop()
+            Assert.Equal("현위치/총건수  :  1 / 2", f.Lbl건수.Text)
         End Using
     End Sub
 
