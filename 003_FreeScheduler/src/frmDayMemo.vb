@@ -298,8 +298,6 @@ Public Class frmDayMemo
             If strGubun = "일메모" Then
                 If Db_Open_Plag = False Then DbOpen()
                 Dim DayOrMonth As String
-                ' GetFirstRow returns -1 when no row is selected. Indexing with -1 throws, and the
-                ' Catch shows the message.
                 DayOrMonth = Mid(Trim(CStr(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value)), 1, 6)
                 Dim DaySum As Short
                 Dim Yoil As String
@@ -678,6 +676,7 @@ Public Class frmDayMemo
 
     '그룹1 선택 변경.....그룹2 조회
     Private Sub GrdGroup1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdGroup1.SelectionChanged
+        If GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected) < 0 Then Exit Sub ' Mono: no row is selected mid-change
         ' Grd그룹1조회끝남 is False while GrdGroup1조회 is adding rows, so selection changes raised by the
         ' fill do not move the picker. GrdGroup2조회 also exits in that state.
         If Grd그룹1조회끝남 = True Then
@@ -706,6 +705,7 @@ Public Class frmDayMemo
 
     '그룹2 선택 변경.....메모조회
     Private Sub GrdGroup2_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdGroup2.SelectionChanged
+        If GrdGroup2.Rows.GetFirstRow(DataGridViewElementStates.Selected) < 0 Then Exit Sub ' Mono: no row is selected mid-change
         If Grd그룹2조회끝남 = True Then
             bln그룹변경중 = True
             If strGubun = "일메모" Then

@@ -140,10 +140,11 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub CaptureScreen()
         Dim myGraphics As Graphics = Me.CreateGraphics()
-        Dim s As Size = Me.Size
+        Dim r As Rectangle = Rectangle.Intersect(Me.Bounds, Screen.FromControl(Me).Bounds)
+        Dim s As Size = r.Size
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
-        memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.CopyFromScreen(r.X, r.Y, 0, 0, s)
         memoryGraphics.Dispose()
         myGraphics.Dispose()
 

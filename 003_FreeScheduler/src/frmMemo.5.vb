@@ -68,6 +68,7 @@ Partial Public Class frmMemo
             ' Single quotes are doubled so the search text stays inside the SQL literal. The term
             ' matches the title or the body text of memos not in the trash.
             rs1 = db.ExecuteReader("Select * from T_Memo where (f_제목 like '%" & txtFind.Text.Trim().Replace("'", "''") & "%' or f_본문텍스트 like '%" & txtFind.Text.Trim().Replace("'", "''") & "%') and f_삭제여부 = '0'")
+            iMJuso칼럼순서조정 = True ' Mono raises SelectionChanged from Rows.Add before the row's cells hold values.
             Do While rs1.Read
                 ' A second reader is opened for each memo while rs1 is still open, to look up its
                 ' folder title by code.
@@ -78,6 +79,7 @@ Partial Public Class frmMemo
                 rs2.Close()
                 GrdTitle.Rows.Add(rs1("f_id"), sCode, rs1("f_제목"))
             Loop
+            iMJuso칼럼순서조정 = False
             rs1.Close()
             BonmunClear()
             If GrdTitle.RowCount.ToString > 0 Then
@@ -312,8 +314,8 @@ Partial Public Class frmMemo
         Dim strLogo As String
         Dim Ans As MsgBoxResult
         Dim sTitle As String
-        ' Skips selection events raised while Grd셀초기화 clears and rebuilds the grid.
-        If iMJuso칼럼순서조정 = True Then Exit Sub
+        ' Skips selection events raised while the grid is rebuilt or filled, and Mono's with no row selected.
+        If iMJuso칼럼순서조정 = True Or GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected) < 0 Then Exit Sub
         If BonmunChange And lbl보호중.Visible = False And TreeView1.Visible = False Then
             If GrdTitle.RowCount > 0 Then
                 strLogo = "메모 : [" & Trim(GrdTitle.Item(2, GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value)

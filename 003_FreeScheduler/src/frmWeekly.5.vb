@@ -384,6 +384,7 @@ Partial Public Class frmWeekly
                         grd_최종.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
                     End If
                 Next
+                For Each r As DataGridViewRow In grd_최종.Rows : r.MinimumHeight = grd_최종.DefaultCellStyle.Font.Height + 9 : Next ' Mono's AllCells leaves rows too low for their text
                 grd_최종.ClearSelection()
             Next
             rs.Close()

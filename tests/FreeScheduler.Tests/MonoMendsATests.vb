@@ -1,0 +1,137 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports FreeScheduler
+
+''' <summary>
+''' Jobs that Mono's event order and X server broke, on a copy of the shipped data file: the memo
+''' search, the day memo's day list, the weekly view's day cells and the screen print of a
+''' maximized main window.
+''' </summary>
+Public Class MonoMendsATests
+    Implements IDisposable
+
+    Private ReadOnly m_dir As String
+    Private ReadOnly m_ini As String = mdl1.IniFileName
+
+    Public Sub New()
+        m_dir = Path.Combine(Path.GetTempPath(), "fsmonoa_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(m_dir)
+        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
+        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+        mdl1.DbOpen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mdl1.IniFileName = m_ini
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        Directory.Delete(m_dir, True)
+    End Sub
+
+    ''' <summary>Closes every modal dialog (a message box) while the job runs and keeps its title.</summary>
+    Private Shared Function 대화상자감시(ByVal 본것 As List(Of String)) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                   본것.Add(f.Text)
+                                   f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub 메모검색은_메시지없이_결과를_보이고_고른_메모를_연다()
+        For Each 제목 In {"장보기", "회의"}
+            mdl1.db.ExecuteNonQuery("insert into T_Memo (f_메모철코드,f_제목,f_본문,f_본문텍스트,f_비밀글,f_입력일,f_수정일,f_삭제여부) values ('M0','" & 제목 & "','{\rtf1\ansi " & 제목 & " apple\par}','" & 제목 & " apple','0','20300101','20300101','0')")
+        Next
+        Dim 본것 As New List(Of String)
+        Dim f As New frmMemo
+        f.Show()
+        Application.DoEvents()
+        Dim t As Timer = 대화상자감시(본것)
+        f.btn검색모드.PerformClick()
+        f.txtFind.Text = "apple"
+        f.btnFind.PerformClick()
+        Application.DoEvents()
+
+        Assert.Empty(본것)
+        Assert.Equal(2, f.GrdTitle.Rows.Count)
+        Assert.Equal("장보기", f.txtTitle.Text)
+        ' A click clears the selection before it selects the other row.
+        f.GrdTitle.ClearSelection()
+        f.GrdTitle.Rows(1).Selected = True
+        Assert.Equal("회의", f.txtTitle.Text)
+        Assert.Contains("apple", f.rtxtMemo.Text)
+        t.Stop()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub 일메모는_고른_날의_메모로_바뀐다()
+        mdl1.db.ExecuteNonQuery("insert into T_Daymemo (f_년월일,f_일메모,f_입력일시,f_삭제여부) values ('20300310','열흘 메모','20300310090000','0')")
+        mdl1.db.ExecuteNonQuery("insert into T_Daymemo (f_년월일,f_일메모,f_입력일시,f_삭제여부) values ('20300312','열이틀 메모','20300312090000','0')")
+        Dim f As New frmDayMemo
+        f.Show(Nothing, "일메모", New Date(2030, 3, 10))
+        Application.DoEvents()
+        Assert.Equal("열흘 메모", f.txtMemo.Text)
+
+        ' A click on the 12th's row in the day list: the selection is cleared, then that row selected.
+        Dim 행 As DataGridViewRow = f.GrdGroup2.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value) = "20300312")
+        f.GrdGroup2.ClearSelection()
+        행.Selected = True
+        Application.DoEvents()
+
+        Assert.Equal(New Date(2030, 3, 12), f.DtpDayMemo.Value.Date)
+        Assert.Equal("열이틀 메모", f.txtMemo.Text)
+        ' Close refreshes the main window's active view, which the test has none of.
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub 주별보기_일정칸은_글자가_들어갈_높이다()
+        ' The settings a first start writes, with the weekly font at 10 pt.
+        mdl1.IniFileName = Path.Combine(m_dir, "fschedset.ini")
+        mdl1.IniFileFirstSave()
+        For Each 시각 In {"093000", "140000"}
+            mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & Today.ToString("yyyyMMdd") & "','" & 시각 & "','150000','0','주간 일정',' ','i0','0','9','0','0','0','0','0','-16777216','0','20190101090000','0','0')")
+        Next
+        ' The weekly view is an MDI child; a bare MDI window holds it in place of the main window.
+        Dim 틀 As New Form With {.IsMdiContainer = True, .Size = New Size(1280, 1000)}
+        틀.Show()
+        Dim w As frmWeekly = FreeScheduler.My.MyProject.Forms.frmWeekly
+        w.MdiParent = 틀
+        w.Show()
+        Application.DoEvents()
+
+        Dim 일정칸 As Integer = 0
+        For i = 0 To 27
+            Dim g = CType(w.Controls.Find("GrdDay" & i, True)(0), DataGridView)
+            For Each r As DataGridViewRow In g.Rows
+                Dim 글 As String = CStr(r.Cells(1).Value)
+                If 글.Contains("주간 일정") Then 일정칸 += 1
+                ' Mono draws a cell's text inside the row less 4 px (border and margin), and draws
+                ' nothing of a line that does not fit.
+                Assert.True(r.Height >= TextRenderer.MeasureText(글, r.Cells(1).InheritedStyle.Font).Height + 4, "GrdDay" & i & ": " & 글 & " " & r.Height)
+            Next
+        Next
+        Assert.Equal(2, 일정칸)
+        w.Close()
+        틀.Close()
+    End Sub
+
+    <Fact>
+    Public Sub 최대화한_창의_화면인쇄는_화면안만_담는다()
+        Dim m As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
+        Dim 화면 As Rectangle = Screen.FromControl(m).Bounds
+        ' A maximized window's frame reaches past the screen (seen: 1288x1032 at 0,0 on 1280x1024).
+        m.Bounds = New Rectangle(0, 0, 화면.Width + 8, 화면.Height + 8)
+
+        GetType(frmMain).GetMethod("CaptureScreen", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m, Nothing)
+
+        Dim 그림 = CType(GetType(frmMain).GetField("memoryImage", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m), Bitmap)
+        Assert.Equal(화면.Size, 그림.Size)
+    End Sub
+
+End Class
