@@ -12,6 +12,7 @@ Public Class frmFtp
     Dim imGubun As String
     Dim LastUseTime As String
     Dim s_Password As String
+    Dim bln다운 As Boolean
 
     Public Overloads Sub ShowDialog(ByVal parent As System.Windows.Forms.IWin32Window, ByVal s_Gubun As String, ByVal s_LastUseTime As String, ByVal s_pass As String, ByVal s_ftphost As String, ByVal s_ftpFolder As String, ByVal s_ftpid As String, ByVal s_ftpPass As String)
         TxtFtpHost.Text = s_ftphost
@@ -21,7 +22,25 @@ Public Class frmFtp
         imGubun = s_Gubun
         LastUseTime = s_LastUseTime
         s_Password = s_pass
+        bln다운 = False
         ShowDialog(parent)
+        ' The views are closed and the start is run again on the downloaded file once the dialog
+        ' is gone: while a dialog is up, the windows behind it take no Close.
+        If bln다운 Then
+            Try
+                frmDaily.Close()
+                frmWeekly.Close()
+                frmMonthly.Close()
+                frmFind.Close()
+                frmRecycle.Close()
+            Catch ex As System.Exception
+            End Try
+            Ftp_Plag = True
+            frmMain.MainSijak()
+            Ftp_Plag = False
+            frmMain.grd오늘알람조회()
+            MsgBox("자료파일 다운로드 완료")
+        End If
 
     End Sub
 
@@ -273,30 +292,13 @@ Public Class frmFtp
 
                     bln특기사항알림 = False
 
-                    Try
-                        frmDaily.Close()
-                        frmWeekly.Close()
-                        frmMonthly.Close()
-                        frmFind.Close()
-                        frmRecycle.Close()
-
-                    Catch ex As System.Exception
-
-                    End Try
                     pgbCurrentFile.Value = pgbCurrentFile.Maximum
                     btnOk.Enabled = True
                     btnCancel.Enabled = True
                     lbl상태.Text = "자료파일 다운로드 성공!"
                     Application.DoEvents()
                     Me.Cursor = Cursors.Default
-                    Me.Hide()
-                    Ftp_Plag = True
-                    frmMain.MainSijak()
-                    Ftp_Plag = False
-                    frmMain.grd오늘알람조회()
-
-
-                    MsgBox("자료파일 다운로드 완료")
+                    bln다운 = True
                     Me.Close()
                 Else
                     btnSave.Enabled = True

@@ -4,7 +4,8 @@ Imports FreeScheduler
 
 ''' <summary>
 ''' frmFtp: the data file uploaded to an FTP server (Debian's python3-pyftpdlib on 127.0.0.1, a free
-''' port) and downloaded back over a changed file, each through the dialog's own 파일올림/다운로드 button.
+''' port) and downloaded back over a changed file, each through the dialog's own 파일올림/다운로드 button;
+''' the month view then shows the downloaded data.
 ''' </summary>
 Public Class FtpTests
     Implements IDisposable
@@ -73,13 +74,24 @@ Public Class FtpTests
 
     <Fact>
     Public Sub 올린자료파일을_내려받으면_이전자료로_돌아간다()
-        mdl1.db.ExecuteNonQuery("insert into T_Daymemo (f_년월일,f_일메모,f_입력일시,f_삭제여부) values ('20300105','올리기 전','20300105093000','0')")
+        Dim 오늘 As String = Format(Now, "yyyyMMdd")
+        mdl1.db.ExecuteNonQuery("insert into T_Daymemo (f_년월일,f_일메모,f_입력일시,f_삭제여부) values ('" & 오늘 & "','올리기 전','20300105093000','0')")
         전송("전송")
         Assert.True(File.Exists(Path.Combine(m_dir, "root", "fsched", "ftp_fsched.bck")))
 
-        mdl1.db.ExecuteNonQuery("update T_Daymemo set f_일메모 = '바뀐 뒤' where f_년월일 = '20300105'")
+        mdl1.db.ExecuteNonQuery("update T_Daymemo set f_일메모 = '바뀐 뒤' where f_년월일 = '" & 오늘 & "'")
+        ' The month view has its window, as in the program, so it is one of the windows behind
+        ' the dialog (which, under a window manager, take no Close while it is up).
+        Dim 월별 As frmMonthly = FreeScheduler.My.MyProject.Forms.frmMonthly
+        Dim h As IntPtr = 월별.Handle
+        월별.Show()
         전송("다운")
-        Assert.Equal("올리기 전", mdl1.db.ExecuteScalar("select f_일메모 from T_Daymemo where f_년월일 = '20300105'"))
+        Assert.Equal("올리기 전", mdl1.db.ExecuteScalar("select f_일메모 from T_Daymemo where f_년월일 = '" & 오늘 & "'"))
+        ' The month view open behind the dialog is closed and opened again on the downloaded file.
+        Assert.True(월별.IsDisposed)
+        FreeScheduler.My.MyProject.Forms.frmMonthly.MonthAck()
+        Assert.Equal("올리기 전", FreeScheduler.My.MyProject.Forms.frmMonthly.txtDayMemo.Text)
+        FreeScheduler.My.MyProject.Forms.frmMonthly.Close()
     End Sub
 
 End Class
