@@ -28,13 +28,15 @@ Public Class frmDateMove
 
     ''' <summary>
     ''' Only open MDI children are moved; each view reloads itself from its own date-change event.
+    ''' The month view is also rebuilt, as frmDaily's move to it does: after an activation or a day
+    ''' click its date-change event only reloads the day memo.
     ''' </summary>
     Sub 날짜이동(ByVal imDate As Date)
         For i As Integer = 0 To frmMain.MdiChildren.Length - 1
             Select Case frmMain.MdiChildren(i).Name
                 Case "frmDaily" : frmDaily.MCalen.SetDate(imDate)
                 Case "frmWeekly" : frmWeekly.WeekCalen.SetDate(imDate)
-                Case "frmMonthly" : frmMonthly.DtpMdate.Value = imDate
+                Case "frmMonthly" : frmMonthly.DtpMdate.Value = imDate : frmMonthly.Calender_build(imDate.Year, imDate.Month, imDate.Day)
             End Select
         Next
     End Sub
