@@ -206,14 +206,14 @@ Public Class frmGiho
             xRow = CInt(Val(Mid(ReadIni(IniFileName, "fsched", "GihoGrd1Last", "0000"), 1, 2)))
             xCol = CInt(Val(Mid(ReadIni(IniFileName, "fsched", "GihoGrd1Last", "0000"), 3, 2)))
             GrdGiho1.ClearSelection()
-            GrdGiho1.Rows(xRow).Cells(xCol).Selected = True
+            GrdGiho1.CurrentCell = GrdGiho1.Rows(xRow).Cells(xCol)
             lbl미리.Text = Trim(CStr(GrdGiho1(GrdGiho1.CurrentCell.ColumnIndex, GrdGiho1.CurrentCell.RowIndex).Value))
         Else
             Dim xCol, xRow As Integer
             xRow = CInt(Val(Mid(ReadIni(IniFileName, "fsched", "GihoGrd2Last", "0000"), 1, 2)))
             xCol = CInt(Val(Mid(ReadIni(IniFileName, "fsched", "GihoGrd2Last", "0000"), 3, 2)))
             GrdGiho2.ClearSelection()
-            GrdGiho2.Rows(xRow).Cells(xCol).Selected = True
+            GrdGiho2.CurrentCell = GrdGiho2.Rows(xRow).Cells(xCol)
             lbl미리.Text = Trim(CStr(GrdGiho2(GrdGiho2.CurrentCell.ColumnIndex, GrdGiho2.CurrentCell.RowIndex).Value))
         End If
 
