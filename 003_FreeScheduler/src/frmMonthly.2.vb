@@ -434,7 +434,9 @@ Partial Public Class frmMonthly
         picLeftHide.BackColor = PnlCal.BackColor
         picTopHide.BackColor = spcMonth1.Panel1.BackColor
 
-
+        ' When Activated came first (as under Mono), the month was built before the options above
+        ' were read, so it is built again with them.
+        If frmload_plag = True Then Calender_build(DtpMdate.Value.Year, DtpMdate.Value.Month, DtpMdate.Value.Day)
         frmload_plag = True
 
         ' The form maximizes inside the MDI parent after loading.
