@@ -1,0 +1,92 @@
+Imports System.Reflection
+Imports FreeScheduler
+
+''' <summary>
+''' Jobs that went wrong in Mono's event order, on a copy of the shipped data file: the month view
+''' built before its Load (Activated comes first under Mono), the quick date move after the month
+''' view was activated again, and the symbol dialog reopened on its last cell.
+''' </summary>
+Public Class MonoMendsBTests
+    Implements IDisposable
+
+    Private ReadOnly m_dir As String
+    Private ReadOnly m_ini As String = mdl1.IniFileName
+
+    Public Sub New()
+        m_dir = Path.Combine(Path.GetTempPath(), "fsmonob_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(m_dir)
+        mdl1.IniFileName = Path.Combine(m_dir, "fschedset.ini")
+        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
+        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+        mdl1.DbOpen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        FreeScheduler.My.MyProject.Forms.frmMonthly.Close()
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        mdl1.IniFileName = m_ini
+        Directory.Delete(m_dir, True)
+    End Sub
+
+    Private Shared Sub 일정추가(ByVal 년월일 As String, ByVal 시분 As String, ByVal 내용 As String)
+        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & 년월일 & "','" & 시분 & "','2359','0','" & 내용 & "',' ','i0','0','9','0','0','0','0','0','-16777216','0','20190101090000','0','0')")
+    End Sub
+
+    ''' <summary>What the day grids of a view show, row by row.</summary>
+    Private Shared Function 칸내용(ByVal c As Control) As String
+        Dim s As String = ""
+        For Each k As Control In c.Controls
+            If TypeOf k Is DataGridView Then
+                For Each r As DataGridViewRow In CType(k, DataGridView).Rows
+                    s &= CStr(r.Cells(1).Value) & "|"
+                Next
+            End If
+            s &= 칸내용(k)
+        Next
+        Return s
+    End Function
+
+    <Fact>
+    Public Sub 월별보기는_Load보다_먼저_활성화되어도_일정시간을_보인다()
+        일정추가(Format(Now, "yyyyMMdd"), "0400", "새벽 회의")
+        Dim 월별 As frmMonthly = FreeScheduler.My.MyProject.Forms.frmMonthly
+        ' Mono raises an MDI child's Activated before its Load.
+        For Each 이벤트 As String In {"OnActivated", "OnLoad"}
+            GetType(Form).GetMethod(이벤트, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(월별, {EventArgs.Empty})
+        Next
+
+        Assert.Contains("04:00", 칸내용(월별))
+    End Sub
+
+    <Fact>
+    Public Sub 빠른날짜이동은_다시_활성화된_월별보기를_그달로_다시_그린다()
+        일정추가("20200715", "0930", "칠월 일정")
+        Dim 월별 As frmMonthly = FreeScheduler.My.MyProject.Forms.frmMonthly
+        ' Activated again (F3, then F4).
+        월별.MonthAck()
+
+        Call New frmDateMove().날짜이동(New Date(2020, 7, 15))
+
+        Assert.Equal("월메모 (2020년7월)", 월별.lblMonthMe.Text)
+        Assert.Contains("칠월 일정", 칸내용(월별))
+    End Sub
+
+    <Fact>
+    Public Sub 다시_연_기호넣기는_보이는_기호를_넣는다()
+        ' ★, row 1 and column 1, as the dialog saved it when it was picked last time.
+        mdl1.WriteIni(mdl1.IniFileName, "fsched", "GihoGrd1Last", "0101")
+        Dim f As New frmGiho
+        Dim 넣기 As New Timer With {.Interval = 200}
+        AddHandler 넣기.Tick, Sub()
+                                넣기.Stop()
+                                f.btnOk.PerformClick()
+                            End Sub
+        넣기.Start()
+        f.ShowDialog(Nothing, "추진추가")
+
+        Assert.Equal("★", FreeScheduler.My.MyProject.Forms.frmTodoadd.txt추진내용.Text)
+        FreeScheduler.My.MyProject.Forms.frmTodoadd.Dispose()
+    End Sub
+
+End Class
