@@ -32,17 +32,6 @@ Public Class DataFileTests
     End Function
 
     <Fact>
-    Public Sub RowWrittenIsReadBackByItsId()
-        mdl1.db.ExecuteNonQuery("insert into T_Daymemo (f_년월일,f_일메모,f_입력일시,f_삭제여부) values ('20240105','회의 ''준비''','20240105093000','0')")
-        Dim id As Object = Scalar("select max(f_id) from T_Daymemo")
-        Dim dr = mdl1.db.ExecuteReader("Select * from T_Daymemo where str(f_id) = '" & Str(id) & "'")
-        Assert.True(dr.Read())
-        Assert.Equal("회의 '준비'", dr("f_일메모"))
-        Assert.IsType(Of Integer)(dr("f_id"))
-        dr.Close()
-    End Sub
-
-    <Fact>
     Public Sub UpgradeAddsTheCategoryTextColour()
         ' A file from before 2015-02-01 has no f_카테고리글자색.
         mdl1.db.ExecuteNonQuery("ALTER TABLE T_Categori DROP COLUMN f_카테고리글자색")

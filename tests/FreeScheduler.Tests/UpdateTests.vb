@@ -10,23 +10,62 @@ Public Class UpdateTests
 
     Private ReadOnly m_dir As String = Path.Combine(Path.GetTempPath(), "fsupdate_" & Guid.NewGuid().ToString("N"))
     Private m_server As Process
+    Private ReadOnly m_log As New Concurrent.ConcurrentQueue(Of String)
 
     Public Sub New()
         Directory.CreateDirectory(m_dir)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        서버종료()
+        Directory.Delete(m_dir, True)
+    End Sub
+
+    Private Sub 서버종료()
         If m_server IsNot Nothing Then
             m_server.Kill()
             m_server.WaitForExit()
+            m_server = Nothing
         End If
-        Directory.Delete(m_dir, True)
     End Sub
 
     Private Shared Function 실행(ByVal 파일 As String, ByVal 인수 As String) As ProcessStartInfo
         Dim psi As New ProcessStartInfo(파일, 인수)
         psi.UseShellExecute = False
         psi.RedirectStandardError = True
+        Return psi
+    End Function
+
+    ''' <summary>Starts the update server on 127.0.0.1 (a free port) for 사이트, and returns how to run 프로그램
+    ''' in 앱 with the server as its HTTP proxy.</summary>
+    Private Function 서버를_거쳐_실행(ByVal 사이트 As String, ByVal run As String, ByVal 앱 As String, ByVal 프로그램 As String) As ProcessStartInfo
+        Dim 서버 As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(서버, "stubs", "updateserver", "updateserver.py"))
+            서버 = Path.GetDirectoryName(서버.TrimEnd("/"c))
+        Loop
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        m_server = Process.Start(실행("/usr/bin/python3", """" & Path.Combine(서버, "stubs", "updateserver", "updateserver.py") & """ --port " & port & " --root """ & 사이트 & """ --run " & run))
+        AddHandler m_server.ErrorDataReceived, Sub(o, e) If e.Data IsNot Nothing Then m_log.Enqueue(e.Data)
+        m_server.BeginErrorReadLine()
+        For i As Integer = 1 To 100
+            Try
+                Using c As New TcpClient("127.0.0.1", port)
+                End Using
+                Exit For
+            Catch ex As SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+
+        Dim psi As ProcessStartInfo = 실행("mono", 프로그램)
+        psi.WorkingDirectory = 앱
+        psi.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & port
+        psi.EnvironmentVariables.Remove("no_proxy")
+        psi.EnvironmentVariables.Remove("NO_PROXY")
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
         Return psi
     End Function
 
@@ -46,33 +85,7 @@ Public Class UpdateTests
         File.WriteAllText(Path.Combine(앱, "mark.sh"), "#!/bin/sh" & vbLf & "touch ""$(dirname ""$0"")/started""" & vbLf)
         Process.Start(실행("/bin/chmod", "+x """ & Path.Combine(앱, "mark.sh") & """")).WaitForExit()
 
-        Dim 서버 As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(서버, "stubs", "updateserver", "updateserver.py"))
-            서버 = Path.GetDirectoryName(서버.TrimEnd("/"c))
-        Loop
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        m_server = Process.Start(실행("/usr/bin/python3", """" & Path.Combine(서버, "stubs", "updateserver", "updateserver.py") & """ --port " & port & " --root """ & 사이트 & """ --run mark.sh"))
-        m_server.BeginErrorReadLine()
-        For i As Integer = 1 To 100
-            Try
-                Using c As New TcpClient("127.0.0.1", port)
-                End Using
-                Exit For
-            Catch ex As SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
-
-        Dim psi As ProcessStartInfo = 실행("mono", "AutoUpdate.exe")
-        psi.WorkingDirectory = 앱
-        psi.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & port
-        psi.EnvironmentVariables.Remove("no_proxy")
-        psi.EnvironmentVariables.Remove("NO_PROXY")
-        psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        Using p As Process = Process.Start(psi)
+        Using p As Process = Process.Start(서버를_거쳐_실행(사이트, "mark.sh", 앱, "AutoUpdate.exe"))
             p.BeginErrorReadLine()
             ' An update dialog or an error box would keep it open.
             Dim 끝남 As Boolean = p.WaitForExit(30000)
@@ -89,6 +102,45 @@ Public Class UpdateTests
         Assert.Equal("local", File.ReadAllText(Path.Combine(앱, "notes.txt")))
         Assert.False(File.Exists(Path.Combine(앱, "notes.tx_")))
     End Sub
+
+    ''' <summary>
+    ''' FreeScheduler's version check at its first start of a day (MainSijak → suB버전확인), run in a copy
+    ''' of the program's folder whose AutoUpdate.exe is a script that leaves a mark beside itself: started
+    ''' when the site's fsver.txt is newer than 4.1.3, not when it is the same (the notice fsjuso.txt is
+    ''' read instead).
+    ''' </summary>
+    <Fact>
+    Public Sub 시작할때_새버전이_있을때만_AutoUpdate를_실행()
+        Assert.Equal("AutoUpdate", 버전확인("4.1.4"))
+        Assert.Equal("fsjuso.txt", 버전확인("4.1.3"))
+    End Sub
+
+    ''' <summary>What the check did: started AutoUpdate, read the notice instead, or neither in 30 s.</summary>
+    Private Function 버전확인(ByVal 버전 As String) As String
+        Dim 앱 As String = Path.Combine(m_dir, "app" & 버전), 사이트 As String = Path.Combine(m_dir, "site" & 버전)
+        Directory.CreateDirectory(앱)
+        Directory.CreateDirectory(사이트)
+        For Each n As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
+            If n.EndsWith(".dll") OrElse n.EndsWith(".so") OrElse Path.GetFileName(n).StartsWith("FreeScheduler.exe") OrElse n.EndsWith("fsched.mdb") Then File.Copy(n, Path.Combine(앱, Path.GetFileName(n)))
+        Next
+        File.WriteAllText(Path.Combine(앱, "AutoUpdate.exe"), "#!/bin/sh" & vbLf & "touch ""$(dirname ""$0"")/started""" & vbLf)
+        Process.Start(실행("/bin/chmod", "+x """ & Path.Combine(앱, "AutoUpdate.exe") & """")).WaitForExit()
+        File.WriteAllText(Path.Combine(사이트, "fsver.txt"), 버전)
+        File.WriteAllText(Path.Combine(사이트, "fsjuso.txt"), "")
+
+        Dim 표시 As String = Path.Combine(앱, "started")
+        Using p As Process = Process.Start(서버를_거쳐_실행(사이트, "FreeScheduler.exe", 앱, "FreeScheduler.exe"))
+            p.BeginErrorReadLine()
+            Dim 끝 As Date = Now.AddSeconds(30)
+            Do Until File.Exists(표시) OrElse m_log.Any(Function(l) l.Contains("fsjuso.txt")) OrElse Now > 끝
+                Threading.Thread.Sleep(100)
+            Loop
+            If Not p.HasExited Then p.Kill()
+            p.WaitForExit()
+        End Using
+        서버종료()
+        Return If(File.Exists(표시), "AutoUpdate", If(m_log.Any(Function(l) l.Contains("fsjuso.txt")), "fsjuso.txt", ""))
+    End Function
 
     <Fact>
     Public Sub 타이머가_0이되면_알람제목을_보여줌()

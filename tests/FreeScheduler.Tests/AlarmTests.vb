@@ -1,0 +1,94 @@
+Imports FreeScheduler
+
+''' <summary>
+''' Alarms as the main window rings them: its alarm timer (Tmr알람) runs over today's alarm grid and
+''' opens frmAlarm when an alarm's second comes. A schedule's alarm and a daily alarm saved through
+''' frmmailalarm, each due two seconds ahead, on a copy of the shipped data file.
+''' </summary>
+Public Class AlarmTests
+    Implements IDisposable
+
+    Private ReadOnly m_dir As String
+    Private ReadOnly m_상자 As New MessageBoxWatch
+
+    Public Sub New()
+        m_dir = Path.Combine(Path.GetTempPath(), "fsalarm_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(m_dir)
+        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
+        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+        mdl1.DbOpen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As frmAlarm In Application.OpenForms.OfType(Of frmAlarm)().ToArray()
+            f.Close()
+        Next
+        ' The main window's alarm timer stops with it.
+        FreeScheduler.My.MyProject.Forms.frmMain = Nothing
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        m_상자.Dispose()
+        Directory.Delete(m_dir, True)
+    End Sub
+
+    ''' <summary>Lets the main window's timers run until frmAlarm is shown (10 s at most).</summary>
+    Private Shared Function 알람창() As frmAlarm
+        Dim 끝 As Date = Now.AddSeconds(10)
+        Do While Now < 끝
+            Application.DoEvents()
+            Dim a As frmAlarm = Application.OpenForms.OfType(Of frmAlarm)().FirstOrDefault()
+            If a IsNot Nothing AndAlso a.Visible Then Return a
+            Threading.Thread.Sleep(20)
+        Loop
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub 일정의_알람시각에_알람창이_그일정을_보여줌()
+        Dim 메인 As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
+        Dim 때 As Date = Now.AddSeconds(2)
+        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & Format(때, "yyyyMMdd") & "','" & Format(때, "HHmmss") & "','235900','0','거래처 방문',' ','i0','0','9','0','0','1','0','0','-16777216','0','20240101090000','0','0')")
+        Dim id As String = Trim(Str(mdl1.db.ExecuteScalar("select max(f_id) from T_Task")))
+        mdl1.db.ExecuteNonQuery("insert into T_Halalarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리) values (" & id & ",'" & Format(때, "yyyyMMddHHmmss") & "','0000','기본소리')")
+        메인.grd오늘알람조회()
+
+        Dim a As frmAlarm = 알람창()
+
+        Assert.Empty(m_상자.Texts)
+        Assert.NotNull(a)
+        Assert.Equal("거래처 방문", a.Lbl내용.Text)
+        Assert.Equal(1, a.grdAlarm.Rows.Count)
+        Assert.Equal("일정", a.grdAlarm.Item(5, 0).Value)
+    End Sub
+
+    <Fact>
+    Public Sub 저장한_매일의알람이_그시각에_울림()
+        Dim 메인 As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
+        Dim 때 As Date
+        Dim f As New frmmailalarm
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               때 = Now.AddSeconds(2)
+                               f.chk사용1.Checked = True
+                               f.txt내용1.Text = "약 먹기"
+                               For Each c As CheckBox In {f.chk일1, f.chk월1, f.chk화1, f.chk수1, f.chk목1, f.chk금1, f.chk토1}
+                                   c.Checked = True
+                               Next
+                               f.dtp시간a1.Value = 때
+                               f.dtp시간a1.Checked = True
+                               f.btn저장.PerformClick()
+                           End Sub
+        t.Start()
+        f.ShowDialog()
+        Assert.Equal(Format(때, "HHmmss"), mdl1.db.ExecuteScalar("select f_시분초1 from T_Mailalarm where f_순서 = '1' and f_사용 = '1'"))
+
+        Dim a As frmAlarm = 알람창()
+
+        Assert.Empty(m_상자.Texts)
+        Assert.NotNull(a)
+        Assert.Equal("약 먹기", a.Lbl내용.Text)
+        Assert.Equal("매일의알람", a.grdAlarm.Item(5, 0).Value)
+    End Sub
+
+End Class

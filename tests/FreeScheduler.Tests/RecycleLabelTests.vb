@@ -1,0 +1,99 @@
+Imports FreeScheduler
+
+''' <summary>
+''' The recycle bin (frmRecycle) restoring one deleted schedule and purging another, each question
+''' answered 예 by MessageBoxWatch, and the address book's label print (frmLabelPrint) handing the
+''' contacts selected in frmJusoMain to frmReport. Each test works on a copy of the shipped data file.
+''' </summary>
+Public Class RecycleLabelTests
+    Implements IDisposable
+
+    Private ReadOnly m_dir As String
+    Private ReadOnly m_상자 As New MessageBoxWatch
+
+    Public Sub New()
+        m_dir = Path.Combine(Path.GetTempPath(), "fsrecycle_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(m_dir)
+        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
+        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+        mdl1.DbOpen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        FreeScheduler.My.MyProject.Forms.frmMain = Nothing
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        m_상자.Dispose()
+        Directory.Delete(m_dir, True)
+    End Sub
+
+    Private Shared Function 지운일정(ByVal 내용 As String) As String
+        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('20240110','0930','1030','0','" & 내용 & "',' ','i0','0','9','0','0','0','0','0','-16777216','0','20240101090000','20240105120000','0')")
+        Return Trim(Str(mdl1.db.ExecuteScalar("select max(f_id) from T_Task")))
+    End Function
+
+    Private Shared Sub 행선택(ByVal g As DataGridView, ByVal 열 As Integer, ByVal 값 As String)
+        g.ClearSelection()
+        g.Rows.Cast(Of DataGridViewRow)().First(Function(r) Trim(r.Cells(열).Value & "") = 값).Selected = True
+    End Sub
+
+    <Fact>
+    Public Sub 휴지통에서_하나는_복원되고_하나는_영구삭제됨()
+        Dim 복원id As String = 지운일정("복원할 일정"), 삭제id As String = 지운일정("지울 일정")
+        Using f As New frmRecycle
+            f.GrdRecycle조회()
+            Assert.Equal(2, f.GrdRecycle.Rows.Count)
+            ' btn복원 and btnDel call these two.
+            행선택(f.GrdRecycle, 0, 복원id)
+            f.sub복원()
+            행선택(f.GrdRecycle, 0, 삭제id)
+            f.Sub삭제()
+            Assert.Equal(0, f.GrdRecycle.Rows.Count)
+        End Using
+        ' The two questions, each answered 예, and no error.
+        Assert.Equal({"복원하시겠습니까?", "삭제하시겠습니까?"}, m_상자.Texts.Select(Function(t) t.Split(CChar(vbLf)).Last()).ToArray())
+        Assert.Equal("0", mdl1.db.ExecuteScalar("select f_삭제여부 from T_Task where f_id = " & 복원id))
+        Assert.Equal(0, mdl1.db.ExecuteScalar("select count(f_id) from T_Task where f_id = " & 삭제id))
+    End Sub
+
+    <Fact>
+    Public Sub 라벨인쇄는_선택한_주소록을_라벨주소와_함께_보고서로_넘김()
+        ' f_라벨인쇄회사 '1' labels the company address, '0' the home one.
+        For Each c As String() In {New String() {"홍길동", "1"}, New String() {"김철수", "0"}, New String() {"이영희", "1"}}
+            mdl1.db.ExecuteNonQuery("insert into T_Juso (f_그룹,f_입력일,f_수정일,f_성명,f_직책,f_회사명,f_부서,f_회사전화,f_자택전화,f_휴대폰,f_팩스,f_홈페이지,f_이메일,f_생일,f_기념일,f_생일음력,f_기념일음력,f_라벨인쇄회사,f_라벨인쇄존칭,f_주소전환회사,f_회사우편,f_회사주소1,f_회사주소2,f_자택우편,f_자택주소1,f_자택주소2,f_사용자1,f_사용자2,f_사용자3,f_사용자4,f_사용자5,f_사용자6,f_메모,f_특기연결1,f_특기연결2,f_사진주소,f_삭제여부) values " &
+                "('j1','20240101','20240101','" & c(0) & "','과장','한빛','','','','','','','','','','0','0','" & c(1) & "','님','1','04520','서울시 중구','" & c(0) & " 회사','48094','부산시 해운대구','" & c(0) & " 집','','','','','','','','','','','0')")
+        Next
+        Dim 주소록 As frmJusoMain = FreeScheduler.My.MyProject.Forms.frmJusoMain
+        주소록.Show()
+        Application.DoEvents()
+        행선택(주소록.GrdJuso, 1, "홍길동")
+        주소록.GrdJuso.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(1).Value = "김철수").Selected = True
+
+        Dim 행 As DataTable = Nothing
+        Dim lp As New frmLabelPrint
+        Dim 인쇄 As New Timer With {.Interval = 200}
+        AddHandler 인쇄.Tick, Sub()
+                                인쇄.Stop()
+                                ' frmReport shows as a modal dialog here; the label dialog closes after it.
+                                lp.btn인쇄.PerformClick()
+                                lp.Close()
+                            End Sub
+        Dim 보기 As New Timer With {.Interval = 200}
+        AddHandler 보기.Tick, Sub()
+                                Dim r As frmReport = Application.OpenForms.OfType(Of frmReport)().FirstOrDefault()
+                                If r Is Nothing Then Return
+                                보기.Stop()
+                                행 = CType(r.ReportViewer1.LocalReport.DataSources(0).Value, DataTable)
+                                r.Close()
+                            End Sub
+        인쇄.Start()
+        보기.Start()
+        lp.ShowDialog()
+        FreeScheduler.My.MyProject.Forms.frmJusoMain = Nothing
+
+        Assert.Empty(m_상자.Texts)
+        Assert.Equal({"김철수|48094|부산시 해운대구|김철수 집|", "홍길동|04520|서울시 중구|홍길동 회사|한빛"},
+                     행.Rows.Cast(Of DataRow)().Select(Function(d) String.Join("|", d("성명"), d("우편번호"), d("주소1"), d("주소2"), d("회사명"))).ToArray())
+    End Sub
+
+End Class
