@@ -1,0 +1,170 @@
+Imports FreeScheduler
+
+''' <summary>
+''' The start and the options: data file 2 chosen in frmFileSel opens the program on it; a setting
+''' saved in frmOption (INI and T_Option) and a password set there are what the start reads and
+''' asks (frmMain's Load / MainSijak, frmLogin). Each test works on copies of the shipped data file
+''' and on its own INI file.
+''' </summary>
+Public Class StartOptionsTests
+    Implements IDisposable
+
+    Private ReadOnly m_시작 As New 프로그램("fsstart_")
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_시작.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub 자료파일2를_고르면_그파일로_열린다()
+        Dim 파일2 As String = m_시작.자료파일("2", "둘째")
+        m_시작.시작(m_시작.자료파일("3", "셋째"))
+        Dim 메인 As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
+        Assert.StartsWith("셋째프리스케줄러", 메인.Text)
+
+        Dim f As New frmFileSel
+        프로그램.보이면(Sub()
+                        f.rbtnUser2.Checked = True
+                        f.txtUser2.Text = 파일2
+                        f.BtnOk.PerformClick()
+                    End Sub)
+        f.ShowDialog()
+
+        Assert.Equal("2", mdl1.ReadIni(mdl1.IniFileName, "fsched", "fsDbPathStart", ""))
+        Assert.Equal(파일2, mdl1.ReadIni(mdl1.IniFileName, "fsched", "fsDbPath2", ""))
+        Assert.Equal(파일2, mdl1.DbFile_Path)
+        Assert.StartsWith("둘째프리스케줄러", 메인.Text)
+        Assert.True(메인.MMnu자료파일2.Checked)
+        Assert.True(메인.EditMenu.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub 옵션에서_저장한_설정과_암호를_시작때_읽는다()
+        Dim 파일 As String = m_시작.자료파일("1", "")
+        Dim f As New frmOption
+        프로그램.보이면(Sub()
+                        f.rbtn일별시작.Checked = True      ' T_Option f_첫화면
+                        f.cmb일별fontsize.Text = "12"      ' INI fontsize일별
+                        f.TabControl1.SelectedTab = f.TPage4
+                        f.txtpass2.Text = "열쇠"
+                        f.txtpass3.Text = "열쇠"
+                        f.btnPass.PerformClick()
+                        f.BtnOk.PerformClick()
+                    End Sub)
+        f.ShowDialog(Nothing, 0)
+        mdl1.DbClose()
+
+        ' The start asks for the password: a wrong one is refused, the right one lets it go on.
+        Dim 틀린답거절 As Boolean = False
+        Dim 로그인 As New Timer With {.Interval = 200}
+        AddHandler 로그인.Tick, Sub()
+                                 Dim l As frmLogin = Application.OpenForms.OfType(Of frmLogin).FirstOrDefault()
+                                 If l Is Nothing Then Return
+                                 로그인.Stop()
+                                 Dim 물음 As Integer = m_시작.답한창.Count
+                                 l.txtPass.Text = "틀림"
+                                 l.OK.PerformClick()
+                                 틀린답거절 = Not mdl1.blnPass_Plag AndAlso l.Visible AndAlso m_시작.답한창.Count = 물음 + 1
+                                 l.txtPass.Text = "열쇠"
+                                 l.OK.PerformClick()
+                             End Sub
+        로그인.Start()
+        m_시작.시작(파일)
+        로그인.Stop()
+
+        Assert.True(틀린답거절)
+        Assert.Equal("에러메시지", m_시작.답한창.Last())
+        Assert.True(mdl1.blnPass_Plag)
+        Assert.True(FreeScheduler.My.MyProject.Forms.frmMain.EditMenu.Enabled)
+        Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
+        Assert.True(일별.Visible)
+        Assert.Equal(12.0F, 일별.Grd할일.Font.Size)
+    End Sub
+
+End Class
+
+''' <summary>
+''' The program as it starts (frmMain shown, its Load reading the INI and opening the data file),
+''' on copies of the shipped data file and an INI file of its own in a temporary folder. Message
+''' boxes are answered Yes / OK and their captions kept.
+''' </summary>
+Friend NotInheritable Class 프로그램
+    Implements IDisposable
+
+    Private ReadOnly m_ini As String = mdl1.IniFileName
+    Private ReadOnly m_답 As New Timer With {.Interval = 200}
+    Public ReadOnly 폴더 As String
+    Public ReadOnly 답한창 As New List(Of String)
+
+    Public Sub New(ByVal 이름 As String)
+        폴더 = Path.Combine(Path.GetTempPath(), 이름 & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(폴더)
+        mdl1.IniFileName = 폴더 & "\fschedset.ini"
+        mdl1.WriteIni(mdl1.IniFileName, "fsched", "str자동백업폴더", 폴더)
+        AddHandler m_답.Tick, Sub()
+                                 For Each m As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                     If m.GetType().Name.Contains("MessageBox") Then
+                                         답한창.Add(m.Text)
+                                         Dim 예 = m.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Yes" OrElse b.Text = "OK")
+                                         If 예 Is Nothing Then m.Close() Else 예.PerformClick()
+                                     End If
+                                 Next
+                             End Sub
+        m_답.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_답.Stop()
+        For Each f As Form In {FreeScheduler.My.MyProject.Forms.frmDaily, FreeScheduler.My.MyProject.Forms.frmWeekly, FreeScheduler.My.MyProject.Forms.frmMonthly}
+            f.Close()
+        Next
+        FreeScheduler.My.MyProject.Forms.frmMain.Hide()
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        mdl1.Bln_DB처음연결 = False
+        mdl1.IniFileName = m_ini
+        Directory.Delete(폴더, True)
+    End Sub
+
+    ''' <summary>A copy of the shipped data file in its own folder, left open, with a scheduler
+    ''' name; today's exit date keeps the start from its once-a-day web visit.</summary>
+    Public Function 자료파일(ByVal 번호 As String, ByVal 이름 As String) As String
+        Dim 파일 As String = Path.Combine(폴더, 번호, "fsched.mdb")
+        Directory.CreateDirectory(Path.GetDirectoryName(파일))
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), 파일)
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        mdl1.DbFile_Path = 파일
+        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & 파일 & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+        mdl1.DbOpen()
+        mdl1.db.ExecuteNonQuery("update T_Option set f_스케줄러이름 = '" & 이름 & "', f_프로그램종료일자 = '" & Format(Now, "yyyyMMdd") & "000000'")
+        Return 파일
+    End Function
+
+    ''' <summary>Starts the program on 파일 as data file 3: frmMain's Load the first time, then the
+    ''' same MainSijak that Load runs.</summary>
+    Public Sub 시작(ByVal 파일 As String)
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPathStart", "3")
+        mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPath3", 파일)
+        Dim 메인 As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
+        If 메인.Created Then
+            mdl1.DbFile_Path = 파일
+            mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & 파일 & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+            메인.Show()
+            메인.MainSijak()
+        Else
+            메인.Show()
+        End If
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Runs 채우기 once the dialog about to open is shown.</summary>
+    Public Shared Sub 보이면(ByVal 채우기 As Action)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               채우기()
+                           End Sub
+        t.Start()
+    End Sub
+
+End Class
