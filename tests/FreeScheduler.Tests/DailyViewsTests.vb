@@ -1,0 +1,99 @@
+Imports FreeScheduler
+
+''' <summary>
+''' The views as the program shows them once started (StartOptionsTests' 프로그램): the daily view's
+''' day (schedules, todos, special days) and its day and month memos written through frmDayMemo;
+''' the weekly and monthly views' Excel export. Each test works on a copy of the shipped data file.
+''' </summary>
+Public Class DailyViewsTests
+    Implements IDisposable
+
+    Private ReadOnly m_시작 As New 프로그램("fsdaily_")
+    Private ReadOnly m_파일 As String
+
+    Public Sub New()
+        m_파일 = m_시작.자료파일("1", "")
+        For Each 일정 In {"20300304|0930|아침 회의", "20300304|1400|오후 점검", "20300306|1000|목요 보고"}
+            Dim v = 일정.Split("|"c)
+            mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & v(0) & "','" & v(1) & "00','" & v(1) & "00','0','" & v(2) & "',' ','i0','0','9','0','0','0','0','0','-16777216','0','20300101090000','0','0')")
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_시작.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub 일별보기는_그날의_일정_추진_특기와_일메모_월메모를_보여준다()
+        mdl1.db.ExecuteNonQuery("insert into T_TodoTask (f_추진내용,f_카테고리,f_시작일시,f_예정일시,f_완료일시,f_완료,f_상태,f_우선순위,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부) values ('보고서 쓰기','t0','20300301090000','20300310090000','','0','0','5','0','0','-16777216','0','20300301090000','0')")
+        mdl1.db.ExecuteNonQuery("insert into T_Holiday (f_년월일,f_시분초,f_특기내용,f_음력,f_반복,f_주순서,f_요일,f_카테고리,f_이전예고일,f_이후예고일,f_특기연결1,f_특기연결2,f_주년표시,f_알람구분,f_알람예고일,f_글자색,f_글자굵게,f_글자색여부,f_삭제여부) values ('20300304','000000','창립 기념일','0','0','0','9','h0','0','0','','','0','0','0','-16777216','0','0','0')")
+        mdl1.db.ExecuteNonQuery("update T_Option set f_첫화면 = '일별'")
+        m_시작.시작(m_파일)
+        Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
+        일별.MCalen.SetDate(New Date(2030, 3, 4))
+        Application.DoEvents()
+
+        Dim 칸 = Function(g As DataGridView) Enumerable.Range(0, g.RowCount).SelectMany(Function(r) Enumerable.Range(0, g.ColumnCount).Select(Function(c) CStr(g.Item(c, r).Value & ""))).ToList()
+        Assert.Equal(2, 일별.Grd할일.RowCount)
+        Assert.Contains("아침 회의", 칸(일별.Grd할일))
+        Assert.Contains("오후 점검", 칸(일별.Grd할일))
+        Assert.Contains(칸(일별.Grd추진사항), Function(s) s.Contains("보고서 쓰기"))
+        Assert.Contains(칸(일별.Grd특기사항), Function(s) s.Contains("창립 기념일"))
+
+        ' The day memo, then the month memo, each written in frmDayMemo and saved.
+        For Each 메뉴 In {일별.Mnu일메모추가, 일별.Mnu월메모추가}
+            메뉴.PerformClick()
+            Dim 메모 As frmDayMemo = FreeScheduler.My.MyProject.Forms.frmDayMemo
+            Application.DoEvents()
+            메모.txtMemo.Text = 메모.Text & " 내용"
+            메모.tbtn저장.PerformClick()
+            메모.Close()
+            Application.DoEvents()
+        Next
+        Assert.Equal("일메모 내용", mdl1.db.ExecuteScalar("select f_일메모 from T_Daymemo where f_년월일 = '20300304' and f_삭제여부 = '0'"))
+        Assert.Equal("월메모 내용", mdl1.db.ExecuteScalar("select f_월메모 from T_Monthmemo where f_년월 = '203003' and f_삭제여부 = '0'"))
+        Assert.EndsWith(vbCrLf & "일메모 내용", 일별.txt일별메모.Text)
+        Assert.EndsWith(vbCrLf & "월메모 내용", 일별.txt월별메모.Text)
+    End Sub
+
+    ''' <summary>The texts of the cells right below each cell that holds 날 (a day number), in the
+    ''' workbook a view's Excel export wrote.</summary>
+    Private Shared Function 날아래(ByVal 파일 As String, ByVal 날 As String) As List(Of String)
+        Dim 결과 As New List(Of String)
+        Using fs As New FileStream(파일, FileMode.Open, FileAccess.Read)
+            Dim sh = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+            For r As Integer = 0 To sh.LastRowNum - 1
+                If sh.GetRow(r) Is Nothing Then Continue For
+                For Each c In sh.GetRow(r).Cells
+                    If c.ToString() = 날 Then 결과.Add(If(sh.GetRow(r + 1)?.GetCell(c.ColumnIndex)?.ToString(), ""))
+                Next
+            Next
+        End Using
+        Return 결과
+    End Function
+
+    <Fact>
+    Public Sub 주별_월별보기의_엑셀은_일정을_그날아래에_담는다()
+        m_시작.시작(m_파일)
+        Dim 주별 As frmWeekly = FreeScheduler.My.MyProject.Forms.frmWeekly
+        주별.Show()
+        주별.WeekCalen.SetDate(New Date(2030, 3, 4))
+        Application.DoEvents()
+        주별.MnuExcel.PerformClick()
+        Dim 월별 As frmMonthly = FreeScheduler.My.MyProject.Forms.frmMonthly
+        월별.Show()
+        월별.DtpMdate.Focus()        ' the picker takes focus before a pick, as when the user opens it
+        월별.DtpMdate.Value = New Date(2030, 3, 4)
+        Application.DoEvents()
+        월별.MnuExcel.PerformClick()
+
+        For Each 파일 In {"주간보기.xls", "월간보기.xls"}
+            Dim 경로 As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "report", 파일)
+            Dim 사흘 = 날아래(경로, "04"), 엿새 = 날아래(경로, "06")
+            File.Delete(경로)
+            Assert.Contains(사흘, Function(s) s.StartsWith("▶") AndAlso s.Contains("아침 회의") AndAlso s.Contains(vbLf & "▶") AndAlso s.Contains("오후 점검") AndAlso Not s.Contains("목요 보고"))
+            Assert.Contains(엿새, Function(s) s.StartsWith("▶") AndAlso s.Contains("목요 보고"))
+        Next
+    End Sub
+
+End Class
