@@ -41,6 +41,7 @@ Public Class StartOptionsTests
     <Fact>
     Public Sub 옵션에서_저장한_설정과_암호를_시작때_읽는다()
         Dim 파일 As String = m_시작.자료파일("1", "")
+        m_시작.시작(파일)
         Dim f As New frmOption
         프로그램.보이면(Sub()
                         f.rbtn일별시작.Checked = True      ' T_Option f_첫화면
@@ -52,7 +53,6 @@ Public Class StartOptionsTests
                         f.BtnOk.PerformClick()
                     End Sub)
         f.ShowDialog(Nothing, 0)
-        mdl1.DbClose()
 
         ' The start asks for the password: a wrong one is refused, the right one lets it go on.
         Dim 틀린답거절 As Boolean = False
@@ -115,12 +115,8 @@ Friend NotInheritable Class 프로그램
 
     Public Sub Dispose() Implements IDisposable.Dispose
         m_답.Stop()
-        For Each f As Form In {FreeScheduler.My.MyProject.Forms.frmDaily, FreeScheduler.My.MyProject.Forms.frmWeekly, FreeScheduler.My.MyProject.Forms.frmMonthly}
-            f.Close()
-        Next
-        FreeScheduler.My.MyProject.Forms.frmMain.Hide()
+        메인닫기()
         If mdl1.Db_Open_Plag Then mdl1.DbClose()
-        mdl1.Bln_DB처음연결 = False
         mdl1.IniFileName = m_ini
         Directory.Delete(폴더, True)
     End Sub
@@ -139,22 +135,27 @@ Friend NotInheritable Class 프로그램
         Return 파일
     End Function
 
-    ''' <summary>Starts the program on 파일 as data file 3: frmMain's Load the first time, then the
-    ''' same MainSijak that Load runs.</summary>
+    ''' <summary>Starts the program on 파일 as data file 3: a new main window, whose Load reads the
+    ''' INI, opens the file and runs MainSijak.</summary>
     Public Sub 시작(ByVal 파일 As String)
         If mdl1.Db_Open_Plag Then mdl1.DbClose()
         mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPathStart", "3")
         mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPath3", 파일)
+        메인닫기()
         Dim 메인 As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
-        If 메인.Created Then
-            mdl1.DbFile_Path = 파일
-            mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & 파일 & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-            메인.Show()
-            메인.MainSijak()
-        Else
-            메인.Show()
-        End If
+        메인.Show()
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>Ends the main window and its views without the exit's own work (Bln_DB처음연결
+    ''' cleared), so that the next start makes a new one.</summary>
+    Private Shared Sub 메인닫기()
+        mdl1.Bln_DB처음연결 = False
+        For Each f As Form In FreeScheduler.My.MyProject.Forms.frmMain.MdiChildren
+            f.Close()
+            f.Dispose()
+        Next
+        FreeScheduler.My.MyProject.Forms.frmMain = Nothing
     End Sub
 
     ''' <summary>Runs 채우기 once the dialog about to open is shown.</summary>
