@@ -238,10 +238,10 @@ Partial Public Class frmOption
             '시스템트레이 알람설정값 다시 읽어오기 및 알람 조회
             frmMain.grd오늘알람조회()
 
-            ' With no MDI child open, ac is Nothing and ac.Name raises, landing in the Catch below
-            ' after the database, settings file and registry are already written.
+            ' With no MDI child open there is no view to refresh.
             Dim ac As Form
             ac = frmMain.ActiveMdiChild
+            If ac Is Nothing Then Exit Try
             If ac.Name = "frmDaily" Then
                 Opt수정일별 = False
                 frmDaily.Grd특기사항.BackgroundColor = lbl배경색일특기.BackColor

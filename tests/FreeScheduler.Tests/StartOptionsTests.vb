@@ -42,6 +42,7 @@ Public Class StartOptionsTests
     Public Sub 옵션에서_저장한_설정과_암호를_시작때_읽는다()
         Dim 파일 As String = m_시작.자료파일("1", "")
         m_시작.시작(파일)
+        FreeScheduler.My.MyProject.Forms.frmMonthly.Close() ' the options are saved with no view open
         Dim f As New frmOption
         프로그램.보이면(Sub()
                         f.rbtn일별시작.Checked = True      ' T_Option f_첫화면
@@ -73,7 +74,7 @@ Public Class StartOptionsTests
         로그인.Stop()
 
         Assert.True(틀린답거절)
-        Assert.Equal("에러메시지", m_시작.답한창.Last())
+        Assert.Equal({"FreeScheduler", "에러메시지"}, m_시작.답한창) ' the change asked, the wrong password refused
         Assert.True(mdl1.blnPass_Plag)
         Assert.True(FreeScheduler.My.MyProject.Forms.frmMain.EditMenu.Enabled)
         Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
