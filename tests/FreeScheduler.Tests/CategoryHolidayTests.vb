@@ -1,0 +1,93 @@
+Imports FreeScheduler
+
+''' <summary>
+''' Categories (frmCategori from the main window's menu) and special days (frmHolidayadd from the
+''' daily view's 특기사항 관리), with the daily view open, on a copy of the shipped data file.
+''' </summary>
+Public Class CategoryHolidayTests
+    Implements IDisposable
+
+    Private ReadOnly m_dir As String
+    Private ReadOnly m_답 As 대화응답
+    Private ReadOnly m_주창 As frmMain
+    Private ReadOnly m_일별 As frmDaily
+
+    Public Sub New()
+        m_dir = Path.Combine(Path.GetTempPath(), "fscatg_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(m_dir)
+        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
+        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+        mdl1.DbOpen()
+        m_답 = New 대화응답()
+        m_주창 = m_답.주창()
+        m_일별 = FreeScheduler.My.MyProject.Forms.frmDaily
+        m_일별.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_일별.Close()
+        m_답.Dispose()
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        Directory.Delete(m_dir, True)
+    End Sub
+
+    <Fact>
+    Public Sub 일정카테고리_추가_이름변경_사용중삭제거부()
+        Dim 코드 As String = Nothing
+        대화응답.열리면(Of frmCategori)(Sub(f)
+                                    m_답.입력.Enqueue("출장")
+                                    f.btn추가.PerformClick()
+                                    코드 = mdl1.db.ExecuteScalar("select f_코드 from T_Categori where f_소속 = '일정' and f_이름 = '출장'")
+                                    ' The new row is the selected one: renamed, then given a schedule.
+                                    m_답.입력.Enqueue("해외 출장")
+                                    f.btn이름변경.PerformClick()
+                                    mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('20300105','0930','1030','0','파리 방문',' ','" & 코드 & "','0','9','0','0','0','0','0','-16777216','0','20300101090000','0','0')")
+                                    m_답.메시지수 = 0
+                                    f.btn삭제.PerformClick()
+                                    f.btn닫기.PerformClick()
+                                End Sub)
+        m_주창.Mnu일정카테고리.PerformClick()
+
+        Assert.StartsWith("i", 코드)
+        Assert.Equal("해외 출장", mdl1.db.ExecuteScalar("select f_이름 from T_Categori where f_소속 = '일정' and f_코드 = '" & 코드 & "'"))
+        Assert.Equal(0, mdl1.db.ExecuteScalar("select count(f_id) from T_Categori where f_이름 = '출장'"))
+        ' Refused with one message, no confirmation asked.
+        Assert.Equal(1, m_답.메시지수)
+    End Sub
+
+    <Fact>
+    Public Sub 양력과_음력_특기사항은_그날에_보이고_빈내용은_거부된다()
+        대화응답.열리면(Of frmHoliday)(Sub(h)
+                                   대화응답.열리면(Of frmHolidayadd)(Sub(f)
+                                                                 f.btn저장.PerformClick()
+                                                                 f.txt특기사항내용.Text = "창립 기념일"
+                                                                 f.Opt한해만적용.PerformClick()
+                                                                 f.dtp한해만적용.Value = New Date(2030, 3, 15)
+                                                                 f.btn저장.PerformClick()
+                                                                 f.txt특기사항내용.Text = "추석 성묘"
+                                                                 f.Opt매년반복.PerformClick()
+                                                                 f.dtp고정된날.Value = New Date(2024, 8, 15)
+                                                                 f.chk매년음력.Checked = True
+                                                                 f.btn저장.PerformClick()
+                                                                 f.btn닫기.PerformClick()
+                                                             End Sub)
+                                   h.btn추가.PerformClick()
+                                   h.btn닫기.PerformClick()
+                               End Sub)
+        m_일별.Mnu특기사항관리.PerformClick()
+
+        ' The empty save was refused before its confirmation; each of the two saves asked one.
+        Assert.Equal(3, m_답.메시지수)
+        Assert.Equal(2, mdl1.db.ExecuteScalar("select count(f_id) from T_Holiday where f_특기내용 in ('창립 기념일','추석 성묘')"))
+        Assert.Equal(0, mdl1.db.ExecuteScalar("select count(f_id) from T_Holiday where trim(f_특기내용) = ''"))
+        m_일별.MCalen.SetDate(New Date(2030, 3, 15))
+        Assert.Contains(m_일별.Grd특기사항.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "창립 기념일")
+        ' 2024.9.17 is the 15th of the 8th lunar month.
+        m_일별.MCalen.SetDate(New Date(2024, 9, 17))
+        Assert.Contains(m_일별.Grd특기사항.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "추석 성묘")
+        Assert.DoesNotContain(m_일별.Grd특기사항.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "창립 기념일")
+    End Sub
+
+End Class

@@ -1,0 +1,242 @@
+Imports FreeScheduler
+
+''' <summary>
+''' Todos (frmTodoadd from the daily view's menu), the text memo (frmTxtmemo) that writes a link
+''' file, and a locked memo in the memo manager (frmMemo), each on a copy of the shipped data file.
+''' </summary>
+Public Class TodoMemoTests
+    Implements IDisposable
+
+    Private ReadOnly m_dir As String
+    Private ReadOnly m_답 As 대화응답
+
+    Public Sub New()
+        m_dir = Path.Combine(Path.GetTempPath(), "fstodo_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(m_dir)
+        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
+        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+        mdl1.DbOpen()
+        m_답 = New 대화응답()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_답.Dispose()
+        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        Directory.Delete(m_dir, True)
+    End Sub
+
+    <Fact>
+    Public Sub 추진사항_저장_완료_삭제()
+        m_답.주창()
+        Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
+        일별.Show()
+        Application.DoEvents()
+
+        대화응답.열리면(Of frmTodoadd)(Sub(f)
+                                  f.txt추진내용.Text = "보고서 제출"
+                                  f.btn저장.PerformClick()
+                              End Sub)
+        일별.Mnu추진추가.PerformClick()
+        Assert.Equal("0", mdl1.db.ExecuteScalar("select f_완료 from T_TodoTask where f_추진내용 = '보고서 제출'"))
+        Dim 행 = 일별.Grd추진사항.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(3).Value) = "보고서 제출")
+
+        일별.Grd추진사항.ClearSelection()
+        행.Selected = True
+        대화응답.열리면(Of frmTodoadd)(Sub(f)
+                                  f.cmb상태.SelectedIndex = 2 ' 완료됨
+                                  f.btn저장.PerformClick()
+                              End Sub)
+        일별.Mnu추진수정.PerformClick()
+        Dim dr = mdl1.db.ExecuteReader("select f_상태, f_완료, f_완료일시 from T_TodoTask where f_추진내용 = '보고서 제출'")
+        Assert.True(dr.Read())
+        Assert.Equal("100", dr("f_상태"))
+        Assert.Equal("1", dr("f_완료"))
+        Assert.Equal(14, CStr(dr("f_완료일시")).Length)
+        dr.Close()
+
+        일별.Grd추진사항.ClearSelection()
+        일별.Grd추진사항.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(3).Value) = "보고서 제출").Selected = True
+        일별.Mnu추진삭제.PerformClick()
+        Assert.NotEqual("0", mdl1.db.ExecuteScalar("select f_삭제여부 from T_TodoTask where f_추진내용 = '보고서 제출'"))
+        Assert.DoesNotContain(일별.Grd추진사항.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(3).Value) = "보고서 제출")
+        일별.Close()
+    End Sub
+
+    <Fact>
+    Public Sub 빈_추진사항은_저장되지_않는다()
+        m_답.주창()
+        Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
+        일별.Show()
+        Application.DoEvents()
+        Dim 닫힘 As Boolean
+        대화응답.열리면(Of frmTodoadd)(Sub(f)
+                                  f.txt추진내용.Text = "   "
+                                  f.btn저장.PerformClick()
+                                  ' Refused with a message; the dialog stays open until closed.
+                                  닫힘 = f.IsDisposed
+                                  f.btn닫기.PerformClick()
+                              End Sub)
+        일별.Mnu추진추가.PerformClick()
+        Assert.False(닫힘)
+        Assert.Equal(1, m_답.메시지수)
+        Assert.Equal(0, mdl1.db.ExecuteScalar("select count(f_id) from T_TodoTask"))
+        일별.Close()
+    End Sub
+
+    <Fact>
+    Public Sub 메모장링크는_파일로_쓰여_추진사항에_걸린다()
+        m_답.주창()
+        Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
+        일별.Show()
+        Application.DoEvents()
+        Dim 파일 As String = Path.Combine(m_dir, "회의록.txt")
+        m_답.파일이름.Enqueue(파일)
+        대화응답.열리면(Of frmTodoadd)(Sub(f)
+                                  대화응답.열리면(Of frmTxtmemo)(Sub(m)
+                                                                  m.txt메모.Text = "안건 1" & vbCrLf & "안건 2"
+                                                                  m.btn저장.PerformClick()
+                                                              End Sub)
+                                  f.btn메모장.PerformClick()
+                                  f.txt추진내용.Text = "회의 준비"
+                                  f.btn저장.PerformClick()
+                              End Sub)
+        일별.Mnu추진추가.PerformClick()
+        Assert.Equal("안건 1" & vbCrLf & "안건 2", File.ReadAllText(파일, System.Text.Encoding.Default))
+        Dim id = mdl1.db.ExecuteScalar("select f_id from T_TodoTask where f_추진내용 = '회의 준비'")
+        Assert.Equal(파일, mdl1.db.ExecuteScalar("select f_링크 from T_Link where f_구분 = '추진' and f_코드 = '" & id & "'"))
+        일별.Close()
+    End Sub
+
+    <Fact>
+    Public Sub 암호화저장한_메모는_잠겨_저장되고_비밀번호로_열린다()
+        ' The password as the options set it, and the memo manager's 암호인증 on.
+        대화응답.열리면(Of frmOption)(Sub(o)
+                                  o.txtpass2.Text = "pw1234"
+                                  o.txtpass3.Text = "pw1234"
+                                  o.btnPass.PerformClick()
+                                  o.Close()
+                              End Sub)
+        FreeScheduler.My.MyProject.Forms.frmOption.ShowDialog(Nothing, 5)
+        mdl1.db.ExecuteNonQuery("update T_JusoOption set f_메모인증여부 = '1'")
+
+        Dim 메모 As frmMemo = FreeScheduler.My.MyProject.Forms.frmMemo
+        메모.Show()
+        Application.DoEvents()
+        메모.TreeView1.SelectedNode = 메모.TreeView1.Nodes.Find("G1", True)(0)
+        대화응답.열리면(Of frmMemoAdd)(Sub(a)
+                                   a.txtMemo.Text = "잠긴 메모"
+                                   a.btnOk.PerformClick()
+                               End Sub)
+        메모.tbtnNewmemo.PerformClick()
+        ' Latin text: Mono's RichTextBox writes a Hangul character into its RTF as \' and four hex
+        ' digits, which it reads back as other characters.
+        메모.rtxtMemo.Text = "Safe code 2580"
+        메모.chk암호화.Checked = True
+        메모.tlsSave.PerformClick()
+        메모.Close()
+
+        Dim dr = mdl1.db.ExecuteReader("select f_본문, f_비밀글 from T_Memo where f_제목 = '잠긴 메모'")
+        Assert.True(dr.Read())
+        Assert.Equal("1", dr("f_비밀글"))
+        Assert.DoesNotContain("2580", CStr(dr("f_본문")))
+        Assert.DoesNotContain("rtf", CStr(dr("f_본문")))
+        dr.Close()
+
+        ' Opened again, the memo manager shows its last memo once the password is given.
+        Dim 물음 As Boolean
+        대화응답.열리면(Of frmLogin)(Sub(l)
+                                 물음 = True
+                                 l.txtPass.Text = "pw1234"
+                                 l.OK.PerformClick()
+                                 If Not l.IsDisposed Then l.Cancel.PerformClick()
+                             End Sub)
+        메모 = FreeScheduler.My.MyProject.Forms.frmMemo
+        메모.Show()
+        Application.DoEvents()
+        Assert.True(물음)
+        Assert.Equal("잠긴 메모", 메모.txtTitle.Text)
+        Assert.False(메모.lbl보호중.Visible)
+        Assert.Equal("Safe code 2580", 메모.rtxtMemo.Text.TrimEnd())
+        메모.Close()
+    End Sub
+
+End Class
+
+''' <summary>
+''' Answers the modal boxes the program's code raises while a test drives it: a message box with
+''' Yes or OK, an InputBox with the next queued text, the save-file dialog with the next queued name.
+''' </summary>
+Friend Class 대화응답
+    Implements IDisposable
+
+    Public ReadOnly 입력 As New Queue(Of String)
+    Public ReadOnly 파일이름 As New Queue(Of String)
+    Public 메시지수 As Integer
+    Private ReadOnly m_t As New Timer With {.Interval = 150}
+
+    Public Sub New()
+        AddHandler m_t.Tick, AddressOf 응답
+        m_t.Start()
+    End Sub
+
+    Private Sub 응답(ByVal sender As Object, ByVal e As EventArgs)
+        For Each m As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If m.GetType().Namespace <> "System.Windows.Forms" OrElse Not m.Visible Then Continue For
+            Dim 단추 = m.Controls.OfType(Of Button)()
+            If m.GetType().Name = "MessageBoxForm" Then
+                메시지수 += 1
+                단추.First(Function(b) b.Text = "Yes" OrElse b.Text = "OK").PerformClick()
+            ElseIf m.GetType().Name = "DialogForm" AndAlso 파일이름.Count > 0 Then
+                m.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)).Text = 파일이름.Dequeue()
+                단추.First(Function(b) b.Text = "Save").PerformClick()
+            ElseIf m.Controls.OfType(Of TextBox).Count = 1 AndAlso 입력.Count > 0 Then
+                m.Controls.OfType(Of TextBox).First().Text = 입력.Dequeue()
+                단추.First(Function(b) b.Text = "OK").PerformClick()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Runs 할일 once, on the first shown form of type T (a dialog the code opens modally).</summary>
+    Public Shared Sub 열리면(Of T As Form)(ByVal 할일 As Action(Of T))
+        Dim 타이머 As New Timer With {.Interval = 200}
+        AddHandler 타이머.Tick, Sub()
+                                 Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                 If f Is Nothing Then Exit Sub
+                                 타이머.Stop()
+                                 할일(f)
+                             End Sub
+        타이머.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the main window, which the dialogs' refresh reads as frmMain.ActiveMdiChild. Its start
+    ''' is pointed at a missing data file 3, so it opens none (one message) and mdl1 keeps the test's copy.
+    ''' </summary>
+    Public Function 주창() As frmMain
+        Dim 이전 As String = mdl1.ReadIni(mdl1.IniFileName, "fsched", "fsDbPathStart", "")
+        Dim 이전3 As String = mdl1.ReadIni(mdl1.IniFileName, "fsched", "fsDbPath3", "")
+        mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPathStart", "3")
+        mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPath3", Path.Combine(Path.GetTempPath(), "없는자료파일.mdb"))
+        ' A fresh window, whose Load runs on this setting.
+        FreeScheduler.My.MyProject.Forms.frmMain = Nothing
+        Dim m As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
+        m.Show()
+        ' Mono may run the window's Load after Show returns, so the setting stays until it refused.
+        Dim 끝 As Date = Now.AddSeconds(10)
+        Do While 메시지수 = 0 AndAlso Now < 끝
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPathStart", 이전)
+        mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPath3", 이전3)
+        메시지수 = 0
+        Return m
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_t.Stop()
+        m_t.Dispose()
+        FreeScheduler.My.MyProject.Forms.frmMain = Nothing
+    End Sub
+End Class
