@@ -14,10 +14,6 @@ Namespace Global.System.Data.OleDb
         Public Sub New()
         End Sub
 
-        Public Sub New(ByVal cmdText As String)
-            m_text = cmdText
-        End Sub
-
         Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
             m_text = cmdText
             m_con = connection
@@ -94,9 +90,6 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbParameter
         Public Property ParameterName() As String
         Public Property Value() As Object
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal name As String, ByVal value As Object)
             ParameterName = name

@@ -18,21 +18,9 @@ Namespace Global.System.Data.OleDb
             JetFunctions.Register()
         End Sub
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal connectionString As String)
             m_strConn = connectionString
         End Sub
-
-        Public Property ConnectionString() As String
-            Get
-                Return m_strConn
-            End Get
-            Set(ByVal value As String)
-                m_strConn = value
-            End Set
-        End Property
 
         Public ReadOnly Property State() As ConnectionState
             Get

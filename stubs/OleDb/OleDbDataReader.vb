@@ -189,14 +189,6 @@ Namespace Global.System.Data.OleDb
         Public Sub New()
         End Sub
 
-        Public Sub New(ByVal selectCommand As OleDbCommand)
-            Me.SelectCommand = selectCommand
-        End Sub
-
-        Public Sub New(ByVal selectCommandText As String, ByVal selectConnection As OleDbConnection)
-            SelectCommand = New OleDbCommand(selectCommandText, selectConnection)
-        End Sub
-
         Public Function Fill(ByVal dataSet As DataSet) As Integer
             Return Fill(dataSet, "Table")
         End Function
