@@ -312,8 +312,8 @@ Partial Public Class frmJusoMain
             WriteIni(IniFileName, "fsched", "JusoMax", "False")
         End If
         Dim f As Form = frmMain.ActiveMdiChild
-        ' Refreshes the recycle-bin grid only when that window is the active MDI child.
-        If f.Name = "frmRecycle" Then
+        ' Refreshes the recycle-bin grid only when that window is the active MDI child (none when no view is open).
+        If Not f Is Nothing AndAlso f.Name = "frmRecycle" Then
             frmRecycle.GrdRecycle조회()
         End If
         Me.Dispose()

@@ -165,7 +165,7 @@ Partial Public Class frmMemo
                 If chk암호화.Checked = True Then
                     SetystemSql = "Update T_Memo set " _
                     + "f_제목 = '" + txtTitle.Text.Trim.Replace("'", "''") + "'," _
-                    + "f_본문 = '" + cc.ProtectSt(rtxtMemo.Rtf.Trim, "MEMO_KEY_PLACEHOLDER") + "'," _
+                    + "f_본문 = '" + cc.ProtectSt(본문Rtf().Trim, "MEMO_KEY_PLACEHOLDER") + "'," _
                     + "f_비밀글 = '" + "1" + "'," _
                     + "f_본문텍스트 = '" + rtxtMemo.Text.Trim.Replace("'", "''") + "'" _
                     + "where str(f_id) = '" + Str(MemoPId) + "'"
@@ -174,7 +174,7 @@ Partial Public Class frmMemo
                 Else
                     SetystemSql = "Update T_Memo set " _
                     + "f_제목 = '" + txtTitle.Text.Trim.Replace("'", "''") + "'," _
-                    + "f_본문 = '" + rtxtMemo.Rtf.Trim.Replace("'", "''") + "'," _
+                    + "f_본문 = '" + 본문Rtf().Trim.Replace("'", "''") + "'," _
                     + "f_비밀글 = '" + "0" + "'," _
                     + "f_본문텍스트 = '" + rtxtMemo.Text.Trim.Replace("'", "''") + "'" _
                     + "where str(f_id) = '" + Str(MemoPId) + "'"
@@ -199,7 +199,7 @@ Partial Public Class frmMemo
                 End If
                 SetystemSql = "Update T_MemoChul set " _
                 + "f_메모철제목 = '" + txtTitle.Text.Trim.Replace("'", "''") + "'," _
-                + "f_메모철내용 = '" + rtxtMemo.Rtf.Trim.Replace("'", "''") + "'" _
+                + "f_메모철내용 = '" + 본문Rtf().Trim.Replace("'", "''") + "'" _
                 + "where str(f_id) = '" + Str(MemoPId) + "'"
 
                 kcnt = db.ExecuteNonQuery(SetystemSql)
@@ -210,6 +210,20 @@ Partial Public Class frmMemo
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
+    ''' <summary>
+    ''' The memo's RTF to store. Mono's RichTextBox writes a character above U+00FF as \' and three or four
+    ''' hex digits, which no RTF reader (its own included) reads back: those are written as \uN? instead,
+    ''' unless the memo's text holds the two-digit character and digits that they also spell.
+    ''' </summary>
+    Private Function 본문Rtf() As String
+        Return System.Text.RegularExpressions.Regex.Replace(rtxtMemo.Rtf, "\\'([0-9A-F]{3,4})",
+            Function(m)
+                Dim h As String = m.Groups(1).Value
+                If rtxtMemo.Text.Contains(ChrW(Convert.ToInt32(Mid(h, 1, 2), 16)) & Mid(h, 3)) Then Return m.Value
+                Dim n As Integer = Convert.ToInt32(h, 16)
+                Return "\u" & IIf(n > 32767, n - 65536, n) & "?"
+            End Function)
+    End Function
     Private Sub GrdSave()
         Dim MemoPId As String
         Dim kcnt As Integer
@@ -243,7 +257,7 @@ Partial Public Class frmMemo
         If chk암호화.Checked = True Then
             SetystemSql = "Update T_Memo set " _
             + "f_제목 = '" + txtTitle.Text.Trim.Replace("'", "''") + "'," _
-            + "f_본문 = '" + cc.ProtectSt(rtxtMemo.Rtf.Trim, "MEMO_KEY_PLACEHOLDER") + "'," _
+            + "f_본문 = '" + cc.ProtectSt(본문Rtf().Trim, "MEMO_KEY_PLACEHOLDER") + "'," _
             + "f_비밀글 = '" + "1" + "'," _
             + "f_본문텍스트 = '" + rtxtMemo.Text.Trim.Replace("'", "''") + "'" _
             + "where str(f_id) = '" + Str(MemoPId) + "'"
@@ -252,7 +266,7 @@ Partial Public Class frmMemo
         Else
             SetystemSql = "Update T_Memo set " _
             + "f_제목 = '" + txtTitle.Text.Trim.Replace("'", "''") + "'," _
-            + "f_본문 = '" + rtxtMemo.Rtf.Trim.Replace("'", "''") + "'," _
+            + "f_본문 = '" + 본문Rtf().Trim.Replace("'", "''") + "'," _
             + "f_비밀글 = '" + "0" + "'," _
             + "f_본문텍스트 = '" + rtxtMemo.Text.Trim.Replace("'", "''") + "'" _
             + "where str(f_id) = '" + Str(MemoPId) + "'"
