@@ -9,15 +9,9 @@ Imports FreeScheduler
 Public Class AddressBookTests
     Implements IDisposable
 
-    Private ReadOnly m_dir As String
+    Private ReadOnly m_자료 As New 자료파일사본("fsjuso_")
 
     Public Sub New()
-        m_dir = Path.Combine(Path.GetTempPath(), "fsjuso_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(m_dir)
-        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
         연락처추가("홍길동", "010-1111-2222", "19800102", "서울시 중구", "태평로 1")
         연락처추가("김철수", "010-3333-4444", "", "부산시", "")
     End Sub
@@ -29,13 +23,11 @@ Public Class AddressBookTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If mdl1.Db_Open_Plag Then mdl1.DbClose()
-        Directory.Delete(m_dir, True)
+        m_자료.Dispose()
     End Sub
 
     <Fact>
     Public Sub 엑셀로_내보낸_주소록을_가져오기_표에_불러옴()
-        Directory.CreateDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "report"))
         Dim 파일 As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "report", "주소록출력.xls")
         Using ex As New frmJusoExcelEx
             ex.Show()
@@ -79,19 +71,13 @@ Public Class AddressBookTests
     <Fact>
     Public Sub 세명중_한명을_지우면_건수는_2()
         연락처추가("이영희", "010-5555-6666", "", "", "")
-        Dim 답 As New Timer With {.Interval = 200}
-        AddHandler 답.Tick, Sub()
-                              For Each m As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                  If m.GetType().Name.Contains("MessageBox") Then m.DialogResult = DialogResult.Yes
-                              Next
-                          End Sub
         Using f As New frmJusoMain
             f.Show()
             f.GrdJuso.ClearSelection()
             f.GrdJuso.Rows(1).Selected = True
-            답.Start()
+            Dim 답 As New 대화응답
             f.btnDelete.PerformClick()
-            답.Stop()
+            답.Dispose()
             Assert.Equal("현위치/총건수  :  1 / 2", f.Lbl건수.Text)
         End Using
     End Sub

@@ -8,17 +8,8 @@ Imports FreeScheduler
 Public Class AlarmTests
     Implements IDisposable
 
-    Private ReadOnly m_dir As String
-    Private ReadOnly m_상자 As New MessageBoxWatch
-
-    Public Sub New()
-        m_dir = Path.Combine(Path.GetTempPath(), "fsalarm_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(m_dir)
-        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
-    End Sub
+    Private ReadOnly m_자료 As New 자료파일사본("fsalarm_")
+    Private ReadOnly m_상자 As New 대화응답
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f As frmAlarm In Application.OpenForms.OfType(Of frmAlarm)().ToArray()
@@ -26,9 +17,8 @@ Public Class AlarmTests
         Next
         ' The main window's alarm timer stops with it.
         FreeScheduler.My.MyProject.Forms.frmMain = Nothing
-        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        m_자료.Dispose()
         m_상자.Dispose()
-        Directory.Delete(m_dir, True)
     End Sub
 
     ''' <summary>Lets the main window's timers run until frmAlarm is shown (10 s at most).</summary>
@@ -54,7 +44,7 @@ Public Class AlarmTests
 
         Dim a As frmAlarm = 알람창()
 
-        Assert.Empty(m_상자.Texts)
+        Assert.Empty(m_상자.글)
         Assert.NotNull(a)
         Assert.Equal("거래처 방문", a.Lbl내용.Text)
         Assert.Equal(1, a.grdAlarm.Rows.Count)
@@ -66,9 +56,7 @@ Public Class AlarmTests
         Dim 메인 As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
         Dim 때 As Date
         Dim f As New frmmailalarm
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               t.Stop()
+        대화응답.보이면(Sub()
                                때 = Now.AddSeconds(2)
                                f.chk사용1.Checked = True
                                f.txt내용1.Text = "약 먹기"
@@ -78,14 +66,13 @@ Public Class AlarmTests
                                f.dtp시간a1.Value = 때
                                f.dtp시간a1.Checked = True
                                f.btn저장.PerformClick()
-                           End Sub
-        t.Start()
+                           End Sub)
         f.ShowDialog()
         Assert.Equal(Format(때, "HHmmss"), mdl1.db.ExecuteScalar("select f_시분초1 from T_Mailalarm where f_순서 = '1' and f_사용 = '1'"))
 
         Dim a As frmAlarm = 알람창()
 
-        Assert.Empty(m_상자.Texts)
+        Assert.Empty(m_상자.글)
         Assert.NotNull(a)
         Assert.Equal("약 먹기", a.Lbl내용.Text)
         Assert.Equal("매일의알람", a.grdAlarm.Item(5, 0).Value)

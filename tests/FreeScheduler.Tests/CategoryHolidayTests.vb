@@ -7,18 +7,12 @@ Imports FreeScheduler
 Public Class CategoryHolidayTests
     Implements IDisposable
 
-    Private ReadOnly m_dir As String
+    Private ReadOnly m_자료 As New 자료파일사본("fscatg_")
     Private ReadOnly m_답 As 대화응답
     Private ReadOnly m_주창 As frmMain
     Private ReadOnly m_일별 As frmDaily
 
     Public Sub New()
-        m_dir = Path.Combine(Path.GetTempPath(), "fscatg_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(m_dir)
-        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
         m_답 = New 대화응답()
         m_주창 = m_답.주창()
         m_일별 = FreeScheduler.My.MyProject.Forms.frmDaily
@@ -29,8 +23,7 @@ Public Class CategoryHolidayTests
     Public Sub Dispose() Implements IDisposable.Dispose
         m_일별.Close()
         m_답.Dispose()
-        If mdl1.Db_Open_Plag Then mdl1.DbClose()
-        Directory.Delete(m_dir, True)
+        m_자료.Dispose()
     End Sub
 
     <Fact>

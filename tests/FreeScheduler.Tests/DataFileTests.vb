@@ -11,20 +11,10 @@ Imports FreeScheduler
 Public Class DataFileTests
     Implements IDisposable
 
-    Private ReadOnly m_dir As String
-
-    Public Sub New()
-        m_dir = Path.Combine(Path.GetTempPath(), "fsdata_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(m_dir)
-        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
-    End Sub
+    Private ReadOnly m_자료 As New 자료파일사본("fsdata_")
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If mdl1.Db_Open_Plag Then mdl1.DbClose()
-        Directory.Delete(m_dir, True)
+        m_자료.Dispose()
     End Sub
 
     Private Shared Function Scalar(ByVal sql As String) As Object

@@ -7,17 +7,10 @@ Imports FreeScheduler
 Public Class FindTests
     Implements IDisposable
 
-    Private ReadOnly m_dir As String
-    Private ReadOnly m_답 As 대화응답
+    Private ReadOnly m_자료 As New 자료파일사본("fsfind_")
+    Private ReadOnly m_답 As New 대화응답
 
     Public Sub New()
-        m_dir = Path.Combine(Path.GetTempPath(), "fsfind_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(m_dir)
-        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
-        m_답 = New 대화응답()
         For Each 일정 In {"20300105|신입 워크숍 준비", "20300212|워크숍 결과 보고", "20300301|주간 회의"}
             mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & 일정.Split("|"c)(0) & "','093000','103000','0','" & 일정.Split("|"c)(1) & "',' ','i0','0','9','0','0','0','0','0','-16777216','0','20300101090000','0','0')")
         Next
@@ -26,8 +19,7 @@ Public Class FindTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         m_답.Dispose()
-        If mdl1.Db_Open_Plag Then mdl1.DbClose()
-        Directory.Delete(m_dir, True)
+        m_자료.Dispose()
     End Sub
 
     <Fact>
@@ -45,7 +37,6 @@ Public Class FindTests
         Assert.Equal({"일정|2030.01.05|신입 워크숍 준비", "일정|2030.02.12|워크숍 결과 보고", "일메모|2030.01.20|워크숍 장소 예약"}, 찾은것)
 
         Dim 문서 As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "report", "통합검색.docx")
-        Directory.CreateDirectory(Path.GetDirectoryName(문서))
         If File.Exists(문서) Then File.Delete(문서)
         찾기.MnuWordExport.PerformClick()
         Using s = File.OpenRead(문서), d As New NPOI.XWPF.UserModel.XWPFDocument(s)
@@ -58,14 +49,7 @@ Public Class FindTests
         File.Delete(문서)
 
         ' The report is a modal dialog; it is closed once shown.
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim r = Application.OpenForms.OfType(Of frmReport).FirstOrDefault()
-                               If r Is Nothing Then Exit Sub
-                               t.Stop()
-                               r.Close()
-                           End Sub
-        t.Start()
+        대화응답.열리면(Of frmReport)(Sub(r) r.Close())
         찾기.Mnu검색인쇄.PerformClick()
         Dim 인쇄 As New List(Of String)
         Dim dr = mdl1.db.ExecuteReader("select f_종류, f_내용 from T_PrintTask order by f_id")

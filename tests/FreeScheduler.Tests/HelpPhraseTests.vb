@@ -1,5 +1,4 @@
 Imports System.Net
-Imports System.Net.Sockets
 Imports FreeScheduler
 
 ''' <summary>
@@ -15,29 +14,20 @@ Public Class HelpPhraseTests
     Private ReadOnly m_cwd As String = Environment.CurrentDirectory
     Private ReadOnly m_proxy As IWebProxy = WebRequest.DefaultWebProxy
     Private ReadOnly m_main As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
-    Private m_server As Process
+    Private m_server As 로컬서버
 
     Public Sub New()
         Directory.CreateDirectory(m_dir)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If m_server IsNot Nothing Then m_server.Kill() : m_server.WaitForExit()
+        If m_server IsNot Nothing Then m_server.Dispose()
         mdl1.IniFileName = m_ini
         Environment.SetEnvironmentVariable("PATH", m_path)
         Environment.CurrentDirectory = m_cwd
         WebRequest.DefaultWebProxy = m_proxy
         Directory.Delete(m_dir, True)
     End Sub
-
-    ''' <summary>The checkout's top folder (that of build-and-test.sh), above the tests' folder.</summary>
-    Private Shared Function 최상위() As String
-        Dim d As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(d, "build-and-test.sh"))
-            d = Path.GetDirectoryName(d.TrimEnd("/"c))
-        Loop
-        Return d
-    End Function
 
     <Fact>
     Public Sub 경구는_다음_이전_처음으로_옮겨간다()
@@ -68,7 +58,7 @@ Public Class HelpPhraseTests
         Process.Start("/bin/chmod", "+x """ & Path.Combine(m_dir, "xdg-open") & """").WaitForExit()
         Environment.SetEnvironmentVariable("PATH", m_dir & ":" & m_path)
         ' The program's folder, where the build puts the stand-in, as when the program is started there.
-        Environment.CurrentDirectory = Path.Combine(최상위(), "003_FreeScheduler", "src", "bin", "Debug", "net48")
+        Environment.CurrentDirectory = Path.Combine(로컬서버.최상위(), "003_FreeScheduler", "src", "bin", "Debug", "net48")
 
         m_main.Mnu도움말.PerformClick()
 
@@ -83,43 +73,21 @@ Public Class HelpPhraseTests
     Public Sub 후원안내는_서버의_안내를_받아_열린다()
         ' The update server, on its shipped site, answers for the homepage host as the proxy; the dialog
         ' opens with its text once fshuwon.txt is served (a 404 would end it with a WebException).
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        Dim psi As New ProcessStartInfo("/usr/bin/python3", """" & Path.Combine(최상위(), "stubs", "updateserver", "updateserver.py") & """ --port " & port)
-        psi.UseShellExecute = False
-        psi.RedirectStandardError = True
         Dim 기록 As New List(Of String)
-        m_server = Process.Start(psi)
-        AddHandler m_server.ErrorDataReceived, Sub(s, e)
-                                                   SyncLock 기록
-                                                       기록.Add(e.Data)
-                                                   End SyncLock
-                                               End Sub
-        m_server.BeginErrorReadLine()
-        For i As Integer = 1 To 100
-            Try
-                Using c As New TcpClient("127.0.0.1", port)
-                End Using
-                Exit For
-            Catch ex As SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
-        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
+        m_server = New 로컬서버(Function(port) """" & Path.Combine(로컬서버.최상위(), "stubs", "updateserver", "updateserver.py") & """ --port " & port,
+                                Sub(줄)
+                                    SyncLock 기록
+                                        기록.Add(줄)
+                                    End SyncLock
+                                End Sub)
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & m_server.포트)
 
         Dim 제목 As String = Nothing, 안내 As String = Nothing
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As frmAbout In Application.OpenForms.OfType(Of frmAbout).ToArray()
-                                   t.Stop()
-                                   제목 = f.Text
-                                   안내 = f.txt안내.Text
-                                   f.btn확인.PerformClick()
-                               Next
-                           End Sub
-        t.Start()
+        Dim t As Timer = 대화응답.열리면(Of frmAbout)(Sub(f)
+                                                      제목 = f.Text
+                                                      안내 = f.txt안내.Text
+                                                      f.btn확인.PerformClick()
+                                                  End Sub)
         m_main.Mnu후원안내.PerformClick()
         t.Stop()
 

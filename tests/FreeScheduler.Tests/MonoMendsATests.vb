@@ -10,53 +10,29 @@ Imports FreeScheduler
 Public Class MonoMendsATests
     Implements IDisposable
 
-    Private ReadOnly m_dir As String
+    Private ReadOnly m_자료 As New 자료파일사본("fsmonoa_")
     Private ReadOnly m_ini As String = mdl1.IniFileName
-
-    Public Sub New()
-        m_dir = Path.Combine(Path.GetTempPath(), "fsmonoa_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(m_dir)
-        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         mdl1.IniFileName = m_ini
-        If mdl1.Db_Open_Plag Then mdl1.DbClose()
-        Directory.Delete(m_dir, True)
+        m_자료.Dispose()
     End Sub
-
-    ''' <summary>Closes every modal dialog (a message box) while the job runs and keeps its title.</summary>
-    Private Shared Function 대화상자감시(ByVal 본것 As List(Of String)) As Timer
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
-                                   본것.Add(f.Text)
-                                   f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
 
     <Fact>
     Public Sub 메모검색은_메시지없이_결과를_보이고_고른_메모를_연다()
         For Each 제목 In {"장보기", "회의"}
             mdl1.db.ExecuteNonQuery("insert into T_Memo (f_메모철코드,f_제목,f_본문,f_본문텍스트,f_비밀글,f_입력일,f_수정일,f_삭제여부) values ('M0','" & 제목 & "','{\rtf1\ansi " & 제목 & " apple\par}','" & 제목 & " apple','0','20300101','20300101','0')")
         Next
-        Dim 본것 As New List(Of String)
         Dim f As New frmMemo
         f.Show()
         Application.DoEvents()
-        Dim t As Timer = 대화상자감시(본것)
+        Dim 답 As New 대화응답
         f.btn검색모드.PerformClick()
         f.txtFind.Text = "apple"
         f.btnFind.PerformClick()
         Application.DoEvents()
 
-        Assert.Empty(본것)
+        Assert.Empty(답.제목)
         Assert.Equal(2, f.GrdTitle.Rows.Count)
         Assert.Equal("장보기", f.txtTitle.Text)
         ' A click clears the selection before it selects the other row.
@@ -64,8 +40,8 @@ Public Class MonoMendsATests
         f.GrdTitle.Rows(1).Selected = True
         Assert.Equal("회의", f.txtTitle.Text)
         Assert.Contains("apple", f.rtxtMemo.Text)
-        t.Stop()
         f.Close()
+        답.Dispose()
     End Sub
 
     <Fact>
@@ -92,7 +68,7 @@ Public Class MonoMendsATests
     <Fact>
     Public Sub 주별보기_일정칸은_글자가_들어갈_높이다()
         ' The settings a first start writes, with the weekly font at 10 pt.
-        mdl1.IniFileName = Path.Combine(m_dir, "fschedset.ini")
+        mdl1.IniFileName = Path.Combine(m_자료.폴더, "fschedset.ini")
         mdl1.IniFileFirstSave()
         For Each 시각 In {"093000", "140000"}
             mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & Today.ToString("yyyyMMdd") & "','" & 시각 & "','150000','0','주간 일정',' ','i0','0','9','0','0','0','0','0','-16777216','0','20190101090000','0','0')")

@@ -9,24 +9,17 @@ Imports FreeScheduler
 Public Class MonoMendsBTests
     Implements IDisposable
 
-    Private ReadOnly m_dir As String
+    Private ReadOnly m_자료 As New 자료파일사본("fsmonob_")
     Private ReadOnly m_ini As String = mdl1.IniFileName
 
     Public Sub New()
-        m_dir = Path.Combine(Path.GetTempPath(), "fsmonob_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(m_dir)
-        mdl1.IniFileName = Path.Combine(m_dir, "fschedset.ini")
-        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
+        mdl1.IniFileName = Path.Combine(m_자료.폴더, "fschedset.ini")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         FreeScheduler.My.MyProject.Forms.frmMonthly.Close()
-        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        m_자료.Dispose()
         mdl1.IniFileName = m_ini
-        Directory.Delete(m_dir, True)
     End Sub
 
     Private Shared Sub 일정추가(ByVal 년월일 As String, ByVal 시분 As String, ByVal 내용 As String)
@@ -77,12 +70,9 @@ Public Class MonoMendsBTests
         ' ★, row 1 and column 1, as the dialog saved it when it was picked last time.
         mdl1.WriteIni(mdl1.IniFileName, "fsched", "GihoGrd1Last", "0101")
         Dim f As New frmGiho
-        Dim 넣기 As New Timer With {.Interval = 200}
-        AddHandler 넣기.Tick, Sub()
-                                넣기.Stop()
+        대화응답.보이면(Sub()
                                 f.btnOk.PerformClick()
-                            End Sub
-        넣기.Start()
+                            End Sub)
         f.ShowDialog(Nothing, "추진추가")
 
         Assert.Equal("★", FreeScheduler.My.MyProject.Forms.frmTodoadd.txt추진내용.Text)

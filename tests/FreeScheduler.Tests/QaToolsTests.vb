@@ -9,20 +9,10 @@ Imports FreeScheduler
 Public Class QaToolsTests
     Implements IDisposable
 
-    Private ReadOnly m_dir As String
-
-    Public Sub New()
-        m_dir = Path.Combine(Path.GetTempPath(), "fsqatools_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(m_dir)
-        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
-    End Sub
+    Private ReadOnly m_자료 As New 자료파일사본("fsqatools_")
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If mdl1.Db_Open_Plag Then mdl1.DbClose()
-        Directory.Delete(m_dir, True)
+        m_자료.Dispose()
     End Sub
 
     <Fact>
@@ -31,14 +21,11 @@ Public Class QaToolsTests
         Assert.Equal("메모", mdl1.db.ExecuteScalar("select f_메모철제목 from T_MemoChul where f_id = 1"))
         FreeScheduler.My.MyProject.Forms.frmMemo.PreNodeKey = "G1"
         Dim f As New frmMemoAdd
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               t.Stop()
+        대화응답.보이면(Sub()
                                f.txtMemo.Text = "새 폴더"
                                f.chk루트.Checked = True
                                f.btnOk.PerformClick()
-                           End Sub
-        t.Start()
+                           End Sub)
         f.ShowDialog(Nothing, "폴더")
 
         ' The new folder takes the next code of the counter in T_JusoOption, at the root.

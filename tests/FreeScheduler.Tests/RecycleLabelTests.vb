@@ -2,29 +2,19 @@ Imports FreeScheduler
 
 ''' <summary>
 ''' The recycle bin (frmRecycle) restoring one deleted schedule and purging another, each question
-''' answered 예 by MessageBoxWatch, and the address book's label print (frmLabelPrint) handing the
+''' answered 예 by 대화응답, and the address book's label print (frmLabelPrint) handing the
 ''' contacts selected in frmJusoMain to frmReport. Each test works on a copy of the shipped data file.
 ''' </summary>
 Public Class RecycleLabelTests
     Implements IDisposable
 
-    Private ReadOnly m_dir As String
-    Private ReadOnly m_상자 As New MessageBoxWatch
-
-    Public Sub New()
-        m_dir = Path.Combine(Path.GetTempPath(), "fsrecycle_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(m_dir)
-        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
-    End Sub
+    Private ReadOnly m_자료 As New 자료파일사본("fsrecycle_")
+    Private ReadOnly m_상자 As New 대화응답
 
     Public Sub Dispose() Implements IDisposable.Dispose
         FreeScheduler.My.MyProject.Forms.frmMain = Nothing
-        If mdl1.Db_Open_Plag Then mdl1.DbClose()
+        m_자료.Dispose()
         m_상자.Dispose()
-        Directory.Delete(m_dir, True)
     End Sub
 
     Private Shared Function 지운일정(ByVal 내용 As String) As String
@@ -51,7 +41,7 @@ Public Class RecycleLabelTests
             Assert.Equal(0, f.GrdRecycle.Rows.Count)
         End Using
         ' The two questions, each answered 예, and no error.
-        Assert.Equal({"복원하시겠습니까?", "삭제하시겠습니까?"}, m_상자.Texts.Select(Function(t) t.Split(CChar(vbLf)).Last()).ToArray())
+        Assert.Equal({"복원하시겠습니까?", "삭제하시겠습니까?"}, m_상자.글.Select(Function(t) t.Split(CChar(vbLf)).Last()).ToArray())
         Assert.Equal("0", mdl1.db.ExecuteScalar("select f_삭제여부 from T_Task where f_id = " & 복원id))
         Assert.Equal(0, mdl1.db.ExecuteScalar("select count(f_id) from T_Task where f_id = " & 삭제id))
     End Sub
@@ -71,27 +61,19 @@ Public Class RecycleLabelTests
 
         Dim 행 As DataTable = Nothing
         Dim lp As New frmLabelPrint
-        Dim 인쇄 As New Timer With {.Interval = 200}
-        AddHandler 인쇄.Tick, Sub()
-                                인쇄.Stop()
+        대화응답.보이면(Sub()
                                 ' frmReport shows as a modal dialog here; the label dialog closes after it.
                                 lp.btn인쇄.PerformClick()
                                 lp.Close()
-                            End Sub
-        Dim 보기 As New Timer With {.Interval = 200}
-        AddHandler 보기.Tick, Sub()
-                                Dim r As frmReport = Application.OpenForms.OfType(Of frmReport)().FirstOrDefault()
-                                If r Is Nothing Then Return
-                                보기.Stop()
+                            End Sub)
+        대화응답.열리면(Of frmReport)(Sub(r)
                                 행 = CType(r.ReportViewer1.LocalReport.DataSources(0).Value, DataTable)
                                 r.Close()
-                            End Sub
-        인쇄.Start()
-        보기.Start()
+                            End Sub)
         lp.ShowDialog()
         FreeScheduler.My.MyProject.Forms.frmJusoMain = Nothing
 
-        Assert.Empty(m_상자.Texts)
+        Assert.Empty(m_상자.글)
         Assert.Equal({"김철수|48094|부산시 해운대구|김철수 집|", "홍길동|04520|서울시 중구|홍길동 회사|한빛"},
                      행.Rows.Cast(Of DataRow)().Select(Function(d) String.Join("|", d("성명"), d("우편번호"), d("주소1"), d("주소2"), d("회사명"))).ToArray())
     End Sub

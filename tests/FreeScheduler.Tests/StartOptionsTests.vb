@@ -23,7 +23,7 @@ Public Class StartOptionsTests
         Assert.StartsWith("셋째프리스케줄러", 메인.Text)
 
         Dim f As New frmFileSel
-        프로그램.보이면(Sub()
+        대화응답.보이면(Sub()
                         f.rbtnUser2.Checked = True
                         f.txtUser2.Text = 파일2
                         f.BtnOk.PerformClick()
@@ -44,7 +44,7 @@ Public Class StartOptionsTests
         m_시작.시작(파일)
         FreeScheduler.My.MyProject.Forms.frmMonthly.Close() ' the options are saved with no view open
         Dim f As New frmOption
-        프로그램.보이면(Sub()
+        대화응답.보이면(Sub()
                         f.rbtn일별시작.Checked = True      ' T_Option f_첫화면
                         f.cmb일별fontsize.Text = "12"      ' INI fontsize일별
                         f.TabControl1.SelectedTab = f.TPage4
@@ -57,24 +57,19 @@ Public Class StartOptionsTests
 
         ' The start asks for the password: a wrong one is refused, the right one lets it go on.
         Dim 틀린답거절 As Boolean = False
-        Dim 로그인 As New Timer With {.Interval = 200}
-        AddHandler 로그인.Tick, Sub()
-                                 Dim l As frmLogin = Application.OpenForms.OfType(Of frmLogin).FirstOrDefault()
-                                 If l Is Nothing Then Return
-                                 로그인.Stop()
-                                 Dim 물음 As Integer = m_시작.답한창.Count
+        Dim 로그인 As Timer = 대화응답.열리면(Of frmLogin)(Sub(l)
+                                 Dim 물음 As Integer = m_시작.답.제목.Count
                                  l.txtPass.Text = "틀림"
                                  l.OK.PerformClick()
-                                 틀린답거절 = Not mdl1.blnPass_Plag AndAlso l.Visible AndAlso m_시작.답한창.Count = 물음 + 1
+                                 틀린답거절 = Not mdl1.blnPass_Plag AndAlso l.Visible AndAlso m_시작.답.제목.Count = 물음 + 1
                                  l.txtPass.Text = "열쇠"
                                  l.OK.PerformClick()
-                             End Sub
-        로그인.Start()
+                             End Sub)
         m_시작.시작(파일)
         로그인.Stop()
 
         Assert.True(틀린답거절)
-        Assert.Equal({"FreeScheduler", "에러메시지"}, m_시작.답한창) ' the change asked, the wrong password refused
+        Assert.Equal({"FreeScheduler", "에러메시지"}, m_시작.답.제목) ' the change asked, the wrong password refused
         Assert.True(mdl1.blnPass_Plag)
         Assert.True(FreeScheduler.My.MyProject.Forms.frmMain.EditMenu.Enabled)
         Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
@@ -87,36 +82,25 @@ End Class
 ''' <summary>
 ''' The program as it starts (frmMain shown, its Load reading the INI and opening the data file),
 ''' on copies of the shipped data file and an INI file of its own in a temporary folder. Message
-''' boxes are answered Yes / OK and their captions kept.
+''' boxes are answered by 답 (Yes / OK, their captions kept).
 ''' </summary>
 Friend NotInheritable Class 프로그램
     Implements IDisposable
 
     Private ReadOnly m_ini As String = mdl1.IniFileName
-    Private ReadOnly m_답 As New Timer With {.Interval = 200}
+    Public ReadOnly 답 As New 대화응답
     Public ReadOnly 폴더 As String
-    Public ReadOnly 답한창 As New List(Of String)
 
     Public Sub New(ByVal 이름 As String)
         폴더 = Path.Combine(Path.GetTempPath(), 이름 & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(폴더)
         mdl1.IniFileName = 폴더 & "\fschedset.ini"
         mdl1.WriteIni(mdl1.IniFileName, "fsched", "str자동백업폴더", 폴더)
-        AddHandler m_답.Tick, Sub()
-                                 For Each m As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                     If m.GetType().Name.Contains("MessageBox") Then
-                                         답한창.Add(m.Text)
-                                         Dim 예 = m.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Yes" OrElse b.Text = "OK")
-                                         If 예 Is Nothing Then m.Close() Else 예.PerformClick()
-                                     End If
-                                 Next
-                             End Sub
-        m_답.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        m_답.Stop()
         메인닫기()
+        답.Dispose()
         If mdl1.Db_Open_Plag Then mdl1.DbClose()
         mdl1.IniFileName = m_ini
         Directory.Delete(폴더, True)
@@ -127,11 +111,8 @@ Friend NotInheritable Class 프로그램
     Public Function 자료파일(ByVal 번호 As String, ByVal 이름 As String) As String
         Dim 파일 As String = Path.Combine(폴더, 번호, "fsched.mdb")
         Directory.CreateDirectory(Path.GetDirectoryName(파일))
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), 파일)
         If mdl1.Db_Open_Plag Then mdl1.DbClose()
-        mdl1.DbFile_Path = 파일
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & 파일 & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
+        자료파일사본.열기(파일)
         mdl1.db.ExecuteNonQuery("update T_Option set f_스케줄러이름 = '" & 이름 & "', f_프로그램종료일자 = '" & Format(Now, "yyyyMMdd") & "000000'")
         Return 파일
     End Function
@@ -157,16 +138,6 @@ Friend NotInheritable Class 프로그램
             f.Dispose()
         Next
         FreeScheduler.My.MyProject.Forms.frmMain = Nothing
-    End Sub
-
-    ''' <summary>Runs 채우기 once the dialog about to open is shown.</summary>
-    Public Shared Sub 보이면(ByVal 채우기 As Action)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               t.Stop()
-                               채우기()
-                           End Sub
-        t.Start()
     End Sub
 
 End Class

@@ -5,31 +5,24 @@ Imports FreeScheduler
 ''' rule. Each test works on a copy of the shipped data file.
 ''' </summary>
 Public Class TaskaddTests
+    Implements IDisposable
 
-    Private Shared Function 새자료파일() As String
-        Dim src As String = Path.Combine(Path.GetDirectoryName(GetType(frmTaskadd).Assembly.Location), "fsched.mdb")
-        Dim dst As String = Path.Combine(Path.GetTempPath(), "taskadd_" & Guid.NewGuid().ToString("N") & ".mdb")
-        File.Copy(src, dst)
-        mdl1.DbFile_Path = dst
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & dst & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
-        Return dst
-    End Function
+    Private ReadOnly m_자료 As New 자료파일사본("taskadd_")
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_자료.Dispose()
+    End Sub
 
     ''' <summary>Fills the dialog as a user would and presses 저장 once it is shown.</summary>
     Private Shared Sub 대화상자저장(ByVal f As frmTaskadd, ByVal 채우기 As Action)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               t.Stop()
+        대화응답.보이면(Sub()
                                채우기()
                                f.btn저장.PerformClick()
-                           End Sub
-        t.Start()
+                           End Sub)
     End Sub
 
     <Fact>
     Public Sub 반복일정추가_알람과_연결문자()
-        새자료파일()
         Dim 첫날 As New Date(2030, 3, 4)
         Dim f As New frmTaskadd
         대화상자저장(f, Sub()
@@ -68,7 +61,6 @@ Public Class TaskaddTests
 
     <Fact>
     Public Sub 연결문자정리_마지막일자를_따른다()
-        새자료파일()
         Dim 키 As String = "20300101120000-1234-20300120"
         For Each d In {"20300106", "20300113", "20300120"}
             mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부,f_알람유무,f_링크유무,f_종료시간,f_하루종일,f_우선순위,f_입력일시,f_삭제여부,f_인명참여여부)values ('" & d & "','090000','x','i0','" & 키 & "','0','0','0','0','-16777216','0','0','0','100000','0','9','20300101120000','" & IIf(d = "20300120", "20300102120000", "0") & "','0')")

@@ -7,23 +7,12 @@ Imports FreeScheduler
 Public Class TodoMemoTests
     Implements IDisposable
 
-    Private ReadOnly m_dir As String
-    Private ReadOnly m_답 As 대화응답
-
-    Public Sub New()
-        m_dir = Path.Combine(Path.GetTempPath(), "fstodo_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(m_dir)
-        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
-        m_답 = New 대화응답()
-    End Sub
+    Private ReadOnly m_자료 As New 자료파일사본("fstodo_")
+    Private ReadOnly m_답 As New 대화응답
 
     Public Sub Dispose() Implements IDisposable.Dispose
         m_답.Dispose()
-        If mdl1.Db_Open_Plag Then mdl1.DbClose()
-        Directory.Delete(m_dir, True)
+        m_자료.Dispose()
     End Sub
 
     <Fact>
@@ -90,7 +79,7 @@ Public Class TodoMemoTests
         Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
         일별.Show()
         Application.DoEvents()
-        Dim 파일 As String = Path.Combine(m_dir, "회의록.txt")
+        Dim 파일 As String = Path.Combine(m_자료.폴더, "회의록.txt")
         m_답.파일이름.Enqueue(파일)
         대화응답.열리면(Of frmTodoadd)(Sub(f)
                                   대화응답.열리면(Of frmTxtmemo)(Sub(m)
@@ -161,82 +150,4 @@ Public Class TodoMemoTests
         메모.Close()
     End Sub
 
-End Class
-
-''' <summary>
-''' Answers the modal boxes the program's code raises while a test drives it: a message box with
-''' Yes or OK, an InputBox with the next queued text, the save-file dialog with the next queued name.
-''' </summary>
-Friend Class 대화응답
-    Implements IDisposable
-
-    Public ReadOnly 입력 As New Queue(Of String)
-    Public ReadOnly 파일이름 As New Queue(Of String)
-    Public 메시지수 As Integer
-    Private ReadOnly m_t As New Timer With {.Interval = 150}
-
-    Public Sub New()
-        AddHandler m_t.Tick, AddressOf 응답
-        m_t.Start()
-    End Sub
-
-    Private Sub 응답(ByVal sender As Object, ByVal e As EventArgs)
-        For Each m As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If m.GetType().Namespace <> "System.Windows.Forms" OrElse Not m.Visible Then Continue For
-            Dim 단추 = m.Controls.OfType(Of Button)()
-            If m.GetType().Name = "MessageBoxForm" Then
-                메시지수 += 1
-                단추.First(Function(b) b.Text = "Yes" OrElse b.Text = "OK").PerformClick()
-            ElseIf m.GetType().Name = "DialogForm" AndAlso 파일이름.Count > 0 Then
-                m.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)).Text = 파일이름.Dequeue()
-                단추.First(Function(b) b.Text = "Save").PerformClick()
-            ElseIf m.Controls.OfType(Of TextBox).Count = 1 AndAlso 입력.Count > 0 Then
-                m.Controls.OfType(Of TextBox).First().Text = 입력.Dequeue()
-                단추.First(Function(b) b.Text = "OK").PerformClick()
-            End If
-        Next
-    End Sub
-
-    ''' <summary>Runs 할일 once, on the first shown form of type T (a dialog the code opens modally).</summary>
-    Public Shared Sub 열리면(Of T As Form)(ByVal 할일 As Action(Of T))
-        Dim 타이머 As New Timer With {.Interval = 200}
-        AddHandler 타이머.Tick, Sub()
-                                 Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                 If f Is Nothing Then Exit Sub
-                                 타이머.Stop()
-                                 할일(f)
-                             End Sub
-        타이머.Start()
-    End Sub
-
-    ''' <summary>
-    ''' Shows the main window, which the dialogs' refresh reads as frmMain.ActiveMdiChild. Its start
-    ''' is pointed at a missing data file 3, so it opens none (one message) and mdl1 keeps the test's copy.
-    ''' </summary>
-    Public Function 주창() As frmMain
-        Dim 이전 As String = mdl1.ReadIni(mdl1.IniFileName, "fsched", "fsDbPathStart", "")
-        Dim 이전3 As String = mdl1.ReadIni(mdl1.IniFileName, "fsched", "fsDbPath3", "")
-        mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPathStart", "3")
-        mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPath3", Path.Combine(Path.GetTempPath(), "없는자료파일.mdb"))
-        ' A fresh window, whose Load runs on this setting.
-        FreeScheduler.My.MyProject.Forms.frmMain = Nothing
-        Dim m As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
-        m.Show()
-        ' Mono may run the window's Load after Show returns, so the setting stays until it refused.
-        Dim 끝 As Date = Now.AddSeconds(10)
-        Do While 메시지수 = 0 AndAlso Now < 끝
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPathStart", 이전)
-        mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPath3", 이전3)
-        메시지수 = 0
-        Return m
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        m_t.Stop()
-        m_t.Dispose()
-        FreeScheduler.My.MyProject.Forms.frmMain = Nothing
-    End Sub
 End Class

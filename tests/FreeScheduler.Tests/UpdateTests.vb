@@ -1,6 +1,3 @@
-Imports System.Net
-Imports System.Net.Sockets
-
 ''' <summary>
 ''' The two programs FreeScheduler starts from its folder: AutoUpdate.exe run against the local update
 ''' server (stubs/updateserver on 127.0.0.1, a free port, as its HTTP proxy), and FsTimerAlarm's countdown.
@@ -9,7 +6,7 @@ Public Class UpdateTests
     Implements IDisposable
 
     Private ReadOnly m_dir As String = Path.Combine(Path.GetTempPath(), "fsupdate_" & Guid.NewGuid().ToString("N"))
-    Private m_server As Process
+    Private m_server As 로컬서버
     Private ReadOnly m_log As New Concurrent.ConcurrentQueue(Of String)
 
     Public Sub New()
@@ -23,8 +20,7 @@ Public Class UpdateTests
 
     Private Sub 서버종료()
         If m_server IsNot Nothing Then
-            m_server.Kill()
-            m_server.WaitForExit()
+            m_server.Dispose()
             m_server = Nothing
         End If
     End Sub
@@ -39,30 +35,13 @@ Public Class UpdateTests
     ''' <summary>Starts the update server on 127.0.0.1 (a free port) for 사이트, and returns how to run 프로그램
     ''' in 앱 with the server as its HTTP proxy.</summary>
     Private Function 서버를_거쳐_실행(ByVal 사이트 As String, ByVal run As String, ByVal 앱 As String, ByVal 프로그램 As String) As ProcessStartInfo
-        Dim 서버 As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(서버, "stubs", "updateserver", "updateserver.py"))
-            서버 = Path.GetDirectoryName(서버.TrimEnd("/"c))
-        Loop
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        m_server = Process.Start(실행("/usr/bin/python3", """" & Path.Combine(서버, "stubs", "updateserver", "updateserver.py") & """ --port " & port & " --root """ & 사이트 & """ --run " & run))
-        AddHandler m_server.ErrorDataReceived, Sub(o, e) If e.Data IsNot Nothing Then m_log.Enqueue(e.Data)
-        m_server.BeginErrorReadLine()
-        For i As Integer = 1 To 100
-            Try
-                Using c As New TcpClient("127.0.0.1", port)
-                End Using
-                Exit For
-            Catch ex As SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
+        Dim 서버 As String = 로컬서버.최상위()
+        m_server = New 로컬서버(Function(port) """" & Path.Combine(서버, "stubs", "updateserver", "updateserver.py") & """ --port " & port & " --root """ & 사이트 & """ --run " & run,
+                                Sub(줄) If 줄 IsNot Nothing Then m_log.Enqueue(줄))
 
         Dim psi As ProcessStartInfo = 실행("mono", 프로그램)
         psi.WorkingDirectory = 앱
-        psi.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & port
+        psi.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & m_server.포트
         psi.EnvironmentVariables.Remove("no_proxy")
         psi.EnvironmentVariables.Remove("NO_PROXY")
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
@@ -147,15 +126,13 @@ Public Class UpdateTests
         Dim f As New frmTimerAlarm
         Dim 남은시간 As Label = f.Controls("lbl남은시간")
         Dim 시작직후 As String = Nothing, 알림때 As String = Nothing
-        Dim 누름 As New Timer With {.Interval = 200}
-        AddHandler 누름.Tick, Sub()
-                                누름.Stop()
+        대화응답.보이면(Sub()
                                 f.Controls("txt알람제목").Text = "회의 시작"
                                 CType(f.Controls("nud분"), NumericUpDown).Value = 0
                                 CType(f.Controls("nud초"), NumericUpDown).Value = 2
                                 CType(f.Controls("btn시작"), Button).PerformClick()
                                 시작직후 = 남은시간.Text
-                            End Sub
+                            End Sub)
         ' A second timer answers the message box the alarm raises, then closes the window (or gives up).
         Dim 시작 As Date = Now
         Dim 답 As New Timer With {.Interval = 200}
@@ -168,7 +145,6 @@ Public Class UpdateTests
                                   End If
                               Next
                           End Sub
-        누름.Start()
         답.Start()
         f.ShowDialog()
         답.Stop()

@@ -7,20 +7,10 @@ Imports FreeScheduler
 Public Class ViewsTests
     Implements IDisposable
 
-    Private ReadOnly m_dir As String
-
-    Public Sub New()
-        m_dir = Path.Combine(Path.GetTempPath(), "fsviews_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(m_dir)
-        mdl1.DbFile_Path = Path.Combine(m_dir, "fsched.mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), mdl1.DbFile_Path)
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & mdl1.DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-        mdl1.DbOpen()
-    End Sub
+    Private ReadOnly m_자료 As New 자료파일사본("fsviews_")
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If mdl1.Db_Open_Plag Then mdl1.DbClose()
-        Directory.Delete(m_dir, True)
+        m_자료.Dispose()
     End Sub
 
     Private Shared Sub 일정추가(ByVal 년월일 As String, ByVal 내용 As String)
@@ -30,7 +20,7 @@ Public Class ViewsTests
     <Fact>
     Public Sub 백업한파일을_복구하면_이전자료가_돌아온다()
         일정추가("20240105", "백업 전 일정")
-        Dim bak As String = Path.Combine(m_dir, "1_fsched.bck")
+        Dim bak As String = Path.Combine(m_자료.폴더, "1_fsched.bck")
         Dim f As New frmBackup
         f.자료백업(bak)
         mdl1.db.ExecuteNonQuery("update T_Task set f_일정내용 = '바뀐 일정' where f_년월일 = '20240105'")
