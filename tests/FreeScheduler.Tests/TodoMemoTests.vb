@@ -118,9 +118,7 @@ Public Class TodoMemoTests
                                    a.btnOk.PerformClick()
                                End Sub)
         메모.tbtnNewmemo.PerformClick()
-        ' Latin text: Mono's RichTextBox writes a Hangul character into its RTF as \' and four hex
-        ' digits, which it reads back as other characters.
-        메모.rtxtMemo.Text = "Safe code 2580"
+        메모.rtxtMemo.Text = "금고 번호 2580 é12"
         메모.chk암호화.Checked = True
         메모.tlsSave.PerformClick()
         메모.Close()
@@ -146,7 +144,7 @@ Public Class TodoMemoTests
         Assert.True(물음)
         Assert.Equal("잠긴 메모", 메모.txtTitle.Text)
         Assert.False(메모.lbl보호중.Visible)
-        Assert.Equal("Safe code 2580", 메모.rtxtMemo.Text.TrimEnd())
+        Assert.Equal("금고 번호 2580 é12", 메모.rtxtMemo.Text.TrimEnd())
         메모.Close()
     End Sub
 
