@@ -44,6 +44,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ExitToolsStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        ' The exit's work and End run here, outside Mono's Application.Exit, which holds its forms lock.
+        frmMain_FormClosing(Me, New FormClosingEventArgs(CloseReason.ApplicationExitCall, False))
         Application.Exit()
     End Sub
 

@@ -150,6 +150,8 @@ Partial Public Class frmWeekly
     Private Sub frmWeekly_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Pnlcalen.Visible = True
         spcWeekly1.Visible = True
+        ' Mono raises no SplitterMoved once the panels are shown and sized; that lays out the left view.
+        Call spcWeekly1_SplitterMoved(spcWeekly1, Nothing)
 
         If blnLeftView = False Then
             Call subTopView()

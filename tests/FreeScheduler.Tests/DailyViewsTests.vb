@@ -1,9 +1,11 @@
+Imports System.Drawing
 Imports FreeScheduler
 
 ''' <summary>
 ''' The views as the program shows them once started (StartOptionsTests' 프로그램): the daily view's
 ''' day (schedules, todos, special days) and its day and month memos written through frmDayMemo;
-''' the weekly and monthly views' Excel export. Each test works on a copy of the shipped data file.
+''' the weekly view's left-panel button at the start; the weekly and monthly views' Excel export.
+''' Each test works on a copy of the shipped data file.
 ''' </summary>
 Public Class DailyViewsTests
     Implements IDisposable
@@ -54,6 +56,20 @@ Public Class DailyViewsTests
         Assert.Equal("월메모 내용", mdl1.db.ExecuteScalar("select f_월메모 from T_Monthmemo where f_년월 = '203003' and f_삭제여부 = '0'"))
         Assert.EndsWith(vbCrLf & "일메모 내용", 일별.txt일별메모.Text)
         Assert.EndsWith(vbCrLf & "월메모 내용", 일별.txt월별메모.Text)
+    End Sub
+
+    <Fact>
+    Public Sub 첫화면_주별보기의_왼쪽숨김단추는_왼쪽칸_오른쪽위에_있다()
+        mdl1.db.ExecuteNonQuery("update T_Option set f_첫화면 = '주별'")
+        m_시작.시작(m_파일)
+        Dim 주별 As frmWeekly = FreeScheduler.My.MyProject.Forms.frmWeekly
+
+        Dim 단추 As Rectangle = 주별.RectangleToScreen(주별.picLeftHide.Bounds)
+        For i = 0 To 27
+            Dim g As Control = 주별.Controls.Find("GrdDay" & i, True)(0)
+            Assert.False(단추.IntersectsWith(g.RectangleToScreen(g.ClientRectangle)), "GrdDay" & i)
+        Next
+        Assert.Equal(New Point(주별.spcWeekly1.Panel1.Width - 주별.picLeftHide.Width, 주별.pnlSelect.Location.Y), 주별.picLeftHide.Location)
     End Sub
 
     ''' <summary>The texts of the cells right below each cell that holds 날 (a day number), in the
