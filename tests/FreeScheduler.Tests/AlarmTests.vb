@@ -37,8 +37,7 @@ Public Class AlarmTests
     Public Sub 일정의_알람시각에_알람창이_그일정을_보여줌()
         Dim 메인 As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
         Dim 때 As Date = Now.AddSeconds(2)
-        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & Format(때, "yyyyMMdd") & "','" & Format(때, "HHmmss") & "','235900','0','거래처 방문',' ','i0','0','9','0','0','1','0','0','-16777216','0','20240101090000','0','0')")
-        Dim id As String = Trim(Str(mdl1.db.ExecuteScalar("select max(f_id) from T_Task")))
+        Dim id As String = 자료파일사본.일정추가(Format(때, "yyyyMMdd"), Format(때, "HHmmss"), "235900", "거래처 방문", 알람유무:="1")
         mdl1.db.ExecuteNonQuery("insert into T_Halalarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리) values (" & id & ",'" & Format(때, "yyyyMMddHHmmss") & "','0000','기본소리')")
         메인.grd오늘알람조회()
 

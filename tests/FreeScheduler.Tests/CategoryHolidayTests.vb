@@ -36,7 +36,7 @@ Public Class CategoryHolidayTests
                                     ' The new row is the selected one: renamed, then given a schedule.
                                     m_답.입력.Enqueue("해외 출장")
                                     f.btn이름변경.PerformClick()
-                                    mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('20300105','0930','1030','0','파리 방문',' ','" & 코드 & "','0','9','0','0','0','0','0','-16777216','0','20300101090000','0','0')")
+                                    자료파일사본.일정추가("20300105", "0930", "1030", "파리 방문", 코드)
                                     m_답.메시지수 = 0
                                     f.btn삭제.PerformClick()
                                     f.btn닫기.PerformClick()

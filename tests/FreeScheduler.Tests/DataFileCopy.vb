@@ -23,6 +23,13 @@ Friend NotInheritable Class 자료파일사본
         mdl1.DbOpen()
     End Sub
 
+    ''' <summary>Adds a schedule (T_Task) to the open data file, its other columns as a new one has
+    ''' them; returns its id.</summary>
+    Public Shared Function 일정추가(ByVal 년월일 As String, ByVal 시분초 As String, ByVal 종료시간 As String, ByVal 내용 As String, Optional ByVal 카테고리 As String = "i0", Optional ByVal 알람유무 As String = "0", Optional ByVal 삭제여부 As String = "0") As String
+        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & 년월일 & "','" & 시분초 & "','" & 종료시간 & "','0','" & 내용 & "',' ','" & 카테고리 & "','0','9','0','0','" & 알람유무 & "','0','0','-16777216','0','20190101090000','" & 삭제여부 & "','0')")
+        Return Trim(Str(mdl1.db.ExecuteScalar("select max(f_id) from T_Task")))
+    End Function
+
     ''' <summary>
     ''' Lets the daily view's calendar refresh end while the data file is still open: its worker
     ''' (BackgroundWorker2) hands CalenGetday back through BeginInvoke, which would otherwise run in

@@ -71,7 +71,7 @@ Public Class MonoMendsATests
         mdl1.IniFileName = Path.Combine(m_자료.폴더, "fschedset.ini")
         mdl1.IniFileFirstSave()
         For Each 시각 In {"093000", "140000"}
-            mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & Today.ToString("yyyyMMdd") & "','" & 시각 & "','150000','0','주간 일정',' ','i0','0','9','0','0','0','0','0','-16777216','0','20190101090000','0','0')")
+            자료파일사본.일정추가(Today.ToString("yyyyMMdd"), 시각, "150000", "주간 일정")
         Next
         ' The weekly view is an MDI child; a bare MDI window holds it in place of the main window.
         Dim 틀 As New Form With {.IsMdiContainer = True, .Size = New Size(1280, 1000)}

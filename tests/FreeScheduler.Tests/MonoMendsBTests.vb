@@ -22,10 +22,6 @@ Public Class MonoMendsBTests
         mdl1.IniFileName = m_ini
     End Sub
 
-    Private Shared Sub 일정추가(ByVal 년월일 As String, ByVal 시분 As String, ByVal 내용 As String)
-        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & 년월일 & "','" & 시분 & "','2359','0','" & 내용 & "',' ','i0','0','9','0','0','0','0','0','-16777216','0','20190101090000','0','0')")
-    End Sub
-
     ''' <summary>What the day grids of a view show, row by row.</summary>
     Private Shared Function 칸내용(ByVal c As Control) As String
         Dim s As String = ""
@@ -42,7 +38,7 @@ Public Class MonoMendsBTests
 
     <Fact>
     Public Sub 월별보기는_Load보다_먼저_활성화되어도_일정시간을_보인다()
-        일정추가(Format(Now, "yyyyMMdd"), "0400", "새벽 회의")
+        자료파일사본.일정추가(Format(Now, "yyyyMMdd"), "0400", "2359", "새벽 회의")
         Dim 월별 As frmMonthly = FreeScheduler.My.MyProject.Forms.frmMonthly
         ' Mono raises an MDI child's Activated before its Load.
         For Each 이벤트 As String In {"OnActivated", "OnLoad"}
@@ -54,7 +50,7 @@ Public Class MonoMendsBTests
 
     <Fact>
     Public Sub 빠른날짜이동은_다시_활성화된_월별보기를_그달로_다시_그린다()
-        일정추가("20200715", "0930", "칠월 일정")
+        자료파일사본.일정추가("20200715", "0930", "2359", "칠월 일정")
         Dim 월별 As frmMonthly = FreeScheduler.My.MyProject.Forms.frmMonthly
         ' Activated again (F3, then F4).
         월별.MonthAck()

@@ -17,11 +17,6 @@ Public Class RecycleLabelTests
         m_상자.Dispose()
     End Sub
 
-    Private Shared Function 지운일정(ByVal 내용 As String) As String
-        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('20240110','0930','1030','0','" & 내용 & "',' ','i0','0','9','0','0','0','0','0','-16777216','0','20240101090000','20240105120000','0')")
-        Return Trim(Str(mdl1.db.ExecuteScalar("select max(f_id) from T_Task")))
-    End Function
-
     Private Shared Sub 행선택(ByVal g As DataGridView, ByVal 열 As Integer, ByVal 값 As String)
         g.ClearSelection()
         g.Rows.Cast(Of DataGridViewRow)().First(Function(r) Trim(r.Cells(열).Value & "") = 값).Selected = True
@@ -29,7 +24,7 @@ Public Class RecycleLabelTests
 
     <Fact>
     Public Sub 휴지통에서_하나는_복원되고_하나는_영구삭제됨()
-        Dim 복원id As String = 지운일정("복원할 일정"), 삭제id As String = 지운일정("지울 일정")
+        Dim 복원id As String = 자료파일사본.일정추가("20240110", "0930", "1030", "복원할 일정", 삭제여부:="20240105120000"), 삭제id As String = 자료파일사본.일정추가("20240110", "0930", "1030", "지울 일정", 삭제여부:="20240105120000")
         Using f As New frmRecycle
             f.GrdRecycle조회()
             Assert.Equal(2, f.GrdRecycle.Rows.Count)

@@ -13,13 +13,9 @@ Public Class ViewsTests
         m_자료.Dispose()
     End Sub
 
-    Private Shared Sub 일정추가(ByVal 년월일 As String, ByVal 내용 As String)
-        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_시분초,f_종료시간,f_하루종일,f_일정내용,f_연결문자,f_카테고리,f_완료,f_우선순위,f_이전예고일,f_이후예고일,f_알람유무,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부,f_인명참여여부) values ('" & 년월일 & "','0930','1030','0','" & 내용 & "',' ','i0','0','9','0','0','0','0','0','-16777216','0','20190101090000','0','0')")
-    End Sub
-
     <Fact>
     Public Sub 백업한파일을_복구하면_이전자료가_돌아온다()
-        일정추가("20240105", "백업 전 일정")
+        자료파일사본.일정추가("20240105", "0930", "1030", "백업 전 일정")
         Dim bak As String = Path.Combine(m_자료.폴더, "1_fsched.bck")
         Dim f As New frmBackup
         f.자료백업(bak)
@@ -33,8 +29,8 @@ Public Class ViewsTests
 
     <Fact>
     Public Sub 자료정리는_기준일_이전만_지운다()
-        일정추가("20190305", "지울 일정")
-        일정추가("20200101", "남을 일정")
+        자료파일사본.일정추가("20190305", "0930", "1030", "지울 일정")
+        자료파일사본.일정추가("20200101", "0930", "1030", "남을 일정")
         Dim 옛일정 As String = Str(mdl1.db.ExecuteScalar("select f_id from T_Task where f_년월일 = '20190305'"))
         mdl1.db.ExecuteNonQuery("insert into T_Link (f_코드,f_링크,f_순서,f_구분) values ('" & Trim(옛일정) & "','a.txt','1','일정')")
         mdl1.db.ExecuteNonQuery("insert into T_TodoTask (f_추진내용,f_완료,f_완료일시,f_삭제여부) values ('끝난 추진','1','20190401120000','0')")
