@@ -42,6 +42,7 @@ namespace AutoUpdate
                 process.Start();
                 Application.Exit();
                 ProjectData.ClearProjectError();
+                return;
             }
 
             blnAllUpdate = File.Exists(Path() + "N_UpdateList_Tsgtap.xml");
