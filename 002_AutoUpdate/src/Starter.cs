@@ -31,7 +31,7 @@ namespace AutoUpdate
             try
             {
                 WebClient webClient = new WebClient();
-                webClient.DownloadFile("http://updates.example/N_UpdateList_Tsgtap.xml", Path() + "N_UpdateList_Tsgtap.xml");
+                webClient.DownloadFile(strServerFilePath + strVersionFileName, Path() + strVersionFileName);
             }
             catch (Exception ex)
             {
@@ -45,49 +45,48 @@ namespace AutoUpdate
                 return;
             }
 
-            blnAllUpdate = File.Exists(Path() + "N_UpdateList_Tsgtap.xml");
+            blnAllUpdate = File.Exists(Path() + strVersionFileName);
 
             if (blnAllUpdate)
             {
                 XmlDocument xmlDocument = new XmlDocument();
                 XmlReaderSettings readerSettings = new XmlReaderSettings();
                 readerSettings.DtdProcessing = DtdProcessing.Prohibit;
-                using (XmlReader reader = XmlReader.Create("http://updates.example/N_UpdateList_Tsgtap.xml", readerSettings))
+                using (XmlReader reader = XmlReader.Create(strServerFilePath + strVersionFileName, readerSettings))
                 {
                     xmlDocument.Load(reader);
                 }
 
-                if (xmlDocument.GetElementsByTagName("RunApplication").Count > 0)
+                if (xmlDocument.GetElementsByTagName(XMLRunApplication).Count > 0)
                 {
-                    strProjectName = xmlDocument.GetElementsByTagName("RunApplication").Item(0).InnerText;
+                    strProjectName = xmlDocument.GetElementsByTagName(XMLRunApplication).Item(0).InnerText;
                 }
 
                 UpdateFileList = new Hashtable();
                 UpdateFileList.Clear();
 
-                int num = xmlDocument.GetElementsByTagName("File").Count - 1;
-                for (int i = 0; i <= num; i++)
+                for (int i = 0; i < xmlDocument.GetElementsByTagName(XMLFile).Count; i++)
                 {
                     UpFileInfo upFileInfo = new UpFileInfo();
-                    upFileInfo.Name = xmlDocument.GetElementsByTagName("File").Item(i)["Name"].InnerText;
-                    upFileInfo.Path = xmlDocument.GetElementsByTagName("File").Item(i)["Path"].InnerText;
-                    upFileInfo.Type = xmlDocument.GetElementsByTagName("File").Item(i)["Type"].InnerText;
-                    upFileInfo.Length = int.Parse(xmlDocument.GetElementsByTagName("File").Item(i)["Length"].InnerText);
-                    upFileInfo.LastWriteTime = xmlDocument.GetElementsByTagName("File").Item(i)["LastWriteTime"].InnerText;
+                    upFileInfo.Name = xmlDocument.GetElementsByTagName(XMLFile).Item(i)[XMLFile_Name].InnerText;
+                    upFileInfo.Path = xmlDocument.GetElementsByTagName(XMLFile).Item(i)[XMLFile_Path].InnerText;
+                    upFileInfo.Type = xmlDocument.GetElementsByTagName(XMLFile).Item(i)[XMLFile_Type].InnerText;
+                    upFileInfo.Length = int.Parse(xmlDocument.GetElementsByTagName(XMLFile).Item(i)[XMLFile_Size].InnerText);
+                    upFileInfo.LastWriteTime = xmlDocument.GetElementsByTagName(XMLFile).Item(i)[XMLFile_Date].InnerText;
 
                     FileInfo fileInfo = new FileInfo(Path() + SetBackslash(upFileInfo.Path) + upFileInfo.Name);
                     
-                    bool flag;
+                    bool checkUpdate;
                     if (fileInfo.Exists)
                     {
-                        flag = string.Compare(upFileInfo.LastWriteTime, fileInfo.LastWriteTime.ToString("yyyyMMddHHmmdd")) > 0;
+                        checkUpdate = string.Compare(upFileInfo.LastWriteTime, fileInfo.LastWriteTime.ToString("yyyyMMddHHmmdd")) > 0;
                     }
                     else
                     {
-                        flag = true;
+                        checkUpdate = true;
                     }
 
-                    if (flag)
+                    if (checkUpdate)
                     {
                         UpdateFileList.Add(upFileInfo.Name, upFileInfo);
                     }
@@ -115,20 +114,18 @@ namespace AutoUpdate
 
         public static string SetBackslash(string strPath)
         {
-            string result;
             if (string.Compare(strPath.Trim(), "") == 0)
             {
-                result = "";
+                return "";
             }
             else if (strPath.Substring(strPath.Length - 1, 1).Equals("\\"))
             {
-                result = strPath;
+                return strPath;
             }
             else
             {
-                result = strPath + "\\";
+                return strPath + "\\";
             }
-            return result;
         }
 
         public static string Path()
