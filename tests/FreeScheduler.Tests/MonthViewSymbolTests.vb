@@ -6,7 +6,7 @@ Imports FreeScheduler
 ''' built before its Load (Activated comes first under Mono), the quick date move after the month
 ''' view was activated again, and the symbol dialog reopened on its last cell.
 ''' </summary>
-Public Class MonoMendsBTests
+Public Class MonthViewSymbolTests
     Implements IDisposable
 
     Private ReadOnly m_자료 As New 자료파일사본("fsmonob_")

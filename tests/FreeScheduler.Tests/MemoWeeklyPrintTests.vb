@@ -7,7 +7,7 @@ Imports FreeScheduler
 ''' search, the day memo's day list, the weekly view's day cells and the screen print of a
 ''' maximized main window.
 ''' </summary>
-Public Class MonoMendsATests
+Public Class MemoWeeklyPrintTests
     Implements IDisposable
 
     Private ReadOnly m_자료 As New 자료파일사본("fsmonoa_")

@@ -6,7 +6,7 @@ Imports FreeScheduler
 ''' The tools' dialogs on a copy of the shipped data file, opened as mdl1 opens it: a memo folder
 ''' added through frmMemoAdd, and the phrase label's font as the options set it.
 ''' </summary>
-Public Class QaToolsTests
+Public Class ToolDialogsTests
     Implements IDisposable
 
     Private ReadOnly m_자료 As New 자료파일사본("fsqatools_")
