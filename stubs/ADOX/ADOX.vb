@@ -1,7 +1,8 @@
 ' Stand-in for ADOX (Microsoft ADO Ext. for DDL and Security), the COM library that the data-file
-' upgrades (frmMain.11 to .13) use to add tables, columns and keys and to rename columns. Jet and
-' ADOX don't exist here: this does the same work on the SQLite file that the Jet connection string
-' names (see stubs/OleDb), with the members the upgrades call.
+' upgrades (frmMain.DbUpgrade20101001, .DbUpgrade20120701 and .DbUpgrades2013To2015) use to add
+' tables, columns and keys and to rename columns. Jet and ADOX don't exist here: this does the same
+' work on the SQLite file that the Jet connection string names (see stubs/OleDb), with the members
+' the upgrades call.
 Imports Mono.Data.Sqlite
 
 Namespace Global.ADOX
