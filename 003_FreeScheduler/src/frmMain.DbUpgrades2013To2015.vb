@@ -444,8 +444,8 @@ Partial Public Class frmMain
                 ' right now.
                 If Mid(StrUpd, 1, 1) = "0" Then : MsgBox("현재 서버 사정으로 업데이트를 확인할 수 없습니다. 다음에 확인하세요.") : Return : End If
 
-                ' The reply and "4.1.3" are compared as strings, not as version numbers.
-                If StrUpd > "4.1.3" Then
+                ' The reply and imVersion are compared as strings, not as version numbers.
+                If StrUpd > imVersion Then
                     Try
                         Dim Result As MsgBoxResult
                         Dim Msg As String = "최신버전이 존재합니다." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "업데이트 프로그램을 실행할까요?"

@@ -165,7 +165,7 @@ Partial Public Class frmMain
             End If
             rs.Close()
 
-            If 프로그램버전 > "4.1.3" Then
+            If 프로그램버전 > imVersion Then
                 MsgBox("현재 실행한 프리스케줄러 프로그램 버전이 프리스케줄러 자료파일 버전보다 낮아 실행할 수 없습니다." & vbCrLf & vbCrLf & _
                            "프리스케줄러 프로그램을 자료파일의 버전과 같거나 상위 버전으로 업그레이드 한 후 다시 실행해 주세요.(자료파일의 안전한 보존을 위해)" _
                            & vbCrLf & vbCrLf & "현재 프로그램 버전 : 4.1.3" & vbCrLf & "프리스케줄러 자료파일 버전 : " & 프로그램버전)
@@ -392,7 +392,7 @@ Partial Public Class frmMain
                 Process_Start_Link(s)
                 Exit Sub
             ElseIf Me.Web알림실행 = True Then
-                If 버전확인 > "4.1.3" Then
+                If 버전확인 > imVersion Then
                     Try
                         Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, "AutoUpdate.exe"), "")
                         SQl = "Update T_Option set f_마지막알림일 = '" & Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00") & "'"
