@@ -1,5 +1,5 @@
 /*
- * Stand-in for the two user32 calls of 006's WinAPI module (SendMessageA, ReleaseCapture),
+ * Stand-in for the two user32 calls of Lanlaro.Windows.Forms' WinAPI module (SendMessageA, ReleaseCapture),
  * which the skinned forms of Lanlaro.Windows.Forms and of AutoUpdate make when the title bar
  * is pressed. user32 does not exist under Mono on Linux; the program's .config maps it here
  * (<dllmap dll="user32" target="libuser32.so"/>), so that pressing on a title bar throws

@@ -1,9 +1,8 @@
 #!/usr/bin/env python3
-"""Stand-in for the update hosts that the updater (001's Starter and Form_MultiUpdate) and
+"""Stand-in for the update hosts that the updater (AutoUpdate's Starter and Form_MultiUpdate) and
 FreeScheduler's update checks (frmMain.DbUpgrades2013To2015 MnuUpdate, frmMain.LoadAndStartup
 suB버전확인) name in their constants. Those hosts can't be reached here, so this small HTTP
-server answers for all of them
-on this machine: the programs are pointed at it as their HTTP proxy (http_proxy=http://127.0.0.1:PORT,
+server answers for all of them on this machine: the programs are pointed at it as their HTTP proxy (http_proxy=http://127.0.0.1:PORT,
 which Mono's WebClient and XmlDocument honour); the code's URLs stay as they are.
 
 Every request is answered from one folder by the last part of its path, whatever the host:

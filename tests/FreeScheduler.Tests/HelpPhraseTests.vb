@@ -58,7 +58,7 @@ Public Class HelpPhraseTests
         Process.Start("/bin/chmod", "+x """ & Path.Combine(m_dir, "xdg-open") & """").WaitForExit()
         Environment.SetEnvironmentVariable("PATH", m_dir & ":" & m_path)
         ' The program's folder, where the build puts the stand-in, as when the program is started there.
-        Environment.CurrentDirectory = Path.Combine(로컬서버.최상위(), "003_FreeScheduler", "src", "bin", "Debug", "net48")
+        Environment.CurrentDirectory = Path.Combine(로컬서버.최상위(), "FreeScheduler", "bin", "Debug", "net48")
 
         m_main.Mnu도움말.PerformClick()
 
