@@ -77,7 +77,7 @@ Public Class frmBackup
         Dim dlg As FileDialog
         If strGubun = "복구" Then
             dlg = New OpenFileDialog
-            CType(dlg, OpenFileDialog).CheckFileExists = True
+            dlg.CheckFileExists = True
         Else
             dlg = New SaveFileDialog
             dlg.FileName = Path.GetFileName(txt파일.Text)
