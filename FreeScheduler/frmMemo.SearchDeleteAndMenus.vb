@@ -52,8 +52,7 @@ Partial Public Class frmMemo
                     strLogo = "메모 : [" & Trim(GrdTitle.Item(2, GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value)
                     sTitle = strLogo & "]의 내용이 변경되었습니다." & vbCrLf & vbCrLf & _
                              "변경된 내용을 저장하시겠습니까?"
-                    ' 36 is Question (32) plus YesNo (4).
-                    Ans = MsgBox(sTitle, 36, "저장")
+                    Ans = MsgBox(sTitle, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "저장")
                     If Ans = MsgBoxResult.Yes Then
                         SaveMemo()
                     End If
@@ -321,7 +320,7 @@ Partial Public Class frmMemo
                 strLogo = "메모 : [" & Trim(GrdTitle.Item(2, GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value)
                 sTitle = strLogo & "]의 내용이 변경되었습니다." & vbCrLf & vbCrLf & _
                          "변경된 내용을 저장하시겠습니까?"
-                Ans = MsgBox(sTitle, 36, "저장")
+                Ans = MsgBox(sTitle, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "저장")
                 If Ans = MsgBoxResult.Yes Then
                     SaveMemo()
                 End If
