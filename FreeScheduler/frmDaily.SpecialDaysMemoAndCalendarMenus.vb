@@ -110,39 +110,29 @@ Partial Class frmDaily
                             ' "C:\docs\plan.xls" shows as "plan.xls". A link with no backslash is
                             ' shown whole.
                             Dim txt() = Split(VB.Trim(G.Item("f_링크")), "\")
-                            Dim txt1 As String
-                            txt1 = txt(UBound(txt))
-                            Mnu특기링크1.Text = txt1
+                            Mnu특기링크1.Text = txt(UBound(txt))
                             ' Tag keeps the full trimmed link, which is what is opened when the
                             ' item is clicked.
                             Mnu특기링크1.Tag = VB.Trim(G.Item("f_링크"))
                             Mnu특기링크1.Visible = True
                         ElseIf i = 2 Then
                             Dim txt() = Split(VB.Trim(G.Item("f_링크")), "\")
-                            Dim txt1 As String
-                            txt1 = txt(UBound(txt))
-                            Mnu특기링크2.Text = txt1
+                            Mnu특기링크2.Text = txt(UBound(txt))
                             Mnu특기링크2.Tag = VB.Trim(G.Item("f_링크"))
                             Mnu특기링크2.Visible = True
                         ElseIf i = 3 Then
                             Dim txt() = Split(VB.Trim(G.Item("f_링크")), "\")
-                            Dim txt1 As String
-                            txt1 = txt(UBound(txt))
-                            Mnu특기링크3.Text = txt1
+                            Mnu특기링크3.Text = txt(UBound(txt))
                             Mnu특기링크3.Tag = VB.Trim(G.Item("f_링크"))
                             Mnu특기링크3.Visible = True
                         ElseIf i = 4 Then
                             Dim txt() = Split(VB.Trim(G.Item("f_링크")), "\")
-                            Dim txt1 As String
-                            txt1 = txt(UBound(txt))
-                            Mnu특기링크4.Text = txt1
+                            Mnu특기링크4.Text = txt(UBound(txt))
                             Mnu특기링크4.Tag = VB.Trim(G.Item("f_링크"))
                             Mnu특기링크4.Visible = True
                         ElseIf i = 5 Then
                             Dim txt() = Split(VB.Trim(G.Item("f_링크")), "\")
-                            Dim txt1 As String
-                            txt1 = txt(UBound(txt))
-                            Mnu특기링크5.Text = txt1
+                            Mnu특기링크5.Text = txt(UBound(txt))
                             Mnu특기링크5.Tag = VB.Trim(G.Item("f_링크"))
                             Mnu특기링크5.Visible = True
                         End If
