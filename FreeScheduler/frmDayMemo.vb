@@ -193,10 +193,9 @@ Public Class frmDayMemo
             GrdGroup1초기화()
             If strGubun = "일메모" Then
                 If Db_Open_Plag = False Then DbOpen()
-                Dim vdate As String = DtpDayMemo.Value.Year.ToString("0000") & DtpDayMemo.Value.Month.ToString("00") & DtpDayMemo.Value.Day.ToString("00")
                 ' This local Sdate shadows the field of the same name; the field keeps the date
                 ' passed to Show.
-                Dim Sdate As String = vdate
+                Dim Sdate As String = DtpDayMemo.Value.Year.ToString("0000") & DtpDayMemo.Value.Month.ToString("00") & DtpDayMemo.Value.Day.ToString("00")
                 DayOrMonth = Sdate
                 '-12 부터 +12 까지.....
                 Dim j As Short
@@ -231,8 +230,7 @@ Public Class frmDayMemo
                 Next
             Else
                 If Db_Open_Plag = False Then DbOpen()
-                Dim vMonth As String = dtpMonthMemo.Value.Year.ToString("0000") & dtpMonthMemo.Value.Month.ToString("00") & dtpMonthMemo.Value.Day.ToString("00")
-                Dim Sdate As String = vMonth
+                Dim Sdate As String = dtpMonthMemo.Value.Year.ToString("0000") & dtpMonthMemo.Value.Month.ToString("00") & dtpMonthMemo.Value.Day.ToString("00")
                 DayOrMonth = Sdate
 
                 Dim j As Short
