@@ -7,11 +7,11 @@ Partial Friend Class frmDaily
         Dim li_count As Int16
         Dim dt예고입력, dt우선입력, dt현재입력 As Date
         Dim imsiohdate As String
-        Dim strIlyudate, strIlmoonname, strYebogoil, strYehuyebogoil, strImpgubun, strHyunjaemnyun, strHyunjaemil, strHyunshi As String
-        Dim strYullink, strManguemnyun, strManguemil, strManguesi As String
+        Dim strIlyudate, strIlmoonname, strYebogoil, strYehuyebogoil, strImpgubun, strLink1, strLink3, strLink4 As String
+        Dim strYullink, strManguemnyun, strLink5, strManguesi As String
         Dim strAlhalnyun, strHalalram, strAlhaltime, strAlhaltimeBefore, strHalallamsound, strLastupdate, strLinkstate As String
         Dim strCategory, StrBold, Strcolor, strcolorstate, strTaskcompletestate As String
-        Dim StrJoin1 As String
+        Dim strLink2 As String
         Dim strEndTime, strAllday, strinmyungset As String
 
         Dim strSQL As String
@@ -35,11 +35,11 @@ Partial Friend Class frmDaily
             strAllday = ""
             strEndTime = ""
             strLinkstate = ""
-            strHyunjaemnyun = ""
-            StrJoin1 = ""
-            strHyunjaemil = ""
-            strHyunshi = ""
-            strManguemil = ""
+            strLink1 = ""
+            strLink2 = ""
+            strLink3 = ""
+            strLink4 = ""
+            strLink5 = ""
             strLastupdate = ""
             StrBold = ""
             Strcolor = ""
@@ -196,15 +196,15 @@ Partial Friend Class frmDaily
                 While reader.Read
                     li_count = li_count + 1
                     If li_count = 1 Then
-                        strHyunjaemnyun = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
+                        strLink1 = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
                     ElseIf li_count = 2 Then
-                        StrJoin1 = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
+                        strLink2 = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
                     ElseIf li_count = 3 Then
-                        strHyunjaemil = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
+                        strLink3 = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
                     ElseIf li_count = 4 Then
-                        strHyunshi = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
+                        strLink4 = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
                     ElseIf li_count = 5 Then
-                        strManguemil = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
+                        strLink5 = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
                     End If
 
                 End While
@@ -235,33 +235,33 @@ Partial Friend Class frmDaily
 
                 ' Each link is written with its read position 1 to 5 as f_순서. Empty slots are
                 ' skipped, so a blank link leaves a gap in the numbering.
-                If strHyunjaemnyun <> "" Then
+                If strLink1 <> "" Then
                     strSQL = String.Format("insert into T_Link (f_코드,f_링크,f_순서,f_구분)" _
-                   & "values ('{0}','{1}','{2}','{3}')", lngIDMax, Replace(strHyunjaemnyun, "'", "''"), "1", "일정")
+                   & "values ('{0}','{1}','{2}','{3}')", lngIDMax, Replace(strLink1, "'", "''"), "1", "일정")
                     li_ret = db.ExecuteNonQuery(strSQL)
                 End If
 
-                If StrJoin1 <> "" Then
+                If strLink2 <> "" Then
                     strSQL = String.Format("insert into T_Link (f_코드,f_링크,f_순서,f_구분)" _
-                  & "values ('{0}','{1}','{2}','{3}')", lngIDMax, Replace(StrJoin1, "'", "''"), "2", "일정")
+                  & "values ('{0}','{1}','{2}','{3}')", lngIDMax, Replace(strLink2, "'", "''"), "2", "일정")
                     li_ret = db.ExecuteNonQuery(strSQL)
                 End If
 
-                If strHyunjaemil <> "" Then
+                If strLink3 <> "" Then
                     strSQL = String.Format("insert into T_Link (f_코드,f_링크,f_순서,f_구분)" _
-                 & "values ('{0}','{1}','{2}','{3}')", lngIDMax, Replace(strHyunjaemil, "'", "''"), "3", "일정")
+                 & "values ('{0}','{1}','{2}','{3}')", lngIDMax, Replace(strLink3, "'", "''"), "3", "일정")
                     li_ret = db.ExecuteNonQuery(strSQL)
                 End If
 
-                If strHyunshi <> "" Then
+                If strLink4 <> "" Then
                     strSQL = String.Format("insert into T_Link (f_코드,f_링크,f_순서,f_구분)" _
-                  & "values ('{0}','{1}','{2}','{3}')", lngIDMax, Replace(strHyunshi, "'", "''"), "4", "일정")
+                  & "values ('{0}','{1}','{2}','{3}')", lngIDMax, Replace(strLink4, "'", "''"), "4", "일정")
                     li_ret = db.ExecuteNonQuery(strSQL)
                 End If
 
-                If strManguemil <> "" Then
+                If strLink5 <> "" Then
                     strSQL = String.Format("insert into T_Link (f_코드,f_링크,f_순서,f_구분)" _
-                 & "values ('{0}','{1}','{2}','{3}')", lngIDMax, Replace(strManguemil, "'", "''"), "5", "일정")
+                 & "values ('{0}','{1}','{2}','{3}')", lngIDMax, Replace(strLink5, "'", "''"), "5", "일정")
                     li_ret = db.ExecuteNonQuery(strSQL)
                 End If
 
