@@ -7,7 +7,7 @@ Partial Friend Class frmDaily
         Dim iResult As Integer
         Dim iRow_Index, iRowTotal, iSelectCnt As Integer
         Dim rd As OleDb.OleDbDataReader
-        Dim aysnc As MsgBoxResult
+        Dim Answer As MsgBoxResult
         Dim msg1 As String
 
         Try
@@ -59,9 +59,9 @@ Partial Friend Class frmDaily
                     ' not stretch the dialog.
                     msg1 = Microsoft.VisualBasic.Left(Grd할일.Item(5, 선택번호(row_index)).Value, 20) + vbCrLf + vbCrLf + "선택한 위의 일정은 반복일정 중 마지막 일정입니다. ." + vbCrLf + vbCrLf + "위의 마지막 일정을 완료표시 및 해제 하시겠습니까?"
 
-                    aysnc = MsgBox(msg1, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "완료표시")
+                    Answer = MsgBox(msg1, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "완료표시")
 
-                    If aysnc = MsgBoxResult.Yes Then
+                    If Answer = MsgBoxResult.Yes Then
                         ' The id is compared as text. Str() is applied to both f_id and the grid
                         ' value so they are formatted the same way. A non-numeric grid value makes
                         ' Str throw, and the Catch below reports it.
@@ -329,7 +329,7 @@ Partial Friend Class frmDaily
         Dim iResult As Integer
         Dim iRow_Index, iRowTotal, iSelectCnt As Integer
         Dim rd As OleDb.OleDbDataReader
-        Dim sql2 As String
+        Dim str완료일시 As String
 
         Try
             get_checknum = ""
@@ -376,11 +376,11 @@ Partial Friend Class frmDaily
                 If get_checknum <> "100" Then
                     ' This builds a 14-digit stamp, yyyyMMddHHmmss: four digits for the year, then
                     ' two each for month, day, hour, minute and second.
-                    sql2 = Format(Now.Year, "0000") + Format(Now.Month, "00") + Format(Now.Day, "00") + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
+                    str완료일시 = Format(Now.Year, "0000") + Format(Now.Month, "00") + Format(Now.Day, "00") + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
 
                     ' f_완료 is set to "1" here, unlike T_Task, which stores a date in its f_완료
                     ' column.
-                    sql = "Update T_TodoTask set f_상태 = '100', f_완료 = '1', f_완료일시 = '" & sql2 & "' where str(f_id) = '" & Str(aStr) & "'"
+                    sql = "Update T_TodoTask set f_상태 = '100', f_완료 = '1', f_완료일시 = '" & str완료일시 & "' where str(f_id) = '" & Str(aStr) & "'"
                 Else
                     sql = "Update T_TodoTask set f_상태 = '0', f_완료 = '0', f_완료일시 = '' where str(f_id) = '" & Str(aStr) & "'"
                 End If
