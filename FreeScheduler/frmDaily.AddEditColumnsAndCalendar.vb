@@ -203,7 +203,7 @@ Partial Class frmDaily
     Private Sub Grd추진사항_ColumnDisplayIndexChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles Grd추진사항.ColumnDisplayIndexChanged
 
         Dim strupdate As String
-        Dim strMsg As Integer
+        Dim rowCnt As Integer
         Dim Buf As String
 
         Try
@@ -232,7 +232,7 @@ Partial Class frmDaily
             strupdate = "Update T_Option set " & _
                          "f_추진란표시순서 = '" & Buf & "'"
 
-            strMsg = mdl1.db.ExecuteNonQuery(strupdate)
+            rowCnt = mdl1.db.ExecuteNonQuery(strupdate)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
