@@ -360,21 +360,21 @@ Partial Class frmDaily
 
     Private Sub Mnu일메모삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu일메모삭제.Click
         Try
-            Dim 년월 As String
+            Dim 년월일 As String
             Dim 삭제일자 As String
             Dim 건수 As Int32
-            Dim 스트링 As VB.MsgBoxResult
+            Dim 응답 As VB.MsgBoxResult
             Dim 문자열1 As String
             Dim SQL As String
 
             문자열1 = "일메모를 휴지통에 버리겠습니까?"
-            년월 = Format(MCalen.SelectionStart.Year, "0000") & Format(MCalen.SelectionStart.Month, "00") & Format(MCalen.SelectionStart.Day, "00")
+            년월일 = Format(MCalen.SelectionStart.Year, "0000") & Format(MCalen.SelectionStart.Month, "00") & Format(MCalen.SelectionStart.Day, "00")
 
-            스트링 = MsgBox(문자열1, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
-            If 스트링 = MsgBoxResult.Yes Then
+            응답 = MsgBox(문자열1, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
+            If 응답 = MsgBoxResult.Yes Then
                 If Not Db_Open_Plag Then DbOpen()
                 삭제일자 = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
-                SQL = "Update T_Daymemo set f_삭제여부 = '" & 삭제일자 & "'where f_년월일 = '" & 년월 & "'"
+                SQL = "Update T_Daymemo set f_삭제여부 = '" & 삭제일자 & "'where f_년월일 = '" & 년월일 & "'"
                 건수 = db.ExecuteNonQuery(SQL)
                 DayMemo조회()
             End If
@@ -390,13 +390,13 @@ Partial Class frmDaily
             Dim 삭제일자 As String
             Dim SQL As String
             Dim 건수 As Int32
-            Dim 스트링 As VB.MsgBoxResult
+            Dim 응답 As VB.MsgBoxResult
             Dim 문자열1 As String
 
             문자열1 = "월메모를 휴지통에 버리겠습니까?"
             년월 = Format(MCalen.SelectionStart.Year, "0000") & Format(MCalen.SelectionStart.Month, "00")
-            스트링 = MsgBox(문자열1, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
-            If 스트링 = MsgBoxResult.Yes Then
+            응답 = MsgBox(문자열1, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
+            If 응답 = MsgBoxResult.Yes Then
                 If Not Db_Open_Plag Then DbOpen()
                 삭제일자 = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
                 ' Same binning as the daily memo, but the key is the six-digit year and month, so
