@@ -1110,14 +1110,14 @@ Public Class frmDayMemo
     End Sub
     Private Sub MemoFind조회()
         Try
-            Dim DayOrMonth As String = ""
+            Dim ID As String = ""
             If strGubun = "일메모" Then
                 If Db_Open_Plag = False Then DbOpen()
-                DayOrMonth = Trim(CStr(grdMemoFind(0, grdMemoFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value))
+                ID = Trim(CStr(grdMemoFind(0, grdMemoFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value))
                 ' Both sides pass through Str, which reserves a leading space for the sign of a
                 ' non-negative number. The id texts therefore still compare equal; for example 12
                 ' becomes " 12" on each side.
-                Dim SimpleData As OleDb.OleDbDataReader = db.ExecuteReader2("Select * from T_DayMemo where str(f_id) = '" & Str(DayOrMonth) & "'")
+                Dim SimpleData As OleDb.OleDbDataReader = db.ExecuteReader2("Select * from T_DayMemo where str(f_id) = '" & Str(ID) & "'")
                 If SimpleData.Read Then
                     txtMemoFind.Text = SimpleData.Item("f_일메모")
                 Else
@@ -1126,8 +1126,8 @@ Public Class frmDayMemo
                 SimpleData.Close()
             Else
                 If Db_Open_Plag = False Then DbOpen()
-                DayOrMonth = Trim(CStr(grdMemoFind(0, grdMemoFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value))
-                Dim SimpleData As OleDb.OleDbDataReader = db.ExecuteReader2("Select * from T_Monthmemo where str(f_id) = '" & Str(DayOrMonth) & "'")
+                ID = Trim(CStr(grdMemoFind(0, grdMemoFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value))
+                Dim SimpleData As OleDb.OleDbDataReader = db.ExecuteReader2("Select * from T_Monthmemo where str(f_id) = '" & Str(ID) & "'")
                 If SimpleData.Read Then
                     txtMemoFind.Text = SimpleData.Item("f_월메모")
                 Else
