@@ -252,7 +252,7 @@ Partial Friend Class frmDaily
     Private Sub CalenGetday()
         Try
             Dim im년월일 As String
-            Dim im모월 As String
+            Dim im끝년월일 As String
 
             Dim im년 As Integer
             Dim im월 As Integer
@@ -276,7 +276,7 @@ Partial Friend Class frmDaily
             ' True limits the range to fully shown months. Both bounds are fixed-width yyyymmdd
             ' text, so string comparison orders them like dates.
             im년월일 = Format(MCalen.GetDisplayRange(True).Start.Date.Year, "0000") & Format(MCalen.GetDisplayRange(True).Start.Date.Month, "00") & Format(MCalen.GetDisplayRange(True).Start.Date.Day, "00")
-            im모월 = Format(MCalen.GetDisplayRange(True).End.Date.Year, "0000") & Format(MCalen.GetDisplayRange(True).End.Date.Month, "00") & Format(MCalen.GetDisplayRange(True).End.Date.Day, "00")
+            im끝년월일 = Format(MCalen.GetDisplayRange(True).End.Date.Year, "0000") & Format(MCalen.GetDisplayRange(True).End.Date.Month, "00") & Format(MCalen.GetDisplayRange(True).End.Date.Day, "00")
 
             If Db_Open_Plag = False Then
                 Call DbOpen()
@@ -286,7 +286,7 @@ Partial Friend Class frmDaily
             MCalen.RemoveAllBoldedDates()
 
 
-            ImQuery = "Select count(f_id) from T_Task where f_년월일 >= '" & im년월일 & "' and f_년월일 <= '" & im모월 & "' and f_삭제여부 = '0'"
+            ImQuery = "Select count(f_id) from T_Task where f_년월일 >= '" & im년월일 & "' and f_년월일 <= '" & im끝년월일 & "' and f_삭제여부 = '0'"
             im년월수량 = db.ExecuteScalar(ImQuery)
 
 
@@ -296,7 +296,7 @@ Partial Friend Class frmDaily
                 ReDim im걸린날짜(im년월수량 - 1)
 
 
-                im일정Dr = db.ExecuteReader("Select distinct f_년월일 from T_Task where f_년월일 >= '" & im년월일 & "' and f_년월일 <= '" & im모월 & "' and f_삭제여부 = '0' order by f_년월일")
+                im일정Dr = db.ExecuteReader("Select distinct f_년월일 from T_Task where f_년월일 >= '" & im년월일 & "' and f_년월일 <= '" & im끝년월일 & "' and f_삭제여부 = '0' order by f_년월일")
                 iM순환카운트 = 0
 
                 Do While im일정Dr.Read
@@ -391,23 +391,23 @@ Partial Friend Class frmDaily
         Dim im마지막칼럼 As DataGridViewColumn
 
         Dim i As Integer
-        Dim iM숨김시작인덱스 As Integer
+        Dim im칼럼인덱스 As Integer
 
         im마지막칼럼 = Nothing
         im마지막칼럼인덱스 = 0
-        iM숨김시작인덱스 = 0
+        im칼럼인덱스 = 0
         i = 0
 
-        For iM숨김시작인덱스 = 0 To Grd추진사항.ColumnCount - 1
-            If Grd추진사항.Columns(iM숨김시작인덱스).Visible = True Then
-                imChar너비 = imChar너비 + Grd추진사항.Columns(iM숨김시작인덱스).Width
+        For im칼럼인덱스 = 0 To Grd추진사항.ColumnCount - 1
+            If Grd추진사항.Columns(im칼럼인덱스).Visible = True Then
+                imChar너비 = imChar너비 + Grd추진사항.Columns(im칼럼인덱스).Width
                 '마지막칼럼 찾기
-                If Grd추진사항.Columns(iM숨김시작인덱스).DisplayIndex > im마지막칼럼인덱스 Then
-                    im마지막칼럼 = Grd추진사항.Columns(iM숨김시작인덱스)
-                    im마지막칼럼인덱스 = Grd추진사항.Columns(iM숨김시작인덱스).DisplayIndex
+                If Grd추진사항.Columns(im칼럼인덱스).DisplayIndex > im마지막칼럼인덱스 Then
+                    im마지막칼럼 = Grd추진사항.Columns(im칼럼인덱스)
+                    im마지막칼럼인덱스 = Grd추진사항.Columns(im칼럼인덱스).DisplayIndex
                 End If
             End If
-        Next iM숨김시작인덱스
+        Next im칼럼인덱스
         ' The flag is cleared before any width is set, so the ColumnWidthChanged events raised by
         ' the changes below stop at the header-click check instead of looping.
         Grd추진헤더클릭 = False
