@@ -151,9 +151,9 @@ Partial Class frmDaily
 
     '일간메모 월별메모 조회
     Sub DayMemo조회()
-        Dim strId, strDate As String
+        Dim str일메모이름, strDate As String
         Try
-            strId = ""
+            str일메모이름 = ""
             ' Builds the yyyyMMdd key with zero padding, so month 3 and day 5 end in "0305" and
             ' text order matches date order.
             strDate = Format(MCalen.SelectionStart.Year, "0000") + Format(MCalen.SelectionStart.Month, "00") + Format(MCalen.SelectionStart.Day, "00")
@@ -164,7 +164,7 @@ Partial Class frmDaily
             Dim reader As OleDb.OleDbDataReader
             reader = db.ExecuteReader("Select f_일메모이름 from T_Option2")
             If reader.Read Then
-                strId = Trim(reader.Item("f_일메모이름"))
+                str일메모이름 = Trim(reader.Item("f_일메모이름"))
             End If
             reader.Close()
             ' Only rows with f_삭제여부 = '0' count, and only the first matching row is shown.
@@ -173,10 +173,10 @@ Partial Class frmDaily
                 ' A multiline TextBox breaks lines only on CRLF, so stored bare LF would run the
                 ' memo onto one line.
                 strMemo = Replace(reader.Item("f_일메모"), vbLf, vbCrLf)
-                txt일별메모.Text = strId + vbCrLf + vbCrLf & strMemo
+                txt일별메모.Text = str일메모이름 + vbCrLf + vbCrLf & strMemo
             Else
                 ' With no memo row, only the title line is shown.
-                txt일별메모.Text = strId
+                txt일별메모.Text = str일메모이름
             End If
             reader.Close()
             ToolTip1.SetToolTip(txt일별메모, SetWidth(txt일별메모.Text, txt일별메모.Font, 630, "일별화면"))
@@ -188,10 +188,10 @@ Partial Class frmDaily
         End Try
     End Sub
     Sub MonthMemo조회()
-        Dim strDate, strMonth As String
+        Dim strDate, str월메모이름 As String
 
         Try
-            strMonth = ""
+            str월메모이름 = ""
             ' Month key is yyyyMM, so month 3 ends in "03".
             strDate = Format(MCalen.SelectionStart.Year, "0000") + Format(MCalen.SelectionStart.Month, "00")
             Dim strMemo As Object
@@ -201,15 +201,15 @@ Partial Class frmDaily
             Dim reader As OleDb.OleDbDataReader
             reader = db.ExecuteReader("Select f_월메모이름 from T_Option2")
             If reader.Read Then
-                strMonth = Trim(reader.Item("f_월메모이름"))
+                str월메모이름 = Trim(reader.Item("f_월메모이름"))
             End If
             reader.Close()
             reader = db.ExecuteReader2("Select f_월메모 from T_Monthmemo where f_년월 = '" + strDate + "' and f_삭제여부 = '0'")
             If reader.Read Then
                 strMemo = Replace(reader.Item("f_월메모"), vbLf, vbCrLf)
-                txt월별메모.Text = strMonth + vbCrLf + vbCrLf & strMemo
+                txt월별메모.Text = str월메모이름 + vbCrLf + vbCrLf & strMemo
             Else
-                txt월별메모.Text = strMonth
+                txt월별메모.Text = str월메모이름
             End If
             reader.Close()
             ToolTip1.SetToolTip(txt월별메모, SetWidth(txt월별메모.Text, txt일별메모.Font, 630, "일별화면"))
