@@ -245,7 +245,7 @@ Partial Friend Class frmDaily
             Do While rs.Read = True
                 Dim stime As String = ""
                 Dim etime As String = ""
-                Dim Development As String = ""
+                Dim Priority As String = ""
                 Dim Description As String
                 Dim sbell As String = ""
                 Dim sbells As String = ""
@@ -273,11 +273,11 @@ Partial Friend Class frmDaily
 
                     ' Priority "1" is high and shows A, as in the todo grid; "9" means none.
                     If Trim(rs("f_우선순위")) = "3" Then
-                        Development = "C"
+                        Priority = "C"
                     ElseIf Trim(rs("f_우선순위")) = "2" Then
-                        Development = "B"
+                        Priority = "B"
                     ElseIf Trim(rs("f_우선순위")) = "1" Then
-                        Development = "A"
+                        Priority = "A"
                     End If
 
                     If Description_aline = "1" Then
@@ -319,7 +319,7 @@ Partial Friend Class frmDaily
                         rs2.Close()
                     End If
 
-                    Grd할일.Rows.Add(rs("f_id"), stime, etime, Development, Category, Description, sbell, sbells, schuldday, linkstr, skradd, sgro)
+                    Grd할일.Rows.Add(rs("f_id"), stime, etime, Priority, Category, Description, sbell, sbells, schuldday, linkstr, skradd, sgro)
 
                     '------------------------------------------------------------------------
                     '       글자굵게 글자색 배경색:

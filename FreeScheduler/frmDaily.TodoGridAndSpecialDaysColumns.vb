@@ -147,7 +147,7 @@ Partial Class frmDaily
 
         Dim Strtring_Order_by As String = ""
 
-        Dim Development As String
+        Dim Priority As String
         Dim Development_Text As String
         Dim Description_aline As String = ""
 
@@ -270,13 +270,13 @@ Partial Class frmDaily
 
                 '우선순위
                 If Trim(rs3("f_우선순위")) = "3" Then
-                    Development = "C"
+                    Priority = "C"
                 ElseIf Trim(rs3("f_우선순위")) = "2" Then
-                    Development = "B"
+                    Priority = "B"
                 ElseIf Trim(rs3("f_우선순위")) = "1" Then
-                    Development = "A"
+                    Priority = "A"
                 Else
-                    Development = ""
+                    Priority = ""
                 End If
 
                 '시작일시
@@ -380,7 +380,7 @@ Partial Class frmDaily
                 If filtercheck = "0" Or (filtercheck = "1" And 셀색 = "1") Then
                     ' Values must follow the nine-column order built in Grd추진사항초기화, with id first
                     ' and the link last.
-                    Grd추진사항.Rows.Add(rs3("f_id"), Development, Category, Description, Start_DateTime, late_DateTime, completion, Development_Text, linkstr)
+                    Grd추진사항.Rows.Add(rs3("f_id"), Priority, Category, Description, Start_DateTime, late_DateTime, completion, Development_Text, linkstr)
 
                     '------------------------------------------------------------------------
                     '       글자굵게 글자색 배경색:
