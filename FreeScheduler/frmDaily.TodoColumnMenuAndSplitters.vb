@@ -13,7 +13,7 @@ Partial Friend Class frmDaily
         ' Column code "1" to "8" goes in (n,0) and its stored width percentage in (n,1). At most 8
         ' of the 11 rows are filled, so an empty code always ends the list before row 10.
         Dim strColtxt(10, 1) As String
-        Dim i As Integer, 내용칼럼번호 As Short
+        Dim i As Integer, 선택칼럼행번호 As Short
         Dim i순서, n번호 As Short
         Dim myReader As OleDbDataReader
         Dim 칼럼번호 As Short
@@ -110,7 +110,7 @@ Partial Friend Class frmDaily
                 ' Val turns the stored code text into a number so it can be matched against 칼럼번호.
                 Do Until Trim(strColtxt(n번호, 0)) = ""
                     If Val(strColtxt(n번호, 0)) = 칼럼번호 Then
-                        내용칼럼번호 = n번호
+                        선택칼럼행번호 = n번호
                     End If
                     ' If column 3 is not listed, 추진내용행번호 stays 0 and the first listed column takes
                     ' the rounding remainder instead.
@@ -123,11 +123,11 @@ Partial Friend Class frmDaily
                 n번호 = 0
                 '비율구하기
                 Do Until Trim(strColtxt(n번호, 0)) = ""
-                    If n번호 <> 내용칼럼번호 Then
+                    If n번호 <> 선택칼럼행번호 Then
                         ' Each other column shrinks in proportion to make room for the new one.
                         ' For example, with a new column of 5, column 3 at 46 becomes 46 -
                         ' 5*46/100 = 43.7. A visible total of 100 becomes 95, plus 5 gives 100.
-                        strColtxt(n번호, 1) = Trim(Str(Math.Round(Val(strColtxt(n번호, 1)) - Val(strColtxt(내용칼럼번호, 1)) * Val(strColtxt(n번호, 1)) / 100, 2)))
+                        strColtxt(n번호, 1) = Trim(Str(Math.Round(Val(strColtxt(n번호, 1)) - Val(strColtxt(선택칼럼행번호, 1)) * Val(strColtxt(n번호, 1)) / 100, 2)))
                     End If
                     n번호 = n번호 + 1
                     If n번호 > 10 Then Exit Do
@@ -279,7 +279,7 @@ Partial Friend Class frmDaily
                 n번호 = 0
                 Do Until Trim(strColtxt(n번호, 0)) = ""
                     If Val(strColtxt(n번호, 0)) = 칼럼번호 Then
-                        내용칼럼번호 = n번호
+                        선택칼럼행번호 = n번호
                     End If
                     If Val(strColtxt(n번호, 0)) = 3 Then
                         추진내용행번호 = n번호
@@ -292,26 +292,26 @@ Partial Friend Class frmDaily
                 ' 92 gives 99.36, then the hidden width becomes 0.64, then 99.996 and 0.0041, and
                 ' the loop stops. It ends only because a width below 100 gets smaller on every
                 ' pass.
-                Do Until Val(strColtxt(내용칼럼번호, 1)) < 0.1
+                Do Until Val(strColtxt(선택칼럼행번호, 1)) < 0.1
                     n번호 = 0
                     Do Until Trim(strColtxt(n번호, 0)) = ""
-                        If n번호 <> 내용칼럼번호 Then
-                            strColtxt(n번호, 1) = Trim(Str(Math.Round(Val(strColtxt(n번호, 1)) + Val(strColtxt(내용칼럼번호, 1)) * Val(strColtxt(n번호, 1)) / 100, 2)))
+                        If n번호 <> 선택칼럼행번호 Then
+                            strColtxt(n번호, 1) = Trim(Str(Math.Round(Val(strColtxt(n번호, 1)) + Val(strColtxt(선택칼럼행번호, 1)) * Val(strColtxt(n번호, 1)) / 100, 2)))
                         End If
                         n번호 = n번호 + 1
                         If n번호 > 10 Then Exit Do
                     Loop
                     n번호 = 0
                     Do Until Trim(strColtxt(n번호, 0)) = ""
-                        If n번호 = 내용칼럼번호 Then
-                            strColtxt(내용칼럼번호, 1) = Trim(Str(Math.Round(Val(strColtxt(내용칼럼번호, 1)) * Val(strColtxt(내용칼럼번호, 1) / 100), 2)))
+                        If n번호 = 선택칼럼행번호 Then
+                            strColtxt(선택칼럼행번호, 1) = Trim(Str(Math.Round(Val(strColtxt(선택칼럼행번호, 1)) * Val(strColtxt(선택칼럼행번호, 1) / 100), 2)))
                         End If
                         n번호 = n번호 + 1
                         If n번호 > 10 Then Exit Do
                     Loop
                 Loop
                 '
-                strColtxt(추진내용행번호, 1) = Trim(Str(CSng(strColtxt(추진내용행번호, 1)) + CSng(strColtxt(내용칼럼번호, 1))))
+                strColtxt(추진내용행번호, 1) = Trim(Str(CSng(strColtxt(추진내용행번호, 1)) + CSng(strColtxt(선택칼럼행번호, 1))))
                 '비율합계
                 비율합계 = 0
                 n번호 = 0
