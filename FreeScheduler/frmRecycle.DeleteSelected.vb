@@ -46,7 +46,7 @@ Partial Public Class frmRecycle
                 mRow = GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)
                 Del_TopfirstRow = GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)
 
-                If Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일정" Then
+                If Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일정" Then
                     If Db_Open_Plag = False Then
                         DbOpen()
                     End If
@@ -72,7 +72,7 @@ Partial Public Class frmRecycle
                         Exit Sub
                     End If
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "추진" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "추진" Then
                     msgstr = "선택하신 " & mSelectRowCount & "개의 추진사항을 영구히 삭제하시겠습니까?"
                     mAsk2 = MsgBox(msgstr, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
                     If mAsk2 = vbYes Then
@@ -86,7 +86,7 @@ Partial Public Class frmRecycle
                     Else
                         Exit Sub
                     End If
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일메모" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일메모" Then
                     msgstr = "선택하신 " & mSelectRowCount & "개의 일메모를 영구히 삭제하시겠습니까?"
                     mAsk3 = MsgBox(msgstr, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
                     If mAsk3 = vbYes Then
@@ -98,7 +98,7 @@ Partial Public Class frmRecycle
                     Else
                         Exit Sub
                     End If
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "월메모" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "월메모" Then
                     msgstr = "선택하신 " & mSelectRowCount & "개의 월메모를 영구히 삭제하시겠습니까?"
                     mAsk4 = MsgBox(msgstr, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
                     If mAsk4 = vbYes Then
@@ -110,7 +110,7 @@ Partial Public Class frmRecycle
                     Else
                         Exit Sub
                     End If
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "주소록" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "주소록" Then
                     msgstr = "선택하신 " & mSelectRowCount & "개의 주소록을 영구히 삭제하시겠습니까?"
                     mAsk5 = MsgBox(msgstr, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
                     특기연결1 = ""
@@ -148,7 +148,7 @@ Partial Public Class frmRecycle
                     Else
                         Exit Sub
                     End If
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "특기" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "특기" Then
                     msgstr = "선택하신 " & mSelectRowCount & "개의 특기사항을 영구히 삭제하시겠습니까?"
                     mAsk6 = MsgBox(msgstr, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
                     If mAsk6 = vbYes Then
@@ -160,7 +160,7 @@ Partial Public Class frmRecycle
                     Else
                         Exit Sub
                     End If
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "메모관리" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "메모관리" Then
                     msgstr = "선택하신 " & mSelectRowCount & "개의 메모를 영구히 삭제하시겠습니까?"
                     mAsk7 = MsgBox(msgstr, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
                     If mAsk7 = vbYes Then
@@ -202,19 +202,19 @@ Partial Public Class frmRecycle
                     mTemp2 = GrdRecycle.Rows.GetNextRow(mTemp2, DataGridViewElementStates.Selected)
                     DelSetArr(0, mcnt2) = mTemp2
 
-                    If Trim(GrdRecycle.Item(2, mTemp2).Value) = "일정" Then
+                    If Trim(GrdRecycle.Item(sht항목종류칼럼위치, mTemp2).Value) = "일정" Then
                         DelSetArr(1, mcnt2) = 1
-                    ElseIf Trim(GrdRecycle.Item(2, mTemp2).Value) = "추진" Then
+                    ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, mTemp2).Value) = "추진" Then
                         DelSetArr(1, mcnt2) = 2
-                    ElseIf Trim(GrdRecycle.Item(2, mTemp2).Value) = "일메모" Then
+                    ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, mTemp2).Value) = "일메모" Then
                         DelSetArr(1, mcnt2) = 3
-                    ElseIf Trim(GrdRecycle.Item(2, mTemp2).Value) = "월메모" Then
+                    ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, mTemp2).Value) = "월메모" Then
                         DelSetArr(1, mcnt2) = 4
-                    ElseIf Trim(GrdRecycle.Item(2, mTemp2).Value) = "주소록" Then
+                    ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, mTemp2).Value) = "주소록" Then
                         DelSetArr(1, mcnt2) = 5
-                    ElseIf Trim(GrdRecycle.Item(2, mTemp2).Value) = "특기" Then
+                    ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, mTemp2).Value) = "특기" Then
                         DelSetArr(1, mcnt2) = 6
-                    ElseIf Trim(GrdRecycle.Item(2, mTemp2).Value) = "메모관리" Then
+                    ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, mTemp2).Value) = "메모관리" Then
                         DelSetArr(1, mcnt2) = 7
                     End If
 

@@ -52,7 +52,7 @@ Partial Public Class frmRecycle
             Try '정렬하기 (3번열-삭제일-내림차순)
                 ' Column 3 is 삭제일, so the newest deletions come first. A failed sort is only
                 ' printed, and the grid keeps its load order.
-                GrdRecycle.Sort(GrdRecycle.Columns(3), System.ComponentModel.ListSortDirection.Descending)
+                GrdRecycle.Sort(GrdRecycle.Columns(sht삭제일자칼럼위치), System.ComponentModel.ListSortDirection.Descending)
             Catch ex As Exception
                 Debug.Print(ex.Message)
             End Try
@@ -221,16 +221,16 @@ Partial Public Class frmRecycle
 
                 .Columns(0).Name = "id"
                 .Columns(1).Name = "아이콘"
-                .Columns(2).Name = "종류"
-                .Columns(3).Name = "삭제일"
-                .Columns(4).Name = "카테고리"
-                .Columns(5).Name = "일자"
-                .Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-                .Columns(6).Name = "내용"
-                .Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-                .Columns(7).Name = "항목1"
-                .Columns(8).Name = "항목2"
-                .Columns(9).Name = "항목3"
+                .Columns(sht항목종류칼럼위치).Name = "종류"
+                .Columns(sht삭제일자칼럼위치).Name = "삭제일"
+                .Columns(sht카테고리칼럼위치).Name = "카테고리"
+                .Columns(sht항목일자칼럼위치).Name = "일자"
+                .Columns(sht항목일자칼럼위치).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(sht내용칼럼위치).Name = "내용"
+                .Columns(sht내용칼럼위치).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                .Columns(sht항목1칼럼위치).Name = "항목1"
+                .Columns(sht항목2칼럼위치).Name = "항목2"
+                .Columns(sht항목3칼럼위치).Name = "항목3"
                 .Columns(10).Name = "정렬1"
                 .Columns(11).Name = "정렬2"
                 .Columns(12).Name = "반복마지막일"

@@ -91,7 +91,7 @@ Partial Public Class frmRecycle
                 ' With one selected row, iFrom is that row.
                 sID = Trim(GrdRecycle.Item(0, iFrom).Value)
 
-                If Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일정" Then
+                If Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일정" Then
 
                     If Db_Open_Plag = False Then DbOpen()
 
@@ -182,19 +182,19 @@ Partial Public Class frmRecycle
 
                     End If
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "추진" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "추진" Then
 
                     sSql = "Update T_Todotask set f_삭제여부 = '0'where str(f_id) = '" & Str(sID) & "'"
 
                     iRetu = db.ExecuteNonQuery(sSql)
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일메모" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일메모" Then
 
                     ' Characters 1-4, 6-7 and 9-10 of column 5 are joined, so a value laid out as
                     ' yyyy-mm-dd (any one-character separators) becomes yyyymmdd to match f_년월일.
-                    sResult = Trim(Mid(GrdRecycle.Item(5, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)) & _
-                                    Trim(Mid(GrdRecycle.Item(5, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 6, 2)) & _
-                                    Trim(Mid(GrdRecycle.Item(5, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 9, 2))
+                    sResult = Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)) & _
+                                    Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 6, 2)) & _
+                                    Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 9, 2))
 
                     sSql = "Select f_id from T_Daymemo where f_년월일 = '" & sResult & "' and f_삭제여부 = '0'"
 
@@ -222,11 +222,11 @@ Partial Public Class frmRecycle
 
                     End If
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "월메모" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "월메모" Then
 
                     ' Characters 1-4 and 6-7 of column 5 give yyyymm to match f_년월.
-                    sResult = Trim(Mid(GrdRecycle.Item(5, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)) & _
-                                    Trim(Mid(GrdRecycle.Item(5, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 6, 2))
+                    sResult = Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 1, 4)) & _
+                                    Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, 6, 2))
 
                     sSql = "Select f_id from T_Monthmemo where f_년월 = '" & sResult & "' and f_삭제여부 = '0'"
 
@@ -251,19 +251,19 @@ Partial Public Class frmRecycle
 
                     End If
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "주소록" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "주소록" Then
 
                     sSql = "Update T_Juso set f_삭제여부 = '0'where str(f_id) = '" & Str(sID) & "'"
 
                     iRetu = db.ExecuteNonQuery(sSql)
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "특기" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "특기" Then
 
                     sSql = "Update T_Holiday set f_삭제여부 = '0'where str(f_id) = '" & Str(sID) & "'"
 
                     iRetu = db.ExecuteNonQuery(sSql)
 
-                ElseIf Trim(GrdRecycle.Item(2, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "메모관리" Then
+                ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, GrdRecycle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "메모관리" Then
 
                     '//메모가 소속된 철이 삭제여부가 0이면 복원하고 다음철이 삭제된 상태이면 소속메모를 '임시저장메모'철에 포함시킨다.
 
@@ -396,7 +396,7 @@ Partial Public Class frmRecycle
 
                         sID = Trim(GrdRecycle.Item(0, iSelRow(i)).Value)
 
-                        If Trim(GrdRecycle.Item(2, iSelRow(i)).Value) = "일정" Then
+                        If Trim(GrdRecycle.Item(sht항목종류칼럼위치, iSelRow(i)).Value) = "일정" Then
 
                             sSql = "Select f_id, f_년월일, f_연결문자 from T_Task where str(f_id) = '" & Str(sID) & "'"
 
@@ -465,17 +465,17 @@ Partial Public Class frmRecycle
 
                             End If
 
-                        ElseIf Trim(GrdRecycle.Item(2, iSelRow(i)).Value) = "추진" Then
+                        ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, iSelRow(i)).Value) = "추진" Then
 
                             sSql = "Update T_Todotask set f_삭제여부 = '0'where str(f_id) = '" & Str(sID) & "'"
 
                             iRetu = db.ExecuteNonQuery(sSql)
 
-                        ElseIf Trim(GrdRecycle.Item(2, iSelRow(i)).Value) = "일메모" Then
+                        ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, iSelRow(i)).Value) = "일메모" Then
 
-                            sResult = Trim(Mid(GrdRecycle.Item(5, iSelRow(i)).Value, 1, 4)) & _
-                                        Trim(Mid(GrdRecycle.Item(5, iSelRow(i)).Value, 6, 2)) & _
-                                        Trim(Mid(GrdRecycle.Item(5, iSelRow(i)).Value, 9, 2))
+                            sResult = Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, iSelRow(i)).Value, 1, 4)) & _
+                                        Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, iSelRow(i)).Value, 6, 2)) & _
+                                        Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, iSelRow(i)).Value, 9, 2))
 
                             sSql = "Select f_id from T_Daymemo where f_년월일 = '" & sResult & "' and f_삭제여부 = '0'"
 
@@ -498,10 +498,10 @@ Partial Public Class frmRecycle
 
                             End If
 
-                        ElseIf Trim(GrdRecycle.Item(2, iSelRow(i)).Value) = "월메모" Then
+                        ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, iSelRow(i)).Value) = "월메모" Then
 
-                            sResult = Trim(Mid(GrdRecycle.Item(5, iSelRow(i)).Value, 1, 4)) & _
-                                        Trim(Mid(GrdRecycle.Item(5, iSelRow(i)).Value, 6, 2))
+                            sResult = Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, iSelRow(i)).Value, 1, 4)) & _
+                                        Trim(Mid(GrdRecycle.Item(sht항목일자칼럼위치, iSelRow(i)).Value, 6, 2))
 
                             sSql = "Select f_id from T_Monthmemo where f_년월 = '" & sResult & "' and f_삭제여부 = '0'"
 
@@ -522,19 +522,19 @@ Partial Public Class frmRecycle
 
                             End If
 
-                        ElseIf Trim(GrdRecycle.Item(2, iSelRow(i)).Value) = "주소록" Then
+                        ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, iSelRow(i)).Value) = "주소록" Then
 
                             sSql = "Update T_Juso set f_삭제여부 = '0'where str(f_id) = '" & Str(sID) & "'"
 
                             iRetu = db.ExecuteNonQuery(sSql)
 
-                        ElseIf Trim(GrdRecycle.Item(2, iSelRow(i)).Value) = "특기" Then
+                        ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, iSelRow(i)).Value) = "특기" Then
 
                             sSql = "Update T_Holiday set f_삭제여부 = '0'where str(f_id) = '" & Str(sID) & "'"
 
                             iRetu = db.ExecuteNonQuery(sSql)
 
-                        ElseIf Trim(GrdRecycle.Item(2, iSelRow(i)).Value) = "메모관리" Then
+                        ElseIf Trim(GrdRecycle.Item(sht항목종류칼럼위치, iSelRow(i)).Value) = "메모관리" Then
 
                             '//메모가 소속된 철이 삭제여부가 0이면 복원하고 다음철이 삭제된 상태이면 소속메모를 '임시저장메모'철에 포함시킨다.
 
