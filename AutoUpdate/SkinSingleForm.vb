@@ -23,7 +23,7 @@ Public Class SkinSingleForm
             ' HTCAPTION (2) makes Windows treat the press as one on a title bar and run its own
             ' move loop until release. ReleaseCapture must come first, or the control keeps the
             ' mouse and the move never starts.
-            Dim lngReturnValue As Long = SendMessage(Me.Handle.ToInt32, WM_NCLBUTTONDOWN, 2&, _
+            Dim lngReturnValue As Long = SendMessage(Me.Handle.ToInt32, WM_NCLBUTTONDOWN, HTCAPTION, _
                 0&)
         End If
     End Sub
@@ -31,7 +31,7 @@ Public Class SkinSingleForm
     Private Sub PanelBottomMove_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ReleaseCapture()
-            Dim lngReturnValue As Long = SendMessage(Me.Handle.ToInt32, WM_NCLBUTTONDOWN, 17&, _
+            Dim lngReturnValue As Long = SendMessage(Me.Handle.ToInt32, WM_NCLBUTTONDOWN, HTBOTTOMRIGHT, _
                 0&)
         End If
     End Sub

@@ -38,7 +38,7 @@ Public Class SkinSingleForm
             Dim RET As Long '리턴값
             ' The control under the mouse holds capture, so it is released first; the window then
             ' takes over the drag while the left button stays down.
-            RET = WinAPI.SendMessage(Me.Handle.ToInt32, 161, 2, 0) '형태 1
+            RET = WinAPI.SendMessage(Me.Handle.ToInt32, WinAPI.WM_NCLBUTTONDOWN, WinAPI.HTCAPTION, 0) '형태 1
 
         End If
     End Sub
@@ -51,7 +51,7 @@ Public Class SkinSingleForm
 
             Call WinAPI.ReleaseCapture()
             Dim RET As Long '리턴값
-            RET = WinAPI.SendMessage(Me.Handle.ToInt32, 161, 17, 0) '형태 1
+            RET = WinAPI.SendMessage(Me.Handle.ToInt32, WinAPI.WM_NCLBUTTONDOWN, WinAPI.HTBOTTOMRIGHT, 0) '형태 1
 
         End If
     End Sub
