@@ -577,9 +577,9 @@ Partial Public Class frmWeekly
 
                 ' MsgBoxResult No is 7 and Yes is 6. No passes "1" to edit only the chosen entry,
                 ' Yes passes "2" for it and its later repeats, and Cancel opens nothing.
-                If response = 7 Then
+                If response = MsgBoxResult.No Then
                     frmTaskAdd.ShowDialog(Me, drMid1, "1", iMid2, ls_date)
-                ElseIf response = 6 Then
+                ElseIf response = MsgBoxResult.Yes Then
                     frmTaskAdd.ShowDialog(Me, drMid1, "2", iMid2, ls_date)
                 Else
                     Exit Sub
