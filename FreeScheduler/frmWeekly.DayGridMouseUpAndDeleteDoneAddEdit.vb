@@ -247,7 +247,7 @@ Partial Public Class frmWeekly
                 End If
 
                 ' Column 0 holds the f_id used by the queries below.
-                delete_code = Trim(CType(SelectedGrid.Item(0, firstrow).Value, Object))
+                delete_code = Trim(SelectedGrid.Item(0, firstrow).Value)
 
                 If Db_Open_Plag = False Then DbOpen()
                 dr = db.ExecuteReader("Select f_id, f_연결문자 from T_Task where str(f_id) = '" & Str(delete_code) & "'")
@@ -315,7 +315,7 @@ Partial Public Class frmWeekly
                 If u_msgval = MsgBoxResult.Yes Then
                     If Db_Open_Plag = False Then DbOpen()
                     For li_i = 0 To rowcount - 1
-                        delete_code = Trim(CType(SelectedGrid.Item(0, selectrow(li_i)).Value, Object))
+                        delete_code = Trim(SelectedGrid.Item(0, selectrow(li_i)).Value)
 
                         ' 반복일정 marking
                         If Trim(SelectedGrid.Item(4, selectrow(li_i)).Value) = "Y" Then  'Y : 반복일정 마지막일정
@@ -421,7 +421,7 @@ Partial Public Class frmWeekly
 
 
             For idx = 0 To rowcount - 1
-                group_id = Trim(CType(SelectedGrid.Item(0, selectrow(idx)).Value, Object))
+                group_id = Trim(SelectedGrid.Item(0, selectrow(idx)).Value)
 
                 ' 반복일정 marking
                 If Trim(SelectedGrid.Item(4, selectrow(idx)).Value) = "Y" Then  'Y : 반복일정 마지막일정
@@ -520,7 +520,7 @@ Partial Public Class frmWeekly
                 Exit Sub
             End If
 
-            i_Mid2 = Trim(CType(SelectedGrid.Item(0, SelectedGrid.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, Object))
+            i_Mid2 = Trim(SelectedGrid.Item(0, SelectedGrid.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value)
             Edit일정frmTaskAddShow(i_Mid2)
 
         Catch e1 As Exception
