@@ -107,8 +107,7 @@ Partial Public Class frmRecycle
         irc6 = CInt(db.ExecuteScalar(sql))
         sql = "Select count(f_id) from T_Memo where f_삭제여부 <> '0'"
         irc7 = CInt(db.ExecuteScalar(sql))
-        Dim totgunsu As Integer = irc1 + irc2 + irc3 + irc4 + irc6 + irc5 + irc7
-        TotGunsu조회 = totgunsu
+        TotGunsu조회 = irc1 + irc2 + irc3 + irc4 + irc6 + irc5 + irc7
     End Function
 
     ''' <summary>
