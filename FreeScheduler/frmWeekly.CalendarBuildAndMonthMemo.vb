@@ -262,11 +262,9 @@ Partial Public Class frmWeekly
             ' rows whose f_삭제여부 is '0' are read.
             DR2 = db.ExecuteReader2("Select f_월메모 from T_Monthmemo where f_년월 = '" & Replace(thisYearMonth, "'", "''") & "' and f_삭제여부 = '0'")
             If DR2.Read = True Then
-                Dim RetStr2 As String
                 ' Bare LF characters become CRLF, because a multiline TextBox breaks lines only on
                 ' CRLF.
-                RetStr2 = Replace(DR2.Item("f_월메모"), Chr(10), vbCrLf)
-                txtMonthMemo.Text = RetStr2
+                txtMonthMemo.Text = Replace(DR2.Item("f_월메모"), Chr(10), vbCrLf)
             Else
                 ' A month with no memo row shows an empty box.
                 txtMonthMemo.Text = ""

@@ -380,9 +380,7 @@ Partial Public Class frmWeekly
         ' just clicked is re-checked, so at least one pane always shows.
         If chkDayMemo.Checked = False And chkMonthMemo.Checked = False And chkTodo.Checked = False And chkCategoryiLjung.Checked = False And chkCategoriHoliday.Checked = False Then
             MsgBox("하나이상은 선택되어야 합니다.")
-            Dim oCheck As CheckBox
-            oCheck = CType(sender, CheckBox)
-            oCheck.Checked = True
+            CType(sender, CheckBox).Checked = True
         End If
         ' The layout is rebuilt before the settings are saved, so the ini file gets the values as
         ' corrected above.
