@@ -54,7 +54,7 @@ Partial Public Class frmWeekly
             Dim dtm대상날짜 As Date
             Dim intDiff As Integer
             Dim Reader_ID As OleDbDataReader
-            Dim str원본tag As String
+            Dim str대상년월일 As String
             Dim tag_id As String
 
             ' The dragged text holds two characters matched against a grid Tag, then one mode
@@ -101,14 +101,14 @@ Partial Public Class frmWeekly
 
             ' The target day comes from column 5 of the grid's first row. Its first eight
             ' characters are read as yyyymmdd, and this becomes the copy's f_년월일.
-            str원본tag = Mid(TargetGrid(5, 0).Value, 1, 4) & Mid(TargetGrid(5, 0).Value, 5, 2) & Mid(TargetGrid(5, 0).Value, 7, 2)
+            str대상년월일 = Mid(TargetGrid(5, 0).Value, 1, 4) & Mid(TargetGrid(5, 0).Value, 5, 2) & Mid(TargetGrid(5, 0).Value, 7, 2)
 
             '-----------------------------이전예고일 값 구하기----------------------------------
             If str이전예고일 = "0" Then
 
             Else
                 '년월일 변화량 구하기
-                dtm대상날짜 = Mid(str원본tag, 1, 4) & "-" & Mid(str원본tag, 5, 2) & "-" & Mid(str원본tag, 7, 2)
+                dtm대상날짜 = Mid(str대상년월일, 1, 4) & "-" & Mid(str대상년월일, 5, 2) & "-" & Mid(str대상년월일, 7, 2)
                 ' A reminder value of "0" means none, and it is copied unchanged. Stored dates are
                 ' yyyymmdd text and are rebuilt as yyyy-mm-dd so they convert to Date.
                 dtm원본날짜 = Mid(str년월일, 1, 4) & "-" & Mid(str년월일, 5, 2) & "-" & Mid(str년월일, 7, 2)
@@ -126,7 +126,7 @@ Partial Public Class frmWeekly
 
             Else
                 '년월일 변화량 구하기
-                dtm대상날짜 = Mid(str원본tag, 1, 4) & "-" & Mid(str원본tag, 5, 2) & "-" & Mid(str원본tag, 7, 2)
+                dtm대상날짜 = Mid(str대상년월일, 1, 4) & "-" & Mid(str대상년월일, 5, 2) & "-" & Mid(str대상년월일, 7, 2)
                 ' The same shift is applied to the later reminder.
                 dtm원본날짜 = Mid(str년월일, 1, 4) & "-" & Mid(str년월일, 5, 2) & "-" & Mid(str년월일, 7, 2)
                 dtm이전이후원본 = Mid(str이후예고일, 1, 4) & "-" & Mid(str이후예고일, 5, 2) & "-" & Mid(str이후예고일, 7, 2)
@@ -146,7 +146,7 @@ Partial Public Class frmWeekly
                     ' qualifying row read.
                     If Reader_ID.Item("f_알람몇분전") <> "000n" Then
                         '년월일 변화량 구하기
-                        dtm대상날짜 = Mid(str원본tag, 1, 4) & "-" & Mid(str원본tag, 5, 2) & "-" & Mid(str원본tag, 7, 2)
+                        dtm대상날짜 = Mid(str대상년월일, 1, 4) & "-" & Mid(str대상년월일, 5, 2) & "-" & Mid(str대상년월일, 7, 2)
                         dtm원본날짜 = Mid(str년월일, 1, 4) & "-" & Mid(str년월일, 5, 2) & "-" & Mid(str년월일, 7, 2)
                         dtm이전이후원본 = Mid(Reader_ID.Item("f_알람시간"), 1, 4) & "-" & Mid(Reader_ID.Item("f_알람시간"), 5, 2) & "-" & Mid(Reader_ID.Item("f_알람시간"), 7, 2)
                         intDiff = DateDiff(DateInterval.Day, dtm원본날짜, dtm대상날짜)
@@ -194,7 +194,7 @@ Partial Public Class frmWeekly
             strSQL = "insert into T_Task " & _
                                     "(f_년월일,f_시분초,f_일정내용,f_카테고리,f_연결문자,f_완료,f_이전예고일,f_이후예고일,f_글자굵게,f_글자색,f_글자색여부," & _
                                     "f_알람유무,f_링크유무,f_종료시간,f_하루종일,f_우선순위,f_입력일시,f_삭제여부,f_인명참여여부)" & _
-                                    "values ('" & str원본tag & "','" & _
+                                    "values ('" & str대상년월일 & "','" & _
                                                 str시분초 & "','" & _
                                                 str내용.Replace("'", "''") & "','" & _
                                                 str카테고리 & "','" & _
