@@ -20,14 +20,14 @@ Partial Public Class frmWeekly
         Dim strReserved(0 To 1) As String
         Dim str_완료(0 To 1) As String
         Dim str_글자색(0 To 1) As String
-        Dim str_배경색(0 To 1) As String
-        Dim str글자색(0 To 1) As String
+        Dim str_필터(0 To 1) As String
+        Dim str카테고리코드(0 To 1) As String
         Dim str배경색(0 To 1) As String
         Dim str기본글자색(0 To 1) As String
-        Dim str_하루종일(0 To 1) As String
+        Dim str_우선순위(0 To 1) As String
         Dim str_연결문자(0 To 1) As String
         Dim str마지막일정(0 To 1) As String
-        Dim str_검색어(0 To 1) As String
+        Dim str_일정내용(0 To 1) As String
         Dim str_글자굵게(0 To 1) As String
         Dim str_글자색원색(0 To 1) As String
         Dim str_글자색여부(0 To 1) As String
@@ -50,9 +50,9 @@ Partial Public Class frmWeekly
         Dim grd_최종 As DataGridView
 
         Dim strFilter As String = ""
-        Dim strWrap As String = ""
-        Dim strLine As String = ""
-        Dim strSort As String = ""
+        Dim str완료필터 As String = ""
+        Dim str미완료필터 As String = ""
+        Dim str내용한줄 As String = ""
 
         Dim str완료시글자색 As String = ""
 
@@ -100,20 +100,20 @@ Partial Public Class frmWeekly
                     strFilter = "0"
                 End If
                 If Mid$(Trim$(rs1.Item("f_필터유무")), 2, 1) = "1" Then
-                    strWrap = "1"
+                    str완료필터 = "1"
                 Else
-                    strWrap = "0"
+                    str완료필터 = "0"
                 End If
                 If Mid$(Trim$(rs1.Item("f_필터유무")), 3, 1) = "1" Then
-                    strLine = "1"
+                    str미완료필터 = "1"
                 Else
-                    strLine = "0"
+                    str미완료필터 = "0"
                 End If
-                strSort = Trim$(rs1.Item("f_주간일정내용한줄"))
+                str내용한줄 = Trim$(rs1.Item("f_주간일정내용한줄"))
                 strsql정렬 = Trim$(rs1.Item("f_일정정렬"))
             Else
                 strFilter = "0"
-                strWrap = "0"
+                str완료필터 = "0"
             End If
             rs1.Close()
 
@@ -130,14 +130,14 @@ Partial Public Class frmWeekly
             Dim strsql_일정정렬 As String = IIf(strsql정렬 = "1", " order by f_년월일, f_완료, f_시분초, f_우선순위", _
                                                       " order by f_년월일, f_완료, f_우선순위, f_시분초")
             If strFilter = "1" Then
-                ' Wrap "1" with line "0" returns only done tasks (f_완료 not '0'). Wrap "0" with
-                ' line "1" returns only open ones. Any other mix returns both.
-                If strWrap = "1" And strLine = "0" Then
+                ' 완료 "1" with 미완료 "0" returns only done tasks (f_완료 not '0'). 완료 "0" with
+                ' 미완료 "1" returns only open ones. Any other mix returns both.
+                If str완료필터 = "1" And str미완료필터 = "0" Then
                     '                          0                   1         2       3       4         5        6          7             8              9        10          11
                     rs = db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task " & _
                                 "where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and " & _
                                 "f_완료 <> '0' and f_삭제여부 = '0'" & strsql_일정정렬)
-                ElseIf strWrap = "0" And strLine = "1" Then
+                ElseIf str완료필터 = "0" And str미완료필터 = "1" Then
                     rs = db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task " & _
                                 "where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and " & _
                                 "f_완료 = '0' and f_삭제여부 = '0'" & strsql_일정정렬)
@@ -166,13 +166,13 @@ Partial Public Class frmWeekly
                 ReDim Preserve strReserved(0 To g)
                 ReDim Preserve str_완료(0 To g)
                 ReDim Preserve str_글자색(0 To g)
-                ReDim Preserve str_배경색(0 To g)
-                ReDim Preserve str글자색(0 To g)
+                ReDim Preserve str_필터(0 To g)
+                ReDim Preserve str카테고리코드(0 To g)
                 ReDim Preserve str배경색(0 To g)
                 ReDim Preserve str기본글자색(0 To g)
-                ReDim Preserve str_하루종일(0 To g)
+                ReDim Preserve str_우선순위(0 To g)
                 ReDim Preserve str마지막일정(0 To g)
-                ReDim Preserve str_검색어(0 To g)
+                ReDim Preserve str_일정내용(0 To g)
                 ReDim Preserve str_글자굵게(0 To g)
                 ReDim Preserve strID(0 To g)
                 ReDim Preserve str_글자색원색(0 To g)
@@ -200,23 +200,23 @@ Partial Public Class frmWeekly
                     strYmdhms(g) = Mid$(rs.Item("f_시분초"), 1, 2) & ":" & Mid$(rs.Item("f_시분초"), 3, 2) & "   "
                     strMaxOne(g) = Mid$(rs.Item("f_시분초"), 1, 2) & ":" & Mid$(rs.Item("f_시분초"), 3, 2) & " "
                 End If
-                If strSort = "1" Then
-                    str_검색어(g) = Replace(rs.Item("f_일정내용"), vbCr, " ")
-                    str_검색어(g) = Replace(str_검색어(g), vbLf, " ")
+                If str내용한줄 = "1" Then
+                    str_일정내용(g) = Replace(rs.Item("f_일정내용"), vbCr, " ")
+                    str_일정내용(g) = Replace(str_일정내용(g), vbLf, " ")
                 Else
-                    str_검색어(g) = rs.Item("f_일정내용")
+                    str_일정내용(g) = rs.Item("f_일정내용")
                 End If
 
 
-                ' str_하루종일 holds the priority "1" to "3" or "" and fills column 3.
+                ' str_우선순위 holds the priority "1" to "3" or "" and fills column 3.
                 If Trim$(rs.Item("f_우선순위")) = "3" Then
-                    str_하루종일(g) = "3"
+                    str_우선순위(g) = "3"
                 ElseIf Trim$(rs.Item("f_우선순위")) = "2" Then
-                    str_하루종일(g) = "2"
+                    str_우선순위(g) = "2"
                 ElseIf Trim$(rs.Item("f_우선순위")) = "1" Then
-                    str_하루종일(g) = "1"
+                    str_우선순위(g) = "1"
                 Else
-                    str_하루종일(g) = ""
+                    str_우선순위(g) = ""
                 End If
 
                 ' Any f_완료 value other than "0" counts as done.
@@ -232,13 +232,13 @@ Partial Public Class frmWeekly
                 str글자색값 = " "
                 str필터값 = " "
                 ' The three colour and filter strings are read back after this call. str필터값
-                ' becomes str_배경색, which the filter test compares with "1".
+                ' becomes str_필터, which the filter test compares with "1".
                 boolFound = fun카테고리조회(str카테고리명, str구분, str배경색값, str글자색값, str필터값)
 
                 str_글자색(g) = str카테고리명
-                str_배경색(g) = str필터값
+                str_필터(g) = str필터값
 
-                str글자색(g) = str카테고리명
+                str카테고리코드(g) = str카테고리명
                 str배경색(g) = str배경색값
                 str기본글자색(g) = str글자색값
 
@@ -290,18 +290,18 @@ Partial Public Class frmWeekly
 
                         ' With filtering off every task is shown. With it on, only tasks whose
                         ' category filter value is "1" are shown.
-                        If strFilter = "0" Or (strFilter = "1" And str_배경색(g) = "1") Then
+                        If strFilter = "0" Or (strFilter = "1" And str_필터(g) = "1") Then
 
                             If MnuTimeView.Checked = True Then
                                 If Trim$(str_글자굵게(g)) = "1" Then
                                     ' Row layout: 0 id, 1 text, 2 "02" plus time, 3 priority, 4
                                     ' last-task flag, 5 empty.
-                                    grd_최종.Rows.Add(strID(g), strMaxOne(g) & str_검색어(g), "02" & strTime(g), str_하루종일(g), str마지막일정(g), "")
+                                    grd_최종.Rows.Add(strID(g), strMaxOne(g) & str_일정내용(g), "02" & strTime(g), str_우선순위(g), str마지막일정(g), "")
                                 Else
-                                    grd_최종.Rows.Add(strID(g), strYmdhms(g) & str_검색어(g), "02" & strTime(g), str_하루종일(g), str마지막일정(g), "")
+                                    grd_최종.Rows.Add(strID(g), strYmdhms(g) & str_일정내용(g), "02" & strTime(g), str_우선순위(g), str마지막일정(g), "")
                                 End If
                             Else
-                                grd_최종.Rows.Add(strID(g), str_검색어(g), "02" & strTime(g), str_하루종일(g), str마지막일정(g), "")
+                                grd_최종.Rows.Add(strID(g), str_일정내용(g), "02" & strTime(g), str_우선순위(g), str마지막일정(g), "")
                             End If
 
                             ' Each added row appends its first 50 characters to the grid's
@@ -351,7 +351,7 @@ Partial Public Class frmWeekly
                                 ' the grid background, then the category colour unless it is "-1".
                                 If str마지막일정(g) = "Y" Then
                                     DefaultCellStyle1.BackColor = Color.FromArgb(CInt(str마지막일정배경색))
-                                ElseIf str글자색(g) = "i0" Then '공휴일
+                                ElseIf str카테고리코드(g) = "i0" Then '공휴일
                                     DefaultCellStyle1.BackColor = grd_최종.BackgroundColor
                                 ElseIf str배경색(g) <> "-1" Then '-1은 기타카테고리에서 배경을 없는것으로 지정한 경우
                                     DefaultCellStyle1.BackColor = Color.FromArgb(CInt(str배경색(g)))
@@ -363,7 +363,7 @@ Partial Public Class frmWeekly
                                 End If
                                 If str마지막일정(g) = "Y" Then
                                     DefaultCellStyle1.BackColor = Color.FromArgb(CInt(str마지막일정배경색))
-                                ElseIf str글자색(g) = "i0" Then
+                                ElseIf str카테고리코드(g) = "i0" Then
                                     DefaultCellStyle1.BackColor = grd_최종.BackgroundColor
                                 ElseIf str배경색(g) <> "-1" Then
                                     DefaultCellStyle1.BackColor = Color.FromArgb(CInt(str배경색(g)))
@@ -374,8 +374,8 @@ Partial Public Class frmWeekly
 
                         End If
 
-                        If strSort = "1" Then
-                            ' strSort = "1" has already replaced line breaks with spaces, so the
+                        If str내용한줄 = "1" Then
+                            ' str내용한줄 = "1" has already replaced line breaks with spaces, so the
                             ' text column is kept to one line.
                             grd_최종.Columns(1).DefaultCellStyle.WrapMode = DataGridViewTriState.[False] '따옴표 아님!
                         Else
