@@ -120,14 +120,14 @@ Partial Public Class frmWeekly
 
         Dim B_추진, B_추진1 As String
         Dim B_카테고리, B_카테고리2, B_카테고리_상위 As String
-        Dim B_좌측내용 As String
-        Dim B_바탕색 As String
+        Dim B_카테고리색 As String
+        Dim B_카테고리글자색 As String
         Dim B_우선순위 As String
         Dim B_완료 As String
         Dim B_상태 As String
         Dim B_진도 As String
-        Dim B_메뉴, B_추진딜리트 As String
-        Dim B_글자색여부 As String
+        Dim B_메뉴, B_orderby As String
+        Dim B_완료시글자색 As String
         Dim B_글자색사용 As String
         Dim B_필터 As String
         Dim B_필터1 As String
@@ -142,9 +142,9 @@ Partial Public Class frmWeekly
 
         B_추진 = ""
         B_카테고리 = ""
-        B_좌측내용 = ""
-        B_바탕색 = ""
-        B_추진딜리트 = ""
+        B_카테고리색 = ""
+        B_카테고리글자색 = ""
+        B_orderby = ""
         B_카테고리2 = ""
         B_필터 = ""
         B_우선 = ""
@@ -157,7 +157,7 @@ Partial Public Class frmWeekly
         B_추진정렬 = ""
         B_완료숨김 = False
         B_완료숨김일자 = ""
-        B_글자색여부 = ""
+        B_완료시글자색 = ""
         B_글자색사용 = ""
 
         ' Rows are removed from the end so the remaining indices stay valid.
@@ -212,25 +212,25 @@ Partial Public Class frmWeekly
             ' Every order begins with f_완료, so open tasks ('0') sort ahead of finished ones,
             ' whatever the second key is.
             If B_추진정렬 = "1" Then
-                B_추진딜리트 = "order by f_완료,f_우선순위,f_추진내용"
+                B_orderby = "order by f_완료,f_우선순위,f_추진내용"
             ElseIf B_추진정렬 = "2" Then
-                B_추진딜리트 = "order by f_완료,f_입력일시,f_추진내용"
+                B_orderby = "order by f_완료,f_입력일시,f_추진내용"
             ElseIf B_추진정렬 = "3" Then
-                B_추진딜리트 = "order by f_완료,f_시작일시,f_추진내용"
+                B_orderby = "order by f_완료,f_시작일시,f_추진내용"
             ElseIf B_추진정렬 = "4" Then
-                B_추진딜리트 = "order by f_완료,f_예정일시,f_추진내용"
+                B_orderby = "order by f_완료,f_예정일시,f_추진내용"
             Else
-                B_추진딜리트 = "order by f_완료,f_우선순위,f_추진내용"
+                B_orderby = "order by f_완료,f_우선순위,f_추진내용"
             End If
             If B_완료숨김 = True Then
                 ' f_완료 <= '0' keeps open tasks. Finished tasks stay only if the first eight
                 ' characters of f_완료일시 sort after the cutoff. That string comparison works as a
                 ' date comparison only because both sides are fixed-width yyyyMMdd.
                 DBr = db.ExecuteReader("Select * from T_TodoTask" &
-                        " where (f_완료 <= '0' or mid(f_완료일시,1,8) > '" & B_완료숨김일자 & "') and f_삭제여부 = '0' " & B_추진딜리트)
+                        " where (f_완료 <= '0' or mid(f_완료일시,1,8) > '" & B_완료숨김일자 & "') and f_삭제여부 = '0' " & B_orderby)
             Else
                 DBr = db.ExecuteReader("Select * from T_TodoTask" &
-                        " where f_삭제여부 = '0' " & B_추진딜리트)
+                        " where f_삭제여부 = '0' " & B_orderby)
             End If
 
             Do While DBr.Read
@@ -239,10 +239,10 @@ Partial Public Class frmWeekly
                 B_카테고리2 = "일정"
                 ' Reset before each lookup so a row never inherits the previous row's category
                 ' values if the lookup leaves them unchanged.
-                B_좌측내용 = " "
-                B_바탕색 = " "
+                B_카테고리색 = " "
+                B_카테고리글자색 = " "
                 B_필터1 = " "
-                Ret = fun카테고리조회(B_카테고리, B_카테고리2, B_좌측내용, B_바탕색, B_필터1)
+                Ret = fun카테고리조회(B_카테고리, B_카테고리2, B_카테고리색, B_카테고리글자색, B_필터1)
 
                 If Trim(DBr("f_우선순위")) = "3" Then
                     B_우선순위 = "C"
@@ -255,14 +255,14 @@ Partial Public Class frmWeekly
                 End If
                 ' Reset for every row so a finished task's colour never carries over to the next
                 ' task.
-                B_글자색여부 = ""
+                B_완료시글자색 = ""
                 ' Status 100 counts as finished, 0 to 99 as percent done, 998 as cancelled, and
                 ' 999 or anything else as blank. The completion text colour is read again from
                 ' T_Option for each finished row.
                 If Trim(DBr("f_상태")) = "100" Then
                     DBr_Option = db.ExecuteReader2("Select f_완료시글자색 from T_Option")
                     If DBr_Option.Read = True Then
-                        B_글자색여부 = DBr_Option("f_완료시글자색")
+                        B_완료시글자색 = DBr_Option("f_완료시글자색")
                     End If
                     DBr_Option.Close()
                     B_완료 = "Yes"
@@ -307,19 +307,19 @@ Partial Public Class frmWeekly
                     ' completion colour is set. With a colour set, the colour replaces the
                     ' strikeout.
                     If Trim(DBr("f_글자굵게")) = "1" And B_완료 = "Yes" Then
-                        If B_글자색여부 = "" Then
+                        If B_완료시글자색 = "" Then
                             mystyle2.Font = New Font(GrdTodo.Font, FontStyle.Bold Or FontStyle.Strikeout)
                         Else
-                            mystyle2.ForeColor = Color.FromArgb(B_글자색여부)
+                            mystyle2.ForeColor = Color.FromArgb(B_완료시글자색)
                             mystyle2.Font = New Font(GrdTodo.Font, FontStyle.Bold)
                         End If
                     ElseIf Trim(DBr("f_글자굵게")) = "1" And B_완료 = "" Then
                         mystyle2.Font = New Font(GrdTodo.Font, FontStyle.Bold)
                     ElseIf Trim(DBr("f_글자굵게")) = "0" And B_완료 = "Yes" Then
-                        If B_글자색여부 = "" Then
+                        If B_완료시글자색 = "" Then
                             mystyle2.Font = New Font(GrdTodo.Font, FontStyle.Strikeout)
                         Else
-                            mystyle2.ForeColor = Color.FromArgb(B_글자색여부)
+                            mystyle2.ForeColor = Color.FromArgb(B_완료시글자색)
                         End If
                     ElseIf Trim(DBr("f_글자굵게")) = "0" And B_완료 = "" Then
                     End If
@@ -330,27 +330,27 @@ Partial Public Class frmWeekly
                     End If
                     ' A null flag counts as "0". When the task is finished and a completion colour
                     ' is set, the text keeps that colour. Otherwise the text uses the task's own
-                    ' f_글자색 when the flag is "1", and the category's B_바탕색 when it is not. The
+                    ' f_글자색 when the flag is "1", and the category's B_카테고리글자색 when it is not. The
                     ' background takes the category colour except for category i0 or a value of
                     ' -1.
                     If B_글자색사용 = "1" Then
-                        If B_완료 = "Yes" And B_글자색여부 <> "" Then
+                        If B_완료 = "Yes" And B_완료시글자색 <> "" Then
                         Else
                             mystyle2.ForeColor = Color.FromArgb(DBr("f_글자색"))
                         End If
                         If B_카테고리 <> "i0" Then
-                            If B_좌측내용 <> "-1" Then
-                                mystyle2.BackColor = Color.FromArgb(B_좌측내용)
+                            If B_카테고리색 <> "-1" Then
+                                mystyle2.BackColor = Color.FromArgb(B_카테고리색)
                             End If
                         End If
                     Else
-                        If B_완료 = "Yes" And B_글자색여부 <> "" Then
+                        If B_완료 = "Yes" And B_완료시글자색 <> "" Then
                         Else
-                            mystyle2.ForeColor = Color.FromArgb(B_바탕색)
+                            mystyle2.ForeColor = Color.FromArgb(B_카테고리글자색)
                         End If
                         If B_카테고리 <> "i0" Then
-                            If B_좌측내용 <> "-1" Then
-                                mystyle2.BackColor = Color.FromArgb(B_좌측내용)
+                            If B_카테고리색 <> "-1" Then
+                                mystyle2.BackColor = Color.FromArgb(B_카테고리색)
                             End If
                         End If
                     End If
