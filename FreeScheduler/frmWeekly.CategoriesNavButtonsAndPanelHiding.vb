@@ -282,12 +282,12 @@ Partial Public Class frmWeekly
     Sub CategoryChange()
         Dim intCount As Int16 = 0
         Dim intSw As Integer
-        Dim intSum As String
+        Dim str필터 As String
         Dim intiLjungCount As Int16 = 0
         Dim intHolidayCount As Int16 = 0
         Dim blnChk As Boolean = False
-        Dim strTum As String = ""
-        Dim strCategory As String = ""
+        Dim str완료필터 As String = ""
+        Dim str미완료필터 As String = ""
         Dim intcount1 As Int16 = 0
         Dim strValue As String = ""
 
@@ -324,34 +324,34 @@ Partial Public Class frmWeekly
 
         '필터정보 셋팅 시작
         If blnChk = True Or chk미완료.Checked = True Or chk완료.Checked = True Then
-            If chk미완료.Checked = True Then strCategory = "1" Else strCategory = "0"
-            If chk완료.Checked = True Then strTum = "1" Else strTum = "0"
-            intSum = "1"
+            If chk미완료.Checked = True Then str미완료필터 = "1" Else str미완료필터 = "0"
+            If chk완료.Checked = True Then str완료필터 = "1" Else str완료필터 = "0"
+            str필터 = "1"
         Else
-            strTum = "0"
-            ' strCategory stays "" here, so the stored code is only "00".
-            intSum = "0"
+            str완료필터 = "0"
+            ' str미완료필터 stays "" here, so the stored code is only "00".
+            str필터 = "0"
         End If
 
         ' When everything is ticked, nothing is filtered out, so the flag goes back to "0". For
         ' example, all rows and both boxes ticked saves "011".
         If intiLjungCount = intCount And chk미완료.Checked = True And chk완료.Checked = True And intHolidayCount = intcount1 Then
-            intSum = "0"
+            str필터 = "0"
         End If
 
         ' Nothing ticked also counts as filter off.
         If intiLjungCount = 0 And chk미완료.Checked = False And chk완료.Checked = False And intHolidayCount = 0 Then
-            intSum = "0"
+            str필터 = "0"
         End If
 
-        strValue = intSum & strTum & strCategory
+        strValue = str필터 & str완료필터 & str미완료필터
 
         ' With no WHERE clause, every T_Option row gets the same code.
         strValue = "Update T_Option set f_필터유무 = '" & strValue & "'"
         intSw = mdl1.db.ExecuteNonQuery(strValue)
 
         ' The menu is shown in pink and bold 12 pt only while the flag is "1".
-        If intSum = "1" Then
+        If str필터 = "1" Then
             frmMain.FilterMenu.Text = "필터ON(&C)"
             frmMain.FilterMenu.BackColor = Color.Pink
             Dim ft1 As New Font(frmMain.FilterMenu.Font.FontFamily, 12, System.Drawing.FontStyle.Bold)
