@@ -68,14 +68,14 @@ Partial Public Class frmWeekly
             DbOpen()
         End If
 
-        Dim Realtime As String
+        Dim str주번표시 As String
         Dim sql As String
         Dim retV As Integer
         ' Saved as the text "1" or "0", not as a Boolean.
-        Realtime = IIf(mnuWeekNum.Checked = True, "1", "0")
+        str주번표시 = IIf(mnuWeekNum.Checked = True, "1", "0")
 
         ' No WHERE clause, so every row of T_Option gets the same flag.
-        sql = "Update T_Option set f_주간달력주번표시 = '" & Realtime & "'"
+        sql = "Update T_Option set f_주간달력주번표시 = '" & str주번표시 & "'"
         retV = db.ExecuteNonQuery(sql)
 
     End Sub
