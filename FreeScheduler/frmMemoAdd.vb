@@ -46,7 +46,7 @@ Public Class frmMemoAdd
 
         strMemoChul = "" : strMemoChulCode = "" : strFind = ""
         stralmsg = "" : strLastMemoChulCode = "" : strMemoChulId = "" : strUpdateSql = ""
-        Dim strNowData, stryear, strmonth, strday, strhorn, storr, strsecond As String
+        Dim strNowData, stryear, strmonth, strday, strhour, strminute, strsecond As String
         Dim NodeKeys() As TreeNode
         Try
             If strGubun = "이름변경" Then
@@ -163,12 +163,12 @@ Public Class frmMemoAdd
                 stryear = Format(Now().Date.Year, "0000")
                 strmonth = Format(Now().Date.Month, "00")
                 strday = Format(Now().Date.Day, "00")
-                strhorn = Format(Now().TimeOfDay.Hours, "00")
-                storr = Format(Now().TimeOfDay.Minutes, "00")
+                strhour = Format(Now().TimeOfDay.Hours, "00")
+                strminute = Format(Now().TimeOfDay.Minutes, "00")
                 strsecond = Format(Now().TimeOfDay.Seconds, "00")
                 ' Builds a 14-digit yyyyMMddHHmmss string, used for both the created and modified
                 ' columns.
-                strNowData = stryear & strmonth & strday & strhorn & storr & strsecond
+                strNowData = stryear & strmonth & strday & strhour & strminute & strsecond
 
                 strSql = "insert into T_Memo (f_제목,f_본문,f_본문텍스트,f_메모철코드,f_입력일,f_수정일,f_비밀글,f_삭제여부)" & _
                 "values ('" & Replace(strMemo_Memo, "'", "''") & "','" & _
