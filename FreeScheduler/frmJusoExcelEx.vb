@@ -520,7 +520,7 @@ Public Class frmJusoExcelEx
         Dim rs, rs2 As OleDb.OleDbDataReader
         Dim iRow, k As Integer
         Dim 선택된시작행, 선택된끝행 As Integer
-        Dim 현재id As Integer
+        Dim 현재행 As Integer
         Dim str명함_id As String
         rptfile = My.Application.Info.DirectoryPath & "\rptjusoxls.rpt"
         filename = My.Application.Info.DirectoryPath & "\report\주소록출력.xls"
@@ -549,12 +549,12 @@ Public Class frmJusoExcelEx
             If Db_Open_Plag = False Then Call DbOpen()
             iRow = 2 '출력할 첫행을 지정해준다
             k = 0 '출력될 column 위치
-            For 현재id = 선택된시작행 To 선택된끝행
+            For 현재행 = 선택된시작행 To 선택된끝행
                 ' The row counter moves forward even when no record matches the id. An unmatched
                 ' id therefore leaves a blank row in the sheet.
                 iRow = iRow + 1
                 ' Grid column 0 holds the record id used to fetch the full record from T_Juso.
-                str명함_id = Trim(frmJusoMain.GrdJuso.Item(0, 현재id).Value)
+                str명함_id = Trim(frmJusoMain.GrdJuso.Item(0, 현재행).Value)
                 rs = db.ExecuteReader("Select * from T_Juso where str(f_id) = '" & Str(str명함_id) & "'")
                 If rs.Read Then
                     If Chk그룹.Checked = True Then
