@@ -268,7 +268,7 @@ Partial Public Class frmRecycle
 
         Dim rs As OleDbDataReader
         Dim Gday_youil As String
-        Dim Gday2_youil, Til_gubun, Til_content As String
+        Dim Gday2_youil, s삭제일자, Til_content As String
         Dim From_Date, From_date2 As Date
         Dim nowdate, nowdate2, last_date As String
         Try
@@ -290,7 +290,7 @@ Partial Public Class frmRecycle
 
             While rs.Read
 
-                Til_gubun = Mid(rs("f_삭제여부"), 1, 4) & "." & Mid(rs("f_삭제여부"), 5, 2) & "." & Mid(rs("f_삭제여부"), 7, 2)
+                s삭제일자 = Mid(rs("f_삭제여부"), 1, 4) & "." & Mid(rs("f_삭제여부"), 5, 2) & "." & Mid(rs("f_삭제여부"), 7, 2)
 
                 Gday_youil = Mid(rs("f_년월일"), 1, 4) & "." & Mid(rs("f_년월일"), 5, 2) & "." & Mid(rs("f_년월일"), 7, 2)
                 Gday2_youil = Yoil(Val(Mid(Gday_youil, 1, 4)), Val(Mid(Gday_youil, 6, 2)), Val(Mid(Gday_youil, 9, 2)))
@@ -303,7 +303,7 @@ Partial Public Class frmRecycle
                 '--------------------------------------------------------------------------------------
 
                 With GrdRecycle.Rows
-                    .Add(rs("f_id"), " ", "일메모", Til_gubun, " ", Gday_youil, Til_content, "", "", "", "")
+                    .Add(rs("f_id"), " ", "일메모", s삭제일자, " ", Gday_youil, Til_content, "", "", "", "")
 
                 End With
             End While
@@ -323,7 +323,7 @@ Partial Public Class frmRecycle
 
         Dim rs As OleDbDataReader
         Dim Gday_youil As String
-        Dim Gday2_youil, Til_gubun, Til_content As String
+        Dim Gday2_youil, s삭제일자, Til_content As String
         Dim From_Date, From_date2 As Date
         Dim nowdate, nowdate2, last_date As String
         Try
@@ -344,7 +344,7 @@ Partial Public Class frmRecycle
 
             While rs.Read
 
-                Til_gubun = Mid(rs("f_삭제여부"), 1, 4) & "." & Mid(rs("f_삭제여부"), 5, 2) & "." & Mid(rs("f_삭제여부"), 7, 2)
+                s삭제일자 = Mid(rs("f_삭제여부"), 1, 4) & "." & Mid(rs("f_삭제여부"), 5, 2) & "." & Mid(rs("f_삭제여부"), 7, 2)
 
                 Gday_youil = Mid(rs("f_년월"), 1, 4) & "." & Mid(rs("f_년월"), 5, 2)
 
@@ -355,7 +355,7 @@ Partial Public Class frmRecycle
                 '--------------------------------------------------------------------------------------
 
                 With GrdRecycle.Rows
-                    .Add(rs("f_id"), " ", "월메모", Til_gubun, " ", Gday_youil, Til_content, "", "", "", "")
+                    .Add(rs("f_id"), " ", "월메모", s삭제일자, " ", Gday_youil, Til_content, "", "", "", "")
 
                 End With
             End While
