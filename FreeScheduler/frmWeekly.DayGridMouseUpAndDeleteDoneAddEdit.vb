@@ -510,8 +510,6 @@ Partial Public Class frmWeekly
         Call Edit일정()
     End Sub
     Private Sub Edit일정()
-        Dim i_Mid2 As String
-
         Try
             If SelectedGrid.Rows.Count.ToString = 0 Then Exit Sub
             If SelectedGrid.Rows.GetFirstRow(DataGridViewElementStates.Selected) = -1 Then Exit Sub
@@ -520,8 +518,7 @@ Partial Public Class frmWeekly
                 Exit Sub
             End If
 
-            i_Mid2 = Trim(SelectedGrid.Item(0, SelectedGrid.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value)
-            Edit일정frmTaskAddShow(i_Mid2)
+            Edit일정frmTaskAddShow(Trim(SelectedGrid.Item(0, SelectedGrid.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value))
 
         Catch e1 As Exception
             MsgBox(e1.Message, MsgBoxStyle.Exclamation, Me.Text)
