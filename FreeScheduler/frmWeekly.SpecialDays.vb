@@ -52,7 +52,7 @@ Partial Public Class frmWeekly
             Dim bool포함필터 As Boolean
             Dim oReader1 As System.Data.OleDb.OleDbDataReader
             Dim strCategory As String
-            Dim msgtitle As String
+            Dim str구분 As String
             Dim strCatBack As String
             Dim strCatColor As String
             Dim strCatFilter As String
@@ -191,13 +191,13 @@ Partial Public Class frmWeekly
 
                 '카테고리 색
                 strCategory = oReader1("f_카테고리")
-                msgtitle = "특기"
+                str구분 = "특기"
                 ' Reset before every lookup, so a lookup that fills nothing leaves " " rather than
                 ' the previous row's colours or filter.
                 strCatBack = " "
                 strCatColor = " "
                 strCatFilter = " "
-                returnvalue = fun카테고리조회(strCategory, msgtitle, strCatBack, strCatColor, strCatFilter)
+                returnvalue = fun카테고리조회(strCategory, str구분, strCatBack, strCatColor, strCatFilter)
                 aryHoliday_category(idx1) = strCategory
                 aryHoliday_filter(idx1) = strCatFilter
                 '해당 카테고리의 배경색
@@ -243,11 +243,11 @@ Partial Public Class frmWeekly
                 End If
                 '카테고리 색
                 strCategory = oReader1("f_카테고리")
-                msgtitle = "특기"
+                str구분 = "특기"
                 strCatBack = " "
                 strCatColor = " "
                 strCatFilter = " "
-                returnvalue = fun카테고리조회(strCategory, msgtitle, strCatBack, strCatColor, strCatFilter)
+                returnvalue = fun카테고리조회(strCategory, str구분, strCatBack, strCatColor, strCatFilter)
                 aryHoliday_category(idx1) = strCategory
                 aryHoliday_filter(idx1) = strCatFilter
                 '해당 카테고리의 배경색
@@ -351,11 +351,11 @@ Partial Public Class frmWeekly
                     End If
                     '카테고리 색
                     strCategory = oReader1("f_카테고리")
-                    msgtitle = "특기"
+                    str구분 = "특기"
                     strCatBack = " "
                     strCatColor = " "
                     strCatFilter = " "
-                    returnvalue = fun카테고리조회(strCategory, msgtitle, strCatBack, strCatColor, strCatFilter)
+                    returnvalue = fun카테고리조회(strCategory, str구분, strCatBack, strCatColor, strCatFilter)
                     aryHoliday_category(idx1) = strCategory
                     aryHoliday_filter(idx1) = strCatFilter
                     '해당 카테고리의 배경색
@@ -447,11 +447,11 @@ Partial Public Class frmWeekly
                     End If
                     '카테고리 색
                     strCategory = oReader1("f_카테고리")
-                    msgtitle = "특기"
+                    str구분 = "특기"
                     strCatBack = " "
                     strCatColor = " "
                     strCatFilter = " "
-                    returnvalue = fun카테고리조회(strCategory, msgtitle, strCatBack, strCatColor, strCatFilter)
+                    returnvalue = fun카테고리조회(strCategory, str구분, strCatBack, strCatColor, strCatFilter)
                     aryHoliday_category(idx1) = strCategory
                     aryHoliday_filter(idx1) = strCatFilter
                     '해당 카테고리의 배경색
