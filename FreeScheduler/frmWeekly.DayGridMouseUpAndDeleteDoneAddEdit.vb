@@ -247,7 +247,7 @@ Partial Public Class frmWeekly
                 End If
 
                 ' Column 0 holds the f_id used by the queries below.
-                delete_code = Trim(CType(SelectedGrid.Item(0, firstrow).Value, Object))
+                delete_code = Trim(SelectedGrid.Item(0, firstrow).Value)
 
                 If Db_Open_Plag = False Then DbOpen()
                 dr = db.ExecuteReader("Select f_id, f_연결문자 from T_Task where str(f_id) = '" & Str(delete_code) & "'")
@@ -315,7 +315,7 @@ Partial Public Class frmWeekly
                 If u_msgval = MsgBoxResult.Yes Then
                     If Db_Open_Plag = False Then DbOpen()
                     For li_i = 0 To rowcount - 1
-                        delete_code = Trim(CType(SelectedGrid.Item(0, selectrow(li_i)).Value, Object))
+                        delete_code = Trim(SelectedGrid.Item(0, selectrow(li_i)).Value)
 
                         ' 반복일정 marking
                         If Trim(SelectedGrid.Item(4, selectrow(li_i)).Value) = "Y" Then  'Y : 반복일정 마지막일정
@@ -421,7 +421,7 @@ Partial Public Class frmWeekly
 
 
             For idx = 0 To rowcount - 1
-                group_id = Trim(CType(SelectedGrid.Item(0, selectrow(idx)).Value, Object))
+                group_id = Trim(SelectedGrid.Item(0, selectrow(idx)).Value)
 
                 ' 반복일정 marking
                 If Trim(SelectedGrid.Item(4, selectrow(idx)).Value) = "Y" Then  'Y : 반복일정 마지막일정
@@ -510,8 +510,6 @@ Partial Public Class frmWeekly
         Call Edit일정()
     End Sub
     Private Sub Edit일정()
-        Dim i_Mid2 As String
-
         Try
             If SelectedGrid.Rows.Count.ToString = 0 Then Exit Sub
             If SelectedGrid.Rows.GetFirstRow(DataGridViewElementStates.Selected) = -1 Then Exit Sub
@@ -520,8 +518,7 @@ Partial Public Class frmWeekly
                 Exit Sub
             End If
 
-            i_Mid2 = Trim(CType(SelectedGrid.Item(0, SelectedGrid.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value, Object))
-            Edit일정frmTaskAddShow(i_Mid2)
+            Edit일정frmTaskAddShow(Trim(SelectedGrid.Item(0, SelectedGrid.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value))
 
         Catch e1 As Exception
             MsgBox(e1.Message, MsgBoxStyle.Exclamation, Me.Text)
@@ -577,9 +574,9 @@ Partial Public Class frmWeekly
 
                 ' MsgBoxResult No is 7 and Yes is 6. No passes "1" to edit only the chosen entry,
                 ' Yes passes "2" for it and its later repeats, and Cancel opens nothing.
-                If response = 7 Then
+                If response = MsgBoxResult.No Then
                     frmTaskAdd.ShowDialog(Me, drMid1, "1", iMid2, ls_date)
-                ElseIf response = 6 Then
+                ElseIf response = MsgBoxResult.Yes Then
                     frmTaskAdd.ShowDialog(Me, drMid1, "2", iMid2, ls_date)
                 Else
                     Exit Sub
