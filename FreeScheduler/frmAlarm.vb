@@ -28,10 +28,10 @@ Public Class frmAlarm
             If (norrarixMP3.playerStatus = Player_Status.Running) Then
 
 
-                ' 203 + 90 - 1 equals TRACKBAR_XPOS + TRACKBAR_WIDTH - 1. Display_Position places
-                ' the bar at 293 when the position reaches the total, so passing this test means
-                ' the track has ended. In repeat mode it then restarts the selected row's sound.
-                If picTrackBar.Left > 203 + 90 - 1 Then
+                ' TRACKBAR_XPOS + TRACKBAR_WIDTH - 1 is 292. Display_Position places the bar at
+                ' 293 when the position reaches the total, so passing this test means the track
+                ' has ended. In repeat mode it then restarts the selected row's sound.
+                If picTrackBar.Left > TRACKBAR_XPOS + TRACKBAR_WIDTH - 1 Then
                     If (norrarixMP3.bRepeat = True) Then
                         btnPlay_Click(Nothing, Nothing)
                     End If
