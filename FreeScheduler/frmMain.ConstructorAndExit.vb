@@ -252,7 +252,7 @@ Partial Public Class frmMain
                     ' scheduler name it becomes "name_4_fsched.bck".
                     str백업파일명 = CStr(int백업순서) & "_fsched.bck"
                 Else
-                    str백업파일명 = CStr(str스케줄러이름) & "_" & CStr(int백업순서) & "_fsched.bck"
+                    str백업파일명 = str스케줄러이름 & "_" & CStr(int백업순서) & "_fsched.bck"
                 End If
             Else
                 ' Slots rotate from 1 to 10 and then wrap. For example, slot 3 becomes 4 and slot
@@ -267,7 +267,7 @@ Partial Public Class frmMain
                 If Trim(str스케줄러이름) = "" Then
                     str백업파일명 = CStr(int백업순서) & "_fsched.bck"
                 Else
-                    str백업파일명 = CStr(str스케줄러이름) & "_" & CStr(int백업순서) & "_fsched.bck"
+                    str백업파일명 = str스케줄러이름 & "_" & CStr(int백업순서) & "_fsched.bck"
                 End If
             End If
 

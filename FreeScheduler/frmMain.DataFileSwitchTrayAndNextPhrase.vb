@@ -63,12 +63,12 @@ Partial Public Class frmMain
                 DbFile_Path = ""
 
                 ' Null characters are stripped from the ini value before it is used as a path.
-                If My.Computer.FileSystem.FileExists(ReadIni(IniFileName, "fsched", "fsDbPath2", "").ToString.Replace(vbNullChar, "")) = False Then
+                If My.Computer.FileSystem.FileExists(ReadIni(IniFileName, "fsched", "fsDbPath2", "").Replace(vbNullChar, "")) = False Then
                     MsgBox("[자료파일2]의 지정 위치를 연결할 수 없거나 자료파일이 없습니다.")
                     Exit Sub
                 Else
 
-                    DbFile_Path = ReadIni(IniFileName, "fsched", "fsDbPath2", "").ToString.Replace(vbNullChar, "")
+                    DbFile_Path = ReadIni(IniFileName, "fsched", "fsDbPath2", "").Replace(vbNullChar, "")
 
                     ' Both connection strings point at the same file, with the path in single
                     ' quotes inside Data Source. Mode=Share Deny None lets other processes open
@@ -146,11 +146,11 @@ Partial Public Class frmMain
                 ToolStrip.Enabled = False
                 DbFile_Path = ""
 
-                If My.Computer.FileSystem.FileExists(ReadIni(IniFileName, "fsched", "fsDbPath3", "").ToString.Replace(vbNullChar, "")) = False Then
+                If My.Computer.FileSystem.FileExists(ReadIni(IniFileName, "fsched", "fsDbPath3", "").Replace(vbNullChar, "")) = False Then
                     MsgBox("[자료파일3]의 지정 위치를 연결할 수 없거나 자료파일이 없습니다.")
                     Exit Sub
                 Else
-                    DbFile_Path = ReadIni(IniFileName, "fsched", "fsDbPath3", "").ToString.Replace(vbNullChar, "")
+                    DbFile_Path = ReadIni(IniFileName, "fsched", "fsDbPath3", "").Replace(vbNullChar, "")
 
                     m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER; Mode=Share Deny None"
                     m_strConn2 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER; Mode=Share Deny None"

@@ -150,7 +150,7 @@ Partial Public Class frmMain
                     ' A stored sound starting with "기본파일" means bell_t.wav beside the executable.
                     ' Any other value is used as the file path.
                     If Strings.Left(Dr.Item("f_특기알람기본소리"), 4) = "기본파일" Then
-                        알람소리 = My.Application.Info.DirectoryPath.ToString & "\bell_t.wav"
+                        알람소리 = My.Application.Info.DirectoryPath & "\bell_t.wav"
                     Else
                         알람소리 = Dr.Item("f_특기알람기본소리")
                     End If
