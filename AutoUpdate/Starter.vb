@@ -65,8 +65,8 @@ Module Starter
                 End With
 
                 FD = New FileInfo(Path() & SetBackslash(OneFileInfo.Path) & _
-                                   OneFileInfo.Name.ToString.Substring(0, InStrRev(OneFileInfo.Name.ToString, ".")) & _
-                                   OneFileInfo.Type.ToString.ToLower)
+                                   OneFileInfo.Name.Substring(0, InStrRev(OneFileInfo.Name, ".")) & _
+                                   OneFileInfo.Type.ToLower)
 
 
                 If FD.Exists Then
