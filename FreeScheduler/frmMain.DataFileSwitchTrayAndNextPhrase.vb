@@ -534,10 +534,7 @@ Partial Public Class frmMain
                 End Using
             Else
 
-                Dim myMsg As String
-
-                myMsg = My.Application.Info.DirectoryPath & "\phrase.txt " & " 파일이 없습니다. 텍스트파일로 새로만드세요."
-                MsgBox(myMsg)
+                MsgBox(My.Application.Info.DirectoryPath & "\phrase.txt " & " 파일이 없습니다. 텍스트파일로 새로만드세요.")
             End If
 
 

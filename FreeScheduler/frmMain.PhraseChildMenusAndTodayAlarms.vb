@@ -55,11 +55,9 @@ Partial Public Class frmMain
             int_Cnt = CShort(ReadIni(IniFileName, "fsched", "int경구순서", "1"))
 
             If CBool(ReadIni(IniFileName, "fsched", "bln경구글자굵기", "")) = True Then
-                Dim font As New System.Drawing.Font(Lbl경구.Font.FontFamily, 9.5, FontStyle.Bold)
-                Lbl경구.Font = font
+                Lbl경구.Font = New System.Drawing.Font(Lbl경구.Font.FontFamily, 9.5, FontStyle.Bold)
             Else
-                Dim font As New System.Drawing.Font(Lbl경구.Font.FontFamily, 9.5, FontStyle.Regular)
-                Lbl경구.Font = font
+                Lbl경구.Font = New System.Drawing.Font(Lbl경구.Font.FontFamily, 9.5, FontStyle.Regular)
             End If
 
             Dim Str_Today As String

@@ -110,10 +110,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub MMnu화면인쇄_Click(sender As Object, e As System.EventArgs) Handles MMnu화면인쇄.Click
-        Dim strmessage As String
         Dim intResult As MsgBoxResult
-        strmessage = "현재 보이는 화면을 인쇄하시겠습니까?"
-        intResult = MsgBox(strmessage, _
+        intResult = MsgBox("현재 보이는 화면을 인쇄하시겠습니까?", _
                            MsgBoxStyle.Question + MsgBoxStyle.YesNo, "인쇄")
         If intResult = MsgBoxResult.No Then Exit Sub
         ' Capture and print run on the timer tick, after this message box has returned.
