@@ -525,9 +525,9 @@ Public Class frmCategori
                 Exit Sub
             End If
 
-            Dim xxxl As String = "선택한 카테고리 :  " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & "  을(를)" &
+            Dim Msg As String = "선택한 카테고리 :  " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & "  을(를)" &
                                  vbCrLf & vbCrLf & "삭제하시겠습니까?"
-            Dim result As MsgBoxResult = MsgBox(xxxl, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
+            Dim result As MsgBoxResult = MsgBox(Msg, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
             If result = MsgBoxResult.No Then Exit Sub
 
             imid = Trim(GrdCategori(0, GrdCategori.CurrentRow.Index).Value)
@@ -562,9 +562,9 @@ Public Class frmCategori
                     Exit Sub
                 End If
 
-                Dim xxxl As String = "선택한 특기사항 카테고리 :  " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & "  을(를)" &
+                Dim Msg As String = "선택한 특기사항 카테고리 :  " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & "  을(를)" &
                                      vbCrLf & vbCrLf & "삭제하시겠습니까?"
-                Dim result As MsgBoxResult = MsgBox(xxxl, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
+                Dim result As MsgBoxResult = MsgBox(Msg, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
                 If result = MsgBoxResult.No Then Exit Sub
 
                 imid = Trim(GrdCategori(0, GrdCategori.CurrentRow.Index).Value)
@@ -593,9 +593,9 @@ Public Class frmCategori
                         Exit Sub
                     End If
 
-                    Dim xxxl As String = "선택한 명함관리/주소록 그룹명 :  " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & "  을(를)" &
+                    Dim Msg As String = "선택한 명함관리/주소록 그룹명 :  " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & "  을(를)" &
                                          vbCrLf & vbCrLf & "삭제하시겠습니까?"
-                    Dim result As MsgBoxResult = MsgBox(xxxl, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
+                    Dim result As MsgBoxResult = MsgBox(Msg, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "삭제")
                     If result = MsgBoxResult.No Then Exit Sub
 
                     imid = Trim(GrdCategori(0, GrdCategori.CurrentRow.Index).Value)
@@ -616,7 +616,7 @@ Public Class frmCategori
         Dim i As Integer
         Dim StrId As String = ""
         Dim strsql As String
-        Dim observer As String = ""
+        Dim Str새이름 As String = ""
         Dim dataReader As OleDb.OleDbDataReader
 
         If GrdCategori.Rows.Count.ToString = 0 Then
@@ -625,22 +625,22 @@ Public Class frmCategori
         End If
 
         If Categori_plag = "일정추가" Or Categori_plag = "추진추가" Or Categori_plag = "일정메인" Then
-            observer = InputBox("" + vbCrLf + "선택한 카테고리 : " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & vbCrLf & vbCrLf & "위의 이름을 아래 입력하는 이름으로 변경합니다.",
+            Str새이름 = InputBox("" + vbCrLf + "선택한 카테고리 : " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & vbCrLf & vbCrLf & "위의 이름을 아래 입력하는 이름으로 변경합니다.",
                                 "카테고리 이름변경", GrdCategori(4, GrdCategori.CurrentRow.Index).Value)
-            observer = Trim(observer)
-            If observer = "" Then Exit Sub
+            Str새이름 = Trim(Str새이름)
+            If Str새이름 = "" Then Exit Sub
 
             If Db_Open_Plag = False Then
                 DbOpen()
             End If
 
-            dataReader = db.ExecuteReader("Select * from T_Categori where f_소속 = '일정' and f_이름 = '" + Replace(observer, "'", "''") + "'")
+            dataReader = db.ExecuteReader("Select * from T_Categori where f_소속 = '일정' and f_이름 = '" + Replace(Str새이름, "'", "''") + "'")
             If dataReader.Read() = True Then
                 MsgBox("기존에 있는 이름을 사용할 수 없습니다." + vbCrLf + vbCrLf + "다른 이름을 사용하세요.")
                 Exit Sub
             End If
             dataReader.Close()
-            strsql = "Update T_Categori set f_이름 = '" + Replace(observer, "'", "''") + "'where str(f_id) = '" +
+            strsql = "Update T_Categori set f_이름 = '" + Replace(Str새이름, "'", "''") + "'where str(f_id) = '" +
                      Str(GrdCategori(0, GrdCategori.CurrentRow.Index).Value) + "'"
             i = db.ExecuteNonQuery(strsql)
         Else
@@ -650,13 +650,13 @@ Public Class frmCategori
                     Exit Sub
                 End If
 
-                observer = InputBox("" + vbCrLf + "선택한 특기사항 카테고리 : " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & vbCrLf & vbCrLf & "위의 이름을 아래 입력하는 이름으로 변경합니다.", "특기사항 카테고리 변경",
+                Str새이름 = InputBox("" + vbCrLf + "선택한 특기사항 카테고리 : " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & vbCrLf & vbCrLf & "위의 이름을 아래 입력하는 이름으로 변경합니다.", "특기사항 카테고리 변경",
                                     GrdCategori(4, GrdCategori.CurrentRow.Index).Value)
-                observer = Trim(observer)
-                If observer = "" Then Exit Sub
+                Str새이름 = Trim(Str새이름)
+                If Str새이름 = "" Then Exit Sub
                 ' Checked separately because the duplicate query only catches 공휴일 while such a row
                 ' exists in the '특기' set.
-                If observer = "공휴일" Then
+                If Str새이름 = "공휴일" Then
                     MsgBox("[공휴일]이라는 이름을 쓸수 없습니다.")
                     Exit Sub
                 End If
@@ -664,34 +664,34 @@ Public Class frmCategori
                     DbOpen()
                 End If
 
-                dataReader = db.ExecuteReader("Select * from T_Categori where f_소속 = '특기' and f_이름 = '" + Replace(observer, "'", "''") + "'")
+                dataReader = db.ExecuteReader("Select * from T_Categori where f_소속 = '특기' and f_이름 = '" + Replace(Str새이름, "'", "''") + "'")
                 If dataReader.Read() = True Then
                     MsgBox("기존에 있는 이름을 사용할 수 없습니다." + vbCrLf + vbCrLf + "다른 이름을 사용하세요.")
                     Exit Sub
                 End If
                 dataReader.Close()
-                strsql = "Update T_Categori set f_이름 = '" + Replace(observer, "'", "''") + "'where str(f_id) = '" +
+                strsql = "Update T_Categori set f_이름 = '" + Replace(Str새이름, "'", "''") + "'where str(f_id) = '" +
                          Str(GrdCategori(0, GrdCategori.CurrentRow.Index).Value) + "'"
                 i = db.ExecuteNonQuery(strsql)
             Else
                 If Categori_plag = "주소록추가" Then
-                    observer = InputBox("" + vbCrLf + "선택한 명함관리/주소록의 그룹명 : " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & vbCrLf & vbCrLf &
+                    Str새이름 = InputBox("" + vbCrLf + "선택한 명함관리/주소록의 그룹명 : " & GrdCategori(4, GrdCategori.CurrentRow.Index).Value & vbCrLf & vbCrLf &
                                         "위의 이름을 아래 입력하는 이름으로 변경합니다.", "명함관리/주소록 그룹명 변경",
                                         GrdCategori(4, GrdCategori.CurrentRow.Index).Value)
-                    observer = Trim(observer)
-                    If observer = "" Then Exit Sub
+                    Str새이름 = Trim(Str새이름)
+                    If Str새이름 = "" Then Exit Sub
 
                     If Db_Open_Plag = False Then
                         DbOpen()
                     End If
 
-                    dataReader = db.ExecuteReader("Select * from T_Categori where f_소속 = '주소록' and f_이름 = '" + Replace(observer, "'", "''") + "'")
+                    dataReader = db.ExecuteReader("Select * from T_Categori where f_소속 = '주소록' and f_이름 = '" + Replace(Str새이름, "'", "''") + "'")
                     If dataReader.Read() = True Then
                         MsgBox("기존에 있는 이름을 사용할 수 없습니다." + vbCrLf + vbCrLf + "다른 이름을 사용하세요.")
                         Exit Sub
                     End If
                     dataReader.Close()
-                    strsql = "Update T_Categori set f_이름 = '" + Replace(observer, "'", "''") + "'where str(f_id) = '" +
+                    strsql = "Update T_Categori set f_이름 = '" + Replace(Str새이름, "'", "''") + "'where str(f_id) = '" +
                              Str(GrdCategori(0, GrdCategori.CurrentRow.Index).Value) + "'"
                     i = db.ExecuteNonQuery(strsql)
                 End If
