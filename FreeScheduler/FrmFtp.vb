@@ -334,11 +334,11 @@ Public Class frmFtp
         Dim reqFTP As FtpWebRequest
 
         Dim outputStream As Stream
-        Dim lineCount As Long
+        Dim fileSize As Long
         Dim response As FtpWebResponse
 
         reqFTP = CType(FtpWebRequest.Create(New Uri(Remotefilepath)), FtpWebRequest)
-        lineCount = 0
+        fileSize = 0
         Try
             reqFTP.Method = WebRequestMethods.Ftp.GetFileSize
             reqFTP.UseBinary = True
@@ -348,15 +348,15 @@ Public Class frmFtp
             response = CType(reqFTP.GetResponse(), FtpWebResponse)
 
             str = response.GetResponseStream()
-            lineCount = response.ContentLength
+            fileSize = response.ContentLength
 
             str.Close()
             response.Close()
 
-            Return lineCount
+            Return fileSize
         Catch ex As System.Exception
 
-            lineCount = 0
+            fileSize = 0
         End Try
 
     End Function
