@@ -543,10 +543,9 @@ H999:
         Dim str1, str2, str3 As String
         Dim str_시작, str_예정, str_완료, str_글자굵게 As String
         Dim str_링크 As String
-        Dim link() As String
+        Dim str일시부분() As String
         Dim intCnit As Integer
         Dim dr As System.Data.OleDb.OleDbDataReader
-        Dim Push_Iid As String = ""
         Dim str_priori As String = ""
         Dim str_sangtae As String = ""
         Dim str_wancur As String = ""
@@ -557,40 +556,40 @@ H999:
         End If
 
         If Me.chk시작.Checked = True Then
-            ReDim link(5)
-            link(0) = Format(Me.Dtp시작일시.Value.Year, "0000")
-            link(1) = Format(Me.Dtp시작일시.Value.Month, "00")
-            link(2) = Format(Me.Dtp시작일시.Value.Day, "00")
-            link(3) = Format(Me.Dtp시작일시.Value.Hour, "00")
-            link(4) = Format(Me.Dtp시작일시.Value.Minute, "00")
-            link(5) = Format(Me.Dtp시작일시.Value.Second, "00")
-            str_시작 = link(0) & link(1) & link(2) & link(3) & link(4) & link(5)
+            ReDim str일시부분(5)
+            str일시부분(0) = Format(Me.Dtp시작일시.Value.Year, "0000")
+            str일시부분(1) = Format(Me.Dtp시작일시.Value.Month, "00")
+            str일시부분(2) = Format(Me.Dtp시작일시.Value.Day, "00")
+            str일시부분(3) = Format(Me.Dtp시작일시.Value.Hour, "00")
+            str일시부분(4) = Format(Me.Dtp시작일시.Value.Minute, "00")
+            str일시부분(5) = Format(Me.Dtp시작일시.Value.Second, "00")
+            str_시작 = str일시부분(0) & str일시부분(1) & str일시부분(2) & str일시부분(3) & str일시부분(4) & str일시부분(5)
         Else
             str_시작 = ""
         End If
         '--------- 변경:2010.9.29 22:17------------
         If Me.chk예정.Checked = True Then
-            ReDim link(5)
-            link(0) = Format(Me.Dtp예정일시.Value.Year, "0000")
-            link(1) = Format(Me.Dtp예정일시.Value.Month, "00")
-            link(2) = Format(Me.Dtp예정일시.Value.Day, "00")
-            link(3) = Format(Me.Dtp예정일시.Value.Hour, "00")
-            link(4) = Format(Me.Dtp예정일시.Value.Minute, "00")
-            link(5) = Format(Me.Dtp예정일시.Value.Second, "00")
-            str_예정 = link(0) & link(1) & link(2) & link(3) & link(4) & link(5)
+            ReDim str일시부분(5)
+            str일시부분(0) = Format(Me.Dtp예정일시.Value.Year, "0000")
+            str일시부분(1) = Format(Me.Dtp예정일시.Value.Month, "00")
+            str일시부분(2) = Format(Me.Dtp예정일시.Value.Day, "00")
+            str일시부분(3) = Format(Me.Dtp예정일시.Value.Hour, "00")
+            str일시부분(4) = Format(Me.Dtp예정일시.Value.Minute, "00")
+            str일시부분(5) = Format(Me.Dtp예정일시.Value.Second, "00")
+            str_예정 = str일시부분(0) & str일시부분(1) & str일시부분(2) & str일시부분(3) & str일시부분(4) & str일시부분(5)
         Else
             str_예정 = ""
         End If
         '---------------------------------------------
         If cmb상태.SelectedIndex = 2 Then
-            ReDim link(5)
-            link(0) = Format(Me.Dtp완료일시.Value.Year, "0000")
-            link(1) = Format(Me.Dtp완료일시.Value.Month, "00")
-            link(2) = Format(Me.Dtp완료일시.Value.Day, "00")
-            link(3) = Format(Me.Dtp완료일시.Value.Hour, "00")
-            link(4) = Format(Me.Dtp완료일시.Value.Minute, "00")
-            link(5) = Format(Me.Dtp완료일시.Value.Second, "00")
-            str_완료 = link(0) & link(1) & link(2) & link(3) & link(4) & link(5)
+            ReDim str일시부분(5)
+            str일시부분(0) = Format(Me.Dtp완료일시.Value.Year, "0000")
+            str일시부분(1) = Format(Me.Dtp완료일시.Value.Month, "00")
+            str일시부분(2) = Format(Me.Dtp완료일시.Value.Day, "00")
+            str일시부분(3) = Format(Me.Dtp완료일시.Value.Hour, "00")
+            str일시부분(4) = Format(Me.Dtp완료일시.Value.Minute, "00")
+            str일시부분(5) = Format(Me.Dtp완료일시.Value.Second, "00")
+            str_완료 = str일시부분(0) & str일시부분(1) & str일시부분(2) & str일시부분(3) & str일시부분(4) & str일시부분(5)
         Else
             str_완료 = ""
         End If
@@ -617,14 +616,13 @@ H999:
 
         '--------- 변경:2010.9.29 22:17------------
         If cmb우선순위.SelectedIndex = 0 Then
-            ' Push_Iid holds the priority code in this routine.
-            Push_Iid = "9"
+            str_priori = "9"
         ElseIf cmb우선순위.SelectedIndex = 1 Then
-            Push_Iid = "3"
+            str_priori = "3"
         ElseIf cmb우선순위.SelectedIndex = 2 Then
-            Push_Iid = "2"
+            str_priori = "2"
         ElseIf cmb우선순위.SelectedIndex = 3 Then
-            Push_Iid = "1"
+            str_priori = "1"
         End If
 
         If cmb상태.SelectedIndex = 0 Then
@@ -649,7 +647,7 @@ H999:
             str1 = "i0"
         End If
         dr.Close()
-        str3 = "Update T_TodoTask set f_추진내용 = '" & Replace(txt추진내용.Text, "'", "''") & "',f_카테고리 = '" & str1 & "',f_시작일시 = '" & str_시작 & "',f_예정일시 = '" & str_예정 & "',f_완료일시 = '" & str_완료 & "',f_글자굵게 = '" & str_글자굵게 & "',f_글자색 = '" & str2 & "',f_글자색여부 = '" & str3 & "',f_우선순위 = '" & Push_Iid & "',f_상태 = '" & str_sangtae & "',f_완료 = '" & str_wancur & "',f_링크유무 = '" & str_링크 & "'where str(f_id) = '" & Str(SujungiD) & "'"
+        str3 = "Update T_TodoTask set f_추진내용 = '" & Replace(txt추진내용.Text, "'", "''") & "',f_카테고리 = '" & str1 & "',f_시작일시 = '" & str_시작 & "',f_예정일시 = '" & str_예정 & "',f_완료일시 = '" & str_완료 & "',f_글자굵게 = '" & str_글자굵게 & "',f_글자색 = '" & str2 & "',f_글자색여부 = '" & str3 & "',f_우선순위 = '" & str_priori & "',f_상태 = '" & str_sangtae & "',f_완료 = '" & str_wancur & "',f_링크유무 = '" & str_링크 & "'where str(f_id) = '" & Str(SujungiD) & "'"
         intCnit = db.ExecuteNonQuery(str3)
         '-- 링크 삭제
         str3 = "delete from T_Link where str(f_코드) = '" & Str(SujungiD) & "' and f_구분 = '추진'"
