@@ -33,7 +33,7 @@ Public Class SkinForm
 
             ' Releasing capture first lets this WM_NCLBUTTONDOWN with HTCAPTION (2) start the
             ' system's own window move, as if the title bar were a native caption.
-            a = WinAPI.SendMessage(Me.Handle.ToInt32, &HA1, 2, 0)
+            a = WinAPI.SendMessage(Me.Handle.ToInt32, WinAPI.WM_NCLBUTTONDOWN, WinAPI.HTCAPTION, 0)
         End If
 
     End Sub
@@ -47,7 +47,7 @@ Public Class SkinForm
 
             ' HTBOTTOMRIGHT (17) makes the system resize the window from its bottom-right corner
             ' while the button is held.
-            a = WinAPI.SendMessage(Me.Handle.ToInt32, &HA1, 17, 0)
+            a = WinAPI.SendMessage(Me.Handle.ToInt32, WinAPI.WM_NCLBUTTONDOWN, WinAPI.HTBOTTOMRIGHT, 0)
         End If
 
     End Sub
