@@ -133,8 +133,7 @@ Partial Public Class frmMonthly
             Srdr = db.ExecuteReader2("Select f_월메모 from T_Monthmemo where f_년월 = '" & StrYYYYMM & "' and f_삭제여부 = '0'")
             If Srdr.Read Then
                 ' Stored line breaks are bare Chr(10), and the TextBox needs CrLf to break lines.
-                Dim strTemp As String = Replace(Srdr("f_월메모"), Chr(10), vbCrLf)
-                txtMonthMemo.Text = strTemp
+                txtMonthMemo.Text = Replace(Srdr("f_월메모"), Chr(10), vbCrLf)
             Else
                 txtMonthMemo.Text = ""
             End If
