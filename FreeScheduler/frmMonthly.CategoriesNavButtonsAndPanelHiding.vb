@@ -381,14 +381,12 @@ Partial Public Class frmMonthly
         If 전체보기 = "1" Then
             frmMain.FilterMenu.Text = "필터ON(&C)"
             frmMain.FilterMenu.BackColor = Color.Pink
-            Dim stringFont As New Font(frmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
-            frmMain.FilterMenu.Font = stringFont
+            frmMain.FilterMenu.Font = New Font(frmMain.FilterMenu.Font.FontFamily, 12, FontStyle.Bold)
 
         Else
             frmMain.FilterMenu.Text = "필터(&C)"
             frmMain.FilterMenu.BackColor = Color.Transparent
-            Dim stringFont As New Font(frmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
-            frmMain.FilterMenu.Font = stringFont
+            frmMain.FilterMenu.Font = New Font(frmMain.FilterMenu.Font.FontFamily, 9, FontStyle.Regular)
         End If
 
         '메인의 알람 그리드 새로고침
