@@ -13,7 +13,7 @@ Partial Public Class frmJusoExcelim
 
     Private Sub btn저장_Click(sender As Object, e As System.EventArgs) Handles btn저장.Click
 
-        Dim 찾은btn As ComboBox '콤보를 찾아서 이름을 읽고
+        Dim 찾은Cmb As ComboBox '콤보를 찾아서 이름을 읽고
 
         Dim Grp_Code As String = "" '그룹코드
         Dim JUSO_NAME As String = "" '성명
@@ -92,11 +92,11 @@ ii01:
                 ' before.
                 If Me.GrdJuso.Columns.Item(Ixii).Name <> "선택안함" Then
 
-                    찾은btn = cmbFind(Ixii)
+                    찾은Cmb = cmbFind(Ixii)
                     ' The field is taken from the combo's SelectedIndex, not from the column name.
                     ' Index 1 is the group, 2 the name, and so on up to 27 for the entry date; any
                     ' other index stores nothing for that column.
-                    Select Case 찾은btn.SelectedIndex
+                    Select Case 찾은Cmb.SelectedIndex
                         Case "1"
                             Grp_Code = Trim(GrdJuso.Item(Ixii, Iy).Value)
                             ' An empty group cell skips the lookup and leaves Grp_Code empty, so
