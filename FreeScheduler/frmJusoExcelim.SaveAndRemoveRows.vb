@@ -39,11 +39,11 @@ Partial Public Class frmJusoExcelim
 
         Dim JUSO_MODIFIDATE As String = ""   '수정일
         Dim JUSO_REGDATE As String = "" '엑셀 등록일
-        Dim JUSO_Zip4 As String = ""
-        Dim JUSO_Zip4r As String = ""
-        Dim Jus_Sawon As String = ""
-        Dim JUSO_Sitename As String = ""
-        Dim JUSO_Siteurl As String = ""
+        Dim JUSO_User1 As String = ""
+        Dim JUSO_User2 As String = ""
+        Dim JUSO_User3 As String = ""
+        Dim JUSO_User4 As String = ""
+        Dim JUSO_User5 As String = ""
         Dim JUSO_User6 As String = ""
         Dim JusoList As String
         Dim Ijuso1 As Integer
@@ -189,15 +189,15 @@ ii01:
                         Case 20
                             JUSO_BIGO = Trim(GrdJuso.Item(Ixii, Iy).Value)
                         Case 21
-                            JUSO_Zip4 = Trim(GrdJuso.Item(Ixii, Iy).Value)
+                            JUSO_User1 = Trim(GrdJuso.Item(Ixii, Iy).Value)
                         Case 22
-                            JUSO_Zip4r = Trim(GrdJuso.Item(Ixii, Iy).Value)
+                            JUSO_User2 = Trim(GrdJuso.Item(Ixii, Iy).Value)
                         Case 23
-                            Jus_Sawon = Trim(GrdJuso.Item(Ixii, Iy).Value)
+                            JUSO_User3 = Trim(GrdJuso.Item(Ixii, Iy).Value)
                         Case 24
-                            JUSO_Sitename = Trim(GrdJuso.Item(Ixii, Iy).Value)
+                            JUSO_User4 = Trim(GrdJuso.Item(Ixii, Iy).Value)
                         Case 25
-                            JUSO_Siteurl = Trim(GrdJuso.Item(Ixii, Iy).Value)
+                            JUSO_User5 = Trim(GrdJuso.Item(Ixii, Iy).Value)
                         Case 26
                             JUSO_User6 = Trim(GrdJuso.Item(Ixii, Iy).Value)
                         Case 27
@@ -250,8 +250,7 @@ Ali01:
 
             ' The 37 column names and the 37 values must stay in the same order. The lunar flags
             ' are fixed at "0", 주소전환회사 at "1", the two link fields and the photo path are empty,
-            ' and 삭제여부 is '0'. The Zip4, Zip4r, Sawon, Sitename, Siteurl and User6 fields go into
-            ' 사용자1 to 사용자6.
+            ' and 삭제여부 is '0'. JUSO_User1 to JUSO_User6 go into 사용자1 to 사용자6.
             JusoList = "insert into T_Juso (" & _
                 "f_그룹," & _
                 "f_입력일," & _
@@ -317,11 +316,11 @@ Ali01:
                 SqlText(JUSO_HOMEZIP) & "','" & _
                 SqlText(JUSO_HOMEADDR1) & "','" & _
                 SqlText(JUSO_HOMEADDR2) & "','" & _
-                SqlText(JUSO_Zip4) & "','" & _
-                SqlText(JUSO_Zip4r) & "','" & _
-                SqlText(Jus_Sawon) & "','" & _
-                SqlText(JUSO_Sitename) & "','" & _
-                SqlText(JUSO_Siteurl) & "','" & _
+                SqlText(JUSO_User1) & "','" & _
+                SqlText(JUSO_User2) & "','" & _
+                SqlText(JUSO_User3) & "','" & _
+                SqlText(JUSO_User4) & "','" & _
+                SqlText(JUSO_User5) & "','" & _
                 SqlText(JUSO_User6) & "','" & _
                 Trim(Replace(JUSO_BIGO, "'", "''")) & "','" & _
                 "" & "','" & _
