@@ -117,7 +117,7 @@ Partial Public Class frmMonthly
         Dim RowsCount As Integer
         Dim 링크갯수 As Short
         Dim 일정코드 As String
-        Dim 총행의수 As Short
+        Dim 첫선택행 As Short
         Dim F As OleDbDataReader
         Dim strSplit() As String
         Dim strLink As String
@@ -195,9 +195,9 @@ Partial Public Class frmMonthly
                             Mnu링크4.Visible = False
                             Mnu링크5.Visible = False
 
-                            총행의수 = SelectedGrid.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+                            첫선택행 = SelectedGrid.Rows.GetFirstRow(DataGridViewElementStates.Selected)
                             링크갯수 = 0
-                            일정코드 = SelectedGrid.Rows(총행의수).Cells(0).Value
+                            일정코드 = SelectedGrid.Rows(첫선택행).Cells(0).Value
                             ' Links are read only for the first selected row.
                             F = db.ExecuteReader("Select f_id, f_링크 from T_Link where str(f_코드) = '" & Str(일정코드) & "' and  f_구분 = '일정' order by f_순서")
                             While F.Read = True
