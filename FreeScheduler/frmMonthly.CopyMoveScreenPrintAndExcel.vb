@@ -247,7 +247,7 @@ Partial Public Class frmMonthly
 
 			Try
 
-				Dim xlapp, xlWb, xlColl, xlSh, xlcell As Object
+				Dim xlapp, xlWb, xlColl, xlSh, xlSheets As Object
 
 				xlapp = CreateObject("excel.application", "")
 
@@ -256,9 +256,9 @@ Partial Public Class frmMonthly
 				xlWb = xlColl
 
 				xlWb = xlColl.open(Copydest)
-				xlcell = xlWb.Worksheets
+				xlSheets = xlWb.Worksheets
 
-				xlSh = xlcell.Item(1)
+				xlSh = xlSheets.Item(1)
 
 				xlapp.Visible = False
 
