@@ -16,7 +16,7 @@ Partial Public Class frmMonthly
         Dim blnTF(0) As Boolean
         Dim strid(0) As String
         Dim strNo(0) As String
-        Dim strCode(0) As String
+        Dim strName(0) As String
         Dim strColor(0) As String
         Dim strTextColor(0) As String
         Dim cellstyle As DataGridViewCellStyle
@@ -56,21 +56,21 @@ Partial Public Class frmMonthly
                     blnTF(0) = IIf(Trim(rs.Item("f_필터")) = "1", True, False)
                     strid(0) = rs.Item("f_id")
                     strNo(0) = rs.Item("f_코드")
-                    strCode(0) = IIf(Trim(rs.Item("f_이름")) = "", "카테고리없음", rs.Item("f_이름"))
+                    strName(0) = IIf(Trim(rs.Item("f_이름")) = "", "카테고리없음", rs.Item("f_이름"))
                     strColor(0) = rs.Item("f_카테고리색")
                     strTextColor(0) = rs.Item("f_카테고리글자색")
                 Else
                     ReDim Preserve blnTF(intI)
                     ReDim Preserve strid(intI)
                     ReDim Preserve strNo(intI)
-                    ReDim Preserve strCode(intI)
+                    ReDim Preserve strName(intI)
                     ReDim Preserve strColor(intI)
                     ReDim Preserve strTextColor(intI)
 
                     blnTF(intI) = IIf(Trim(rs.Item("f_필터")) = "1", True, False)
                     strid(intI) = rs.Item("f_id")
                     strNo(intI) = rs.Item("f_코드")
-                    strCode(intI) = IIf(Trim(rs.Item("f_이름")) = "", "카테고리없음", rs.Item("f_이름"))
+                    strName(intI) = IIf(Trim(rs.Item("f_이름")) = "", "카테고리없음", rs.Item("f_이름"))
                     strColor(intI) = rs.Item("f_카테고리색")
                     strTextColor(intI) = rs.Item("f_카테고리글자색")
                     intI = intI + 1
@@ -81,7 +81,7 @@ Partial Public Class frmMonthly
             '전체 선택 여부 
             For II = 0 To intI - 1
                 With GrdCategoryiLjung.Rows
-                    .Add(blnTF(II), strid(II), strNo(II), strCode(II))
+                    .Add(blnTF(II), strid(II), strNo(II), strName(II))
                 End With
 
                 cellstyle = New DataGridViewCellStyle
@@ -121,7 +121,7 @@ Partial Public Class frmMonthly
         Dim blnTF(0) As Boolean
         Dim strid(0) As String
         Dim strNo(0) As String
-        Dim strCode(0) As String
+        Dim strName(0) As String
         Dim strColor(0) As String
         Dim strTextColor(0) As String
         Dim cellstyle As DataGridViewCellStyle
@@ -139,21 +139,21 @@ Partial Public Class frmMonthly
                 blnTF(0) = IIf(Trim(rs.Item("f_필터")) = "1", True, False)
                 strid(0) = rs.Item("f_id")
                 strNo(0) = rs.Item("f_코드")
-                strCode(0) = IIf(Trim(rs.Item("f_이름")) = "", "카테고리없음", rs.Item("f_이름"))
+                strName(0) = IIf(Trim(rs.Item("f_이름")) = "", "카테고리없음", rs.Item("f_이름"))
                 strColor(0) = rs.Item("f_카테고리색")
                 strTextColor(0) = rs.Item("f_카테고리글자색")
             Else
                 ReDim Preserve blnTF(intI)
                 ReDim Preserve strid(intI)
                 ReDim Preserve strNo(intI)
-                ReDim Preserve strCode(intI)
+                ReDim Preserve strName(intI)
                 ReDim Preserve strColor(intI)
                 ReDim Preserve strTextColor(intI)
 
                 blnTF(intI) = IIf(Trim(rs.Item("f_필터")) = "1", True, False)
                 strid(intI) = rs.Item("f_id")
                 strNo(intI) = rs.Item("f_코드")
-                strCode(intI) = IIf(Trim(rs.Item("f_이름")) = "", "카테고리없음", rs.Item("f_이름"))
+                strName(intI) = IIf(Trim(rs.Item("f_이름")) = "", "카테고리없음", rs.Item("f_이름"))
                 strColor(intI) = rs.Item("f_카테고리색")
                 strTextColor(intI) = rs.Item("f_카테고리글자색")
                 intI = intI + 1
@@ -164,7 +164,7 @@ Partial Public Class frmMonthly
         '전체 선택 여부 
         For II = 0 To intI - 1
             With GrdCategoryHoliday.Rows
-                .Add(blnTF(II), strid(II), strNo(II), strCode(II))
+                .Add(blnTF(II), strid(II), strNo(II), strName(II))
             End With
 
             cellstyle = New DataGridViewCellStyle
