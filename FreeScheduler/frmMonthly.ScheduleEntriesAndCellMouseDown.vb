@@ -27,10 +27,10 @@ Partial Public Class frmMonthly
         Dim f_w글자색여부(1) As String
         Dim f_완료_array(1) As String
         Dim 분류(1) As String
-        Dim f_카테고리_array(1) As String
-        Dim f글자색(1) As String
+        Dim f_필터_array(1) As String
+        Dim f카테고리코드(1) As String
         Dim i_배경색(1) As String
-        Dim f배경색(1) As String
+        Dim f카테고리글자색(1) As String
         Dim f_우선순위_array(1) As String
         Dim f_연결문자_array(1) As String
         Dim f_연결문자flag(1) As String
@@ -151,10 +151,10 @@ Partial Public Class frmMonthly
                 ReDim Preserve f_w글자색여부(ls_Year_int)
                 ReDim Preserve f_완료_array(ls_Year_int)
                 ReDim Preserve 분류(ls_Year_int)
-                ReDim Preserve f_카테고리_array(ls_Year_int)
-                ReDim Preserve f글자색(ls_Year_int)
+                ReDim Preserve f_필터_array(ls_Year_int)
+                ReDim Preserve f카테고리코드(ls_Year_int)
                 ReDim Preserve i_배경색(ls_Year_int)
-                ReDim Preserve f배경색(ls_Year_int)
+                ReDim Preserve f카테고리글자색(ls_Year_int)
                 ReDim Preserve f_우선순위_array(ls_Year_int)
                 ReDim Preserve f_연결문자flag(ls_Year_int)
 
@@ -222,12 +222,10 @@ Partial Public Class frmMonthly
                 반복일정존재 = fun카테고리조회(str_카테고리, str_구분, str_배경색, str_글자색, str_필터)
 
                 분류(ls_Year_int) = str_카테고리
-                ' The names do not match the contents: f글자색 holds the category name, i_배경색 the
-                ' category background, and f배경색 the category text colour.
-                f_카테고리_array(ls_Year_int) = str_필터
-                f글자색(ls_Year_int) = str_카테고리
+                f_필터_array(ls_Year_int) = str_필터
+                f카테고리코드(ls_Year_int) = str_카테고리
                 i_배경색(ls_Year_int) = str_배경색
-                f배경색(ls_Year_int) = str_글자색
+                f카테고리글자색(ls_Year_int) = str_글자색
 
 
                 f_연결문자_array(ls_Year_int) = ""
@@ -271,7 +269,7 @@ Partial Public Class frmMonthly
 
                         ' With filtering on, only tasks whose category filter value is "1" are
                         ' shown.
-                        If (f_필터유무 = "0") Or (f_필터유무 = "1" And f_카테고리_array(ls_Year_int) = "1") Then
+                        If (f_필터유무 = "0") Or (f_필터유무 = "1" And f_필터_array(ls_Year_int) = "1") Then
                             If MnuTimeView.Checked Then
                                 If Trim(f_글자굵게_array(ls_Year_int)) = "1" Then
                                     ' Column order: id, display text, "02" + time as a sort key,
@@ -331,7 +329,7 @@ Partial Public Class frmMonthly
                                     ' background, and a background of "-1" leaves it unset.
                                     aCellStyle.BackColor = Color.FromArgb(str마지막일정배경색)
                                 Else
-                                    If f글자색(ls_Year_int) <> "i0" Then
+                                    If f카테고리코드(ls_Year_int) <> "i0" Then
                                         If i_배경색(ls_Year_int) <> "-1" Then
                                             aCellStyle.BackColor = Color.FromArgb(i_배경색(ls_Year_int))
                                         End If
@@ -343,13 +341,13 @@ Partial Public Class frmMonthly
                             Else
                                 If f_완료_array(ls_Year_int) = "Yes" And f_완료별도색 <> "" Then
                                 Else
-                                    aCellStyle.ForeColor = Color.FromArgb(f배경색(ls_Year_int))
+                                    aCellStyle.ForeColor = Color.FromArgb(f카테고리글자색(ls_Year_int))
                                 End If
 
                                 If f_연결문자flag(ls_Year_int) = "Y" Then
                                     aCellStyle.BackColor = Color.FromArgb(str마지막일정배경색)
                                 Else
-                                    If f글자색(ls_Year_int) <> "i0" Then
+                                    If f카테고리코드(ls_Year_int) <> "i0" Then
                                         If i_배경색(ls_Year_int) <> "-1" Then
                                             aCellStyle.BackColor = Color.FromArgb(i_배경색(ls_Year_int))
                                         End If
