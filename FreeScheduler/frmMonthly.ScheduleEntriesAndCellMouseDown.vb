@@ -12,7 +12,7 @@ Partial Public Class frmMonthly
         Dim RsTemp As OleDbDataReader
         Dim ls_Year_int, rs_MonthWeek, date_int As Integer
         Dim start_date, end_date As Date
-        Dim dummy As String
+        Dim strOrderBy As String
         Dim f_필터유무 As String = ""
         Dim f_w달간일정내용볼드 As String = ""
         Dim f_w달력요일 As String = ""
@@ -121,20 +121,20 @@ Partial Public Class frmMonthly
 
             ' With f_일정정렬 = "1", time sorts ahead of priority within a day. Otherwise priority
             ' comes first. The order rows are read is the order they are shown in each cell.
-            dummy = IIf(f_일정정렬 = "1", " order by f_년월일, f_완료, f_시분초, f_우선순위", " order by f_년월일, f_완료, f_우선순위, f_시분초")
+            strOrderBy = IIf(f_일정정렬 = "1", " order by f_년월일, f_완료, f_시분초, f_우선순위", " order by f_년월일, f_완료, f_우선순위, f_시분초")
             If f_필터유무 = "1" Then
                 ' Flags "10" show only tasks with f_완료 other than '0'. Flags "01" show only tasks
                 ' with f_완료 = '0'. Any other combination shows both.
                 If f_w달간일정내용볼드 = "1" And f_w달력요일 = "0" Then
-                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_완료 <> '0' and f_삭제여부 = '0'" & dummy)
+                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_완료 <> '0' and f_삭제여부 = '0'" & strOrderBy)
 
                 ElseIf f_w달간일정내용볼드 = "0" And f_w달력요일 = "1" Then
-                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_완료 = '0' and f_삭제여부 = '0'" & dummy)
+                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_완료 = '0' and f_삭제여부 = '0'" & strOrderBy)
                 Else
-                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_삭제여부 = '0'" & dummy)
+                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_삭제여부 = '0'" & strOrderBy)
                 End If
             Else
-                RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_삭제여부 = '0'" & dummy)
+                RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_삭제여부 = '0'" & strOrderBy)
             End If
 
             ls_Year_int = 0
