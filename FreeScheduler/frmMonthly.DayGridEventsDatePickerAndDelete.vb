@@ -260,10 +260,10 @@ Partial Public Class frmMonthly
             End If
 
             ' A pending rebuild for a date in another month runs once here and is then cleared.
-            If str다른달날짜선택 = True Then
+            If bln다른달날짜선택 = True Then
 
                 Calender_build(DtpMdate.Value.Year, DtpMdate.Value.Month, DtpMdate.Value.Day)
-                str다른달날짜선택 = False
+                bln다른달날짜선택 = False
             End If
 
         Catch ex As Exception

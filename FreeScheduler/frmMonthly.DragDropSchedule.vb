@@ -21,9 +21,9 @@ Partial Public Class frmMonthly
         SelectedGrid = sender
 
         If Mid(str다른달여부, 1, 6) <> Mid(SelectedGrid.Rows(0).Cells(5).Value, 1, 6) Then
-            str다른달날짜선택 = True
+            bln다른달날짜선택 = True
         Else
-            str다른달날짜선택 = False
+            bln다른달날짜선택 = False
         End If
 
         If SelectedGrid.Rows.Count.ToString = 0 Then Return

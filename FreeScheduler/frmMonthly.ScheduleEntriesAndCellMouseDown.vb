@@ -422,10 +422,10 @@ Partial Public Class frmMonthly
 
             ' Picking a day from another month rebuilds the calendar around that date. The flag is
             ' then cleared so the rebuild happens once.
-            If str다른달날짜선택 = True Then
+            If bln다른달날짜선택 = True Then
 
                 Calender_build(DtpMdate.Value.Year, DtpMdate.Value.Month, DtpMdate.Value.Day)
-                str다른달날짜선택 = False
+                bln다른달날짜선택 = False
 
             End If
 
