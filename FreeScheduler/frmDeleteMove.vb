@@ -198,7 +198,7 @@ Public Class frmdeletemove
                 Cnt = db.ExecuteNonQuery(Sql)
 
                 Dim rds As OleDb.OleDbDataReader
-                Dim Int연결문자 As String
+                Dim str새연결문자 As String
 
                 rds = db.ExecuteReader("Select f_년월일 from T_Task where f_연결문자 = '" & SqlText(str연결문자) & "' and " _
                                        & "f_삭제여부 = '0'")
@@ -208,8 +208,8 @@ Public Class frmdeletemove
                 If rds.Read() = True Then
                     str이후마지막날자 = db.ExecuteScalar("select max(f_년월일) from T_Task where f_연결문자 = '" & SqlText(str연결문자) & "' and " _
                             & "f_삭제여부 = '0'")
-                    Int연결문자 = Mid(str연결문자, 1, 20) & Mid(str이후마지막날자, 1, 4) & Mid(str이후마지막날자, 5, 2) & Mid(str이후마지막날자, 7, 2)
-                    Sql = "Update T_Task set f_연결문자 = '" & SqlText(Int연결문자) & "'" & "where f_연결문자 = '" & SqlText(str연결문자) & "'"
+                    str새연결문자 = Mid(str연결문자, 1, 20) & Mid(str이후마지막날자, 1, 4) & Mid(str이후마지막날자, 5, 2) & Mid(str이후마지막날자, 7, 2)
+                    Sql = "Update T_Task set f_연결문자 = '" & SqlText(str새연결문자) & "'" & "where f_연결문자 = '" & SqlText(str연결문자) & "'"
                     Cnt = db.ExecuteNonQuery(Sql)
                 End If
                 rds.Close()
