@@ -80,16 +80,16 @@ Partial Public Class frmMonthly
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
-    Private Sub Grd초기화(ByVal ctrl3 As DataGridView)
+    Private Sub Grd초기화(ByVal GrdDay As DataGridView)
         Try
-            ctrl3.Rows.Clear()
-            ctrl3.Columns.Clear()
+            GrdDay.Rows.Clear()
+            GrdDay.Columns.Clear()
             ' Columns are cleared first, so exactly six columns exist for indexes 0 to 5 below.
-            ctrl3.ColumnCount = 6
+            GrdDay.ColumnCount = 6
 
             ToolTip1.ToolTipTitle = ""
-            ToolTip1.SetToolTip(ctrl3, "")
-            With ctrl3
+            ToolTip1.SetToolTip(GrdDay, "")
+            With GrdDay
                 .EditMode = DataGridViewEditMode.EditOnEnter
                 .AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.DisplayedCellsExceptHeaders
                 .GridColor = System.Drawing.SystemColors.ActiveBorder
