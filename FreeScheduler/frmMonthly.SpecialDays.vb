@@ -170,16 +170,16 @@ Partial Public Class frmMonthly
 
                 ss_CC_id = rs("f_카테고리")
                 ss_Cname = "특기"
-                Dim ss_CC_color As String, ss_CC_Backcolor As String, ss_CC_Default As String
+                Dim ss_CC_color As String, ss_CC_Forecolor As String, ss_CC_Filter As String
                 ss_CC_color = " "
-                ss_CC_Backcolor = " "
-                ss_CC_Default = " "
-                bRtn = fun카테고리조회(ss_CC_id, ss_Cname, ss_CC_color, ss_CC_Backcolor, ss_CC_Default)
+                ss_CC_Forecolor = " "
+                ss_CC_Filter = " "
+                bRtn = fun카테고리조회(ss_CC_id, ss_Cname, ss_CC_color, ss_CC_Forecolor, ss_CC_Filter)
                 QQ(k) = ss_CC_id
-                LL(k) = ss_CC_Default
+                LL(k) = ss_CC_Filter
                 SS_Class(k) = ss_CC_id
                 BBB(k) = ss_CC_color
-                CCC(k) = ss_CC_Backcolor
+                CCC(k) = ss_CC_Forecolor
                 k = k + 1
             End While
             rs.Close()
@@ -219,18 +219,18 @@ Partial Public Class frmMonthly
 
                 ss_CC_id = rs("f_카테고리")
                 ss_Cname = "특기"
-                Dim ss_CC_color As String, ss_CC_Backcolor As String, ss_CC_Default As String
+                Dim ss_CC_color As String, ss_CC_Forecolor As String, ss_CC_Filter As String
 
                 ss_CC_color = " "
-                ss_CC_Backcolor = " "
-                ss_CC_Default = " "
-                bRtn = fun카테고리조회(ss_CC_id, ss_Cname, ss_CC_color, ss_CC_Backcolor, ss_CC_Default)
+                ss_CC_Forecolor = " "
+                ss_CC_Filter = " "
+                bRtn = fun카테고리조회(ss_CC_id, ss_Cname, ss_CC_color, ss_CC_Forecolor, ss_CC_Filter)
 
                 QQ(k) = ss_CC_id
-                LL(k) = ss_CC_Default
+                LL(k) = ss_CC_Filter
                 SS_Class(k) = ss_CC_id
                 BBB(k) = ss_CC_color
-                CCC(k) = ss_CC_Backcolor
+                CCC(k) = ss_CC_Forecolor
 
                 SS(k) = Trim(rs("f_음력"))
                 ' Replaces the lunar date with the solar date of the first cell holding the same
@@ -319,16 +319,16 @@ Partial Public Class frmMonthly
                     '///////////////////
                     ss_CC_id = rs("f_카테고리")
                     ss_Cname = "특기"
-                    Dim ss_CC_color As String, ss_CC_Backcolor As String, ss_CC_Default As String
+                    Dim ss_CC_color As String, ss_CC_Forecolor As String, ss_CC_Filter As String
                     ss_CC_color = " "
-                    ss_CC_Backcolor = " "
-                    ss_CC_Default = " "
-                    bRtn = fun카테고리조회(ss_CC_id, ss_Cname, ss_CC_color, ss_CC_Backcolor, ss_CC_Default)
+                    ss_CC_Forecolor = " "
+                    ss_CC_Filter = " "
+                    bRtn = fun카테고리조회(ss_CC_id, ss_Cname, ss_CC_color, ss_CC_Forecolor, ss_CC_Filter)
                     QQ(k) = ss_CC_id
-                    LL(k) = ss_CC_Default
+                    LL(k) = ss_CC_Filter
                     SS_Class(k) = ss_CC_id
                     BBB(k) = ss_CC_color
-                    CCC(k) = ss_CC_Backcolor
+                    CCC(k) = ss_CC_Forecolor
                     '/////////////////////////
                     SS(k) = Trim(rs("f_음력"))
                     ' s_sdate becomes the full date of the first matching cell in grid order. This
@@ -420,16 +420,16 @@ Partial Public Class frmMonthly
                     '/////////////////////////
                     ss_CC_id = rs("f_카테고리")
                     ss_Cname = "특기"
-                    Dim ss_CC_color As String, ss_CC_Backcolor As String, ss_CC_Default As String
+                    Dim ss_CC_color As String, ss_CC_Forecolor As String, ss_CC_Filter As String
                     ss_CC_color = " "
-                    ss_CC_Backcolor = " "
-                    ss_CC_Default = " "
-                    bRtn = fun카테고리조회(ss_CC_id, ss_Cname, ss_CC_color, ss_CC_Backcolor, ss_CC_Default)
+                    ss_CC_Forecolor = " "
+                    ss_CC_Filter = " "
+                    bRtn = fun카테고리조회(ss_CC_id, ss_Cname, ss_CC_color, ss_CC_Forecolor, ss_CC_Filter)
                     QQ(k) = ss_CC_id
-                    LL(k) = ss_CC_Default
+                    LL(k) = ss_CC_Filter
                     SS_Class(k) = ss_CC_id
                     BBB(k) = ss_CC_color
-                    CCC(k) = ss_CC_Backcolor
+                    CCC(k) = ss_CC_Forecolor
 
                     '/////////////////////////
                     SS(k) = Trim(rs("f_음력"))
@@ -514,7 +514,7 @@ Partial Public Class frmMonthly
                     If SS(ii) = "1" And AA(2, i) = "1" Then
                     Else
                         ' With the filter option on, only records whose category lookup returned
-                        ' "1" as its default flag are shown.
+                        ' "1" as its filter flag are shown.
                         If ss_Option_filter = "0" Or (ss_Option_filter = "1" And LL(ii) = "1") Then
                             If AA(1, i) = s_sdate(ii) Then
                                 ' In time view, bold entries get eight leading spaces and regular
@@ -536,7 +536,7 @@ Partial Public Class frmMonthly
                                 End If
                                 ' When f_글자색여부 is "1", the record's own f_글자색 is the text colour.
                                 ' Otherwise the text takes the value fun카테고리조회 returned in its
-                                ' back-colour argument. Category "t0" or a value of "-1" leaves
+                                ' text-colour argument. Category "t0" or a value of "-1" leaves
                                 ' the row background unchanged. These strings pass through
                                 ' Color.FromArgb, so a non-numeric one throws, and the Catch then
                                 ' stops filling the remaining cells.
