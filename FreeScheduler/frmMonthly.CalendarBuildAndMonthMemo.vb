@@ -80,16 +80,16 @@ Partial Public Class frmMonthly
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
-    Private Sub Grd초기화(ByVal ctrl3 As DataGridView)
+    Private Sub Grd초기화(ByVal GrdDay As DataGridView)
         Try
-            ctrl3.Rows.Clear()
-            ctrl3.Columns.Clear()
+            GrdDay.Rows.Clear()
+            GrdDay.Columns.Clear()
             ' Columns are cleared first, so exactly six columns exist for indexes 0 to 5 below.
-            ctrl3.ColumnCount = 6
+            GrdDay.ColumnCount = 6
 
             ToolTip1.ToolTipTitle = ""
-            ToolTip1.SetToolTip(ctrl3, "")
-            With ctrl3
+            ToolTip1.SetToolTip(GrdDay, "")
+            With GrdDay
                 .EditMode = DataGridViewEditMode.EditOnEnter
                 .AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.DisplayedCellsExceptHeaders
                 .GridColor = System.Drawing.SystemColors.ActiveBorder
@@ -133,8 +133,7 @@ Partial Public Class frmMonthly
             Srdr = db.ExecuteReader2("Select f_월메모 from T_Monthmemo where f_년월 = '" & StrYYYYMM & "' and f_삭제여부 = '0'")
             If Srdr.Read Then
                 ' Stored line breaks are bare Chr(10), and the TextBox needs CrLf to break lines.
-                Dim strTemp As String = Replace(Srdr("f_월메모"), Chr(10), vbCrLf)
-                txtMonthMemo.Text = strTemp
+                txtMonthMemo.Text = Replace(Srdr("f_월메모"), Chr(10), vbCrLf)
             Else
                 txtMonthMemo.Text = ""
             End If

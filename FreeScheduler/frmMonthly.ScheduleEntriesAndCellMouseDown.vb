@@ -12,7 +12,7 @@ Partial Public Class frmMonthly
         Dim RsTemp As OleDbDataReader
         Dim ls_Year_int, rs_MonthWeek, date_int As Integer
         Dim start_date, end_date As Date
-        Dim dummy As String
+        Dim strOrderBy As String
         Dim f_필터유무 As String = ""
         Dim f_w달간일정내용볼드 As String = ""
         Dim f_w달력요일 As String = ""
@@ -27,10 +27,10 @@ Partial Public Class frmMonthly
         Dim f_w글자색여부(1) As String
         Dim f_완료_array(1) As String
         Dim 분류(1) As String
-        Dim f_카테고리_array(1) As String
-        Dim f글자색(1) As String
+        Dim f_필터_array(1) As String
+        Dim f카테고리코드(1) As String
         Dim i_배경색(1) As String
-        Dim f배경색(1) As String
+        Dim f카테고리글자색(1) As String
         Dim f_우선순위_array(1) As String
         Dim f_연결문자_array(1) As String
         Dim f_연결문자flag(1) As String
@@ -121,20 +121,20 @@ Partial Public Class frmMonthly
 
             ' With f_일정정렬 = "1", time sorts ahead of priority within a day. Otherwise priority
             ' comes first. The order rows are read is the order they are shown in each cell.
-            dummy = IIf(f_일정정렬 = "1", " order by f_년월일, f_완료, f_시분초, f_우선순위", " order by f_년월일, f_완료, f_우선순위, f_시분초")
+            strOrderBy = IIf(f_일정정렬 = "1", " order by f_년월일, f_완료, f_시분초, f_우선순위", " order by f_년월일, f_완료, f_우선순위, f_시분초")
             If f_필터유무 = "1" Then
                 ' Flags "10" show only tasks with f_완료 other than '0'. Flags "01" show only tasks
                 ' with f_완료 = '0'. Any other combination shows both.
                 If f_w달간일정내용볼드 = "1" And f_w달력요일 = "0" Then
-                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_완료 <> '0' and f_삭제여부 = '0'" & dummy)
+                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_완료 <> '0' and f_삭제여부 = '0'" & strOrderBy)
 
                 ElseIf f_w달간일정내용볼드 = "0" And f_w달력요일 = "1" Then
-                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_완료 = '0' and f_삭제여부 = '0'" & dummy)
+                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_완료 = '0' and f_삭제여부 = '0'" & strOrderBy)
                 Else
-                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_삭제여부 = '0'" & dummy)
+                    RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_삭제여부 = '0'" & strOrderBy)
                 End If
             Else
-                RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_삭제여부 = '0'" & dummy)
+                RsTemp = mdl1.db.ExecuteReader("Select f_id, f_년월일, f_시분초, f_일정내용, f_연결문자, f_완료, f_글자굵게, f_글자색, f_글자색여부, f_카테고리, f_우선순위, f_하루종일 from T_Task where f_년월일 >= '" & Replace(strsqlYmd1, "'", "''") & "' and f_년월일 <= '" & Replace(strsqlYmd2, "'", "''") & "' and f_삭제여부 = '0'" & strOrderBy)
             End If
 
             ls_Year_int = 0
@@ -151,10 +151,10 @@ Partial Public Class frmMonthly
                 ReDim Preserve f_w글자색여부(ls_Year_int)
                 ReDim Preserve f_완료_array(ls_Year_int)
                 ReDim Preserve 분류(ls_Year_int)
-                ReDim Preserve f_카테고리_array(ls_Year_int)
-                ReDim Preserve f글자색(ls_Year_int)
+                ReDim Preserve f_필터_array(ls_Year_int)
+                ReDim Preserve f카테고리코드(ls_Year_int)
                 ReDim Preserve i_배경색(ls_Year_int)
-                ReDim Preserve f배경색(ls_Year_int)
+                ReDim Preserve f카테고리글자색(ls_Year_int)
                 ReDim Preserve f_우선순위_array(ls_Year_int)
                 ReDim Preserve f_연결문자flag(ls_Year_int)
 
@@ -222,12 +222,10 @@ Partial Public Class frmMonthly
                 반복일정존재 = fun카테고리조회(str_카테고리, str_구분, str_배경색, str_글자색, str_필터)
 
                 분류(ls_Year_int) = str_카테고리
-                ' The names do not match the contents: f글자색 holds the category name, i_배경색 the
-                ' category background, and f배경색 the category text colour.
-                f_카테고리_array(ls_Year_int) = str_필터
-                f글자색(ls_Year_int) = str_카테고리
+                f_필터_array(ls_Year_int) = str_필터
+                f카테고리코드(ls_Year_int) = str_카테고리
                 i_배경색(ls_Year_int) = str_배경색
-                f배경색(ls_Year_int) = str_글자색
+                f카테고리글자색(ls_Year_int) = str_글자색
 
 
                 f_연결문자_array(ls_Year_int) = ""
@@ -271,7 +269,7 @@ Partial Public Class frmMonthly
 
                         ' With filtering on, only tasks whose category filter value is "1" are
                         ' shown.
-                        If (f_필터유무 = "0") Or (f_필터유무 = "1" And f_카테고리_array(ls_Year_int) = "1") Then
+                        If (f_필터유무 = "0") Or (f_필터유무 = "1" And f_필터_array(ls_Year_int) = "1") Then
                             If MnuTimeView.Checked Then
                                 If Trim(f_글자굵게_array(ls_Year_int)) = "1" Then
                                     ' Column order: id, display text, "02" + time as a sort key,
@@ -331,7 +329,7 @@ Partial Public Class frmMonthly
                                     ' background, and a background of "-1" leaves it unset.
                                     aCellStyle.BackColor = Color.FromArgb(str마지막일정배경색)
                                 Else
-                                    If f글자색(ls_Year_int) <> "i0" Then
+                                    If f카테고리코드(ls_Year_int) <> "i0" Then
                                         If i_배경색(ls_Year_int) <> "-1" Then
                                             aCellStyle.BackColor = Color.FromArgb(i_배경색(ls_Year_int))
                                         End If
@@ -343,13 +341,13 @@ Partial Public Class frmMonthly
                             Else
                                 If f_완료_array(ls_Year_int) = "Yes" And f_완료별도색 <> "" Then
                                 Else
-                                    aCellStyle.ForeColor = Color.FromArgb(f배경색(ls_Year_int))
+                                    aCellStyle.ForeColor = Color.FromArgb(f카테고리글자색(ls_Year_int))
                                 End If
 
                                 If f_연결문자flag(ls_Year_int) = "Y" Then
                                     aCellStyle.BackColor = Color.FromArgb(str마지막일정배경색)
                                 Else
-                                    If f글자색(ls_Year_int) <> "i0" Then
+                                    If f카테고리코드(ls_Year_int) <> "i0" Then
                                         If i_배경색(ls_Year_int) <> "-1" Then
                                             aCellStyle.BackColor = Color.FromArgb(i_배경색(ls_Year_int))
                                         End If
@@ -424,10 +422,10 @@ Partial Public Class frmMonthly
 
             ' Picking a day from another month rebuilds the calendar around that date. The flag is
             ' then cleared so the rebuild happens once.
-            If str다른달날짜선택 = True Then
+            If bln다른달날짜선택 = True Then
 
                 Calender_build(DtpMdate.Value.Year, DtpMdate.Value.Month, DtpMdate.Value.Day)
-                str다른달날짜선택 = False
+                bln다른달날짜선택 = False
 
             End If
 
