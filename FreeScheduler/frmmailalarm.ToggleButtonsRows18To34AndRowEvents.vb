@@ -13,9 +13,7 @@ Partial Public Class frmmailalarm
         ' The row is matched by the button's Name text. If a button is renamed in the designer, it
         ' stays wired through Handles but falls through every Case, and the click silently does
         ' nothing.
-        Dim temp As String = CType(sender, Button).Name
-
-        Select Case temp
+        Select Case CType(sender, Button).Name
             ' The row's state is read from chk일18 alone. If it is checked, the whole row is
             ' cleared; otherwise the whole row is set, whatever the other six boxes hold. A row
             ' with only chk월18 checked ends up with all seven checked, and a row with only chk일18
@@ -351,9 +349,7 @@ Partial Public Class frmmailalarm
 
         ' As in the weekday handler, a renamed button falls through every Case and nothing
         ' happens.
-        Dim temp As String = CType(sender, Button).Name
-
-        Select Case temp
+        Select Case CType(sender, Button).Name
             Case "btnDChk18"
                 ' The whole row follows dtp시간a18 alone. If it is checked, all five are cleared; if
                 ' it is unchecked, all five are set. A row with only b and d checked therefore
