@@ -156,20 +156,15 @@ Public Class frmHoliday
 
                     If Trim(dbReader("f_음력")) = "1" Then
 
-                        Dim dtp기준 As DateTime
-                        Dim int반환 As Short
-
-                        dtp기준 = dtp기준년도.Value
                         ' The stored year is ignored. The lunar month and day are taken in the
                         ' chosen base year.
-                        nYY = dtp기준.Year
+                        nYY = dtp기준년도.Value.Year
                         nMM = Val(Mid(dbReader("f_년월일"), 5, 2))
                         nDD = Val(Mid(dbReader("f_년월일"), 7, 2))
 
                         Try
 
-                            int반환 = fun음양변환(nYY, nMM, nDD)
-                            blnFlag = int반환
+                            blnFlag = fun음양변환(nYY, nMM, nDD)
 
                             ' The displayed date is built from nMM and nDD as they stand after
                             ' fun음양변환. A conversion exception shows 양력변환 오류 in that row instead of
