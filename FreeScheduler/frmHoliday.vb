@@ -87,7 +87,7 @@ Public Class frmHoliday
         Dim strBackcolor_ID As String
         Dim strForecolor_ID As String
         Dim str기존색여부 As String = ""
-        Dim dictionary As DataGridViewCellStyle
+        Dim rowStyle As DataGridViewCellStyle
         Dim str검색선택 As String = ""
         Dim str카테고리 As String
 
@@ -243,11 +243,11 @@ Public Class frmHoliday
                                         str알람)
 
                 '강제 색지정
-                dictionary = New System.Windows.Forms.DataGridViewCellStyle
+                rowStyle = New System.Windows.Forms.DataGridViewCellStyle
                 '굵게지정
                 Try
                     If Trim(dbReader("f_글자굵게")) = "1" Then
-                        dictionary.Font = New Font(Grd특기사항.Font, FontStyle.Bold)
+                        rowStyle.Font = New Font(Grd특기사항.Font, FontStyle.Bold)
                     End If
                 Finally
 
@@ -262,20 +262,20 @@ Public Class frmHoliday
 
 
                 If str기존색여부 = "1" Then
-                    dictionary.ForeColor = Color.FromArgb(dbReader("f_글자색"))
+                    rowStyle.ForeColor = Color.FromArgb(dbReader("f_글자색"))
                     ' Category code i0 never gets a background color. A background ID of -1 also
                     ' means no background.
                     If str카테고리 <> "i0" Then
                         If strBackcolor_ID <> "-1" Then
-                            dictionary.BackColor = Color.FromArgb(strBackcolor_ID)
+                            rowStyle.BackColor = Color.FromArgb(strBackcolor_ID)
                         End If
                     End If
 
                 Else
-                    dictionary.ForeColor = Color.FromArgb(strForecolor_ID)
+                    rowStyle.ForeColor = Color.FromArgb(strForecolor_ID)
                     If str카테고리 <> "i0" Then
                         If strBackcolor_ID <> "-1" Then
-                            dictionary.BackColor = Color.FromArgb(strBackcolor_ID)
+                            rowStyle.BackColor = Color.FromArgb(strBackcolor_ID)
                         End If
                     End If
 
@@ -283,9 +283,9 @@ Public Class frmHoliday
 
                 ' Each row gets its own style object so color and bold settings do not carry over
                 ' to other rows.
-                Grd특기사항.Rows(Grd특기사항.Rows.Count - 1).DefaultCellStyle = dictionary
+                Grd특기사항.Rows(Grd특기사항.Rows.Count - 1).DefaultCellStyle = rowStyle
                 '단건처리후 곧바로 초기화하는 것이 바람직함.
-                dictionary = Nothing
+                rowStyle = Nothing
             End While
 
             dbReader.Close()
