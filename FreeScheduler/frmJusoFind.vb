@@ -102,8 +102,7 @@ Partial Public Class frmJusoFind
                 Next j
 
                 Dim colX8 As DataGridViewColumn = frmJusoMain.GrdJuso.Columns(number2)
-                Dim listSortDirection As ListSortDirection = ListSortDirection.Ascending
-                frmJusoMain.GrdJuso.Sort(colX8, listSortDirection)
+                frmJusoMain.GrdJuso.Sort(colX8, ListSortDirection.Ascending)
                 colX8.HeaderCell.SortGlyphDirection = SortOrder.Ascending
             Catch ex As Exception
 
