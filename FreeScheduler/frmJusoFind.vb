@@ -84,26 +84,26 @@ Partial Public Class frmJusoFind
             End If
 
             Try
-                Dim j, position, number, number2 As Short
-                ' Finds the first visible column in display order. number is the display position
+                Dim j, CurCol, TargetCol, SortColIdx As Short
+                ' Finds the first visible column in display order. TargetCol is the display position
                 ' sought, starting at 0. Each hidden match moves it on by one. If nothing matches,
-                ' number2 stays 0 and column 0 is used. Indexes 0 to 27 assume the grid has at
+                ' SortColIdx stays 0 and column 0 is used. Indexes 0 to 27 assume the grid has at
                 ' least 28 columns.
                 For j = 0 To 27
-                    position = frmJusoMain.GrdJuso.Columns(j).DisplayIndex
-                    If position = number Then
+                    CurCol = frmJusoMain.GrdJuso.Columns(j).DisplayIndex
+                    If CurCol = TargetCol Then
                         If frmJusoMain.GrdJuso.Columns(j).Visible = True Then
-                            number2 = j
+                            SortColIdx = j
                             Exit For
                         Else
-                            number = number + 1
+                            TargetCol = TargetCol + 1
                         End If
                     End If
                 Next j
 
-                Dim colX8 As DataGridViewColumn = frmJusoMain.GrdJuso.Columns(number2)
-                frmJusoMain.GrdJuso.Sort(colX8, ListSortDirection.Ascending)
-                colX8.HeaderCell.SortGlyphDirection = SortOrder.Ascending
+                Dim SortColumn As DataGridViewColumn = frmJusoMain.GrdJuso.Columns(SortColIdx)
+                frmJusoMain.GrdJuso.Sort(SortColumn, ListSortDirection.Ascending)
+                SortColumn.HeaderCell.SortGlyphDirection = SortOrder.Ascending
             Catch ex As Exception
 
             End Try
