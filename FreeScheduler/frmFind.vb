@@ -267,14 +267,14 @@ Partial Public Class frmFind
             ' All result sets are merged by sorting on hidden column 11 (정렬). Any sort failure is
             ' ignored, and the rows then stay in the order they were added.
             Try
-                Dim strton As Windows.Forms.DataGridViewColumn = GrdFind.Columns(11)
-                Dim strtonOrder As System.ComponentModel.ListSortDirection
+                Dim SortColumn As Windows.Forms.DataGridViewColumn = GrdFind.Columns(11)
+                Dim SortOrder As System.ComponentModel.ListSortDirection
                 If rbtn정순.Checked = True Then
-                    strtonOrder = System.ComponentModel.ListSortDirection.Ascending
+                    SortOrder = System.ComponentModel.ListSortDirection.Ascending
                 Else
-                    strtonOrder = System.ComponentModel.ListSortDirection.Descending
+                    SortOrder = System.ComponentModel.ListSortDirection.Descending
                 End If
-                GrdFind.Sort(strton, strtonOrder)
+                GrdFind.Sort(SortColumn, SortOrder)
             Catch ex As Exception
 
             End Try
