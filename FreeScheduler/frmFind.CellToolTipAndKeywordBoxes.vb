@@ -26,14 +26,14 @@ Partial Public Class frmFind
         ToolTipCell.Active = True
 
         If ColumnIndex = 5 Then
-            Dim Kind As String
-            Kind = Trim(Me.GrdFind.Rows(RowIndex).Cells(0).Value)
+            Dim strId As String
+            strId = Trim(Me.GrdFind.Rows(RowIndex).Cells(0).Value)
             If Db_Open_Plag = False Then
                 DbOpen()
             End If
 
             If Trim(Me.GrdFind.Rows(RowIndex).Cells(1).Value) = "일정" Then
-                r = db.ExecuteReader("Select f_일정내용 from T_Task where str(f_id) = '" & Str(Kind) & "'")
+                r = db.ExecuteReader("Select f_일정내용 from T_Task where str(f_id) = '" & Str(strId) & "'")
                 ' When no row matches, the tooltip keeps whatever text it already had.
                 If (r.Read) Then
                     strMsg = r("f_일정내용")
@@ -41,14 +41,14 @@ Partial Public Class frmFind
                 End If
                 r.Close()
             ElseIf Trim(Me.GrdFind.Rows(RowIndex).Cells(1).Value) = "추진" Then
-                r = db.ExecuteReader("Select f_추진내용 from T_TodoTask where str(f_id) = '" & Str(Kind) & "'")
+                r = db.ExecuteReader("Select f_추진내용 from T_TodoTask where str(f_id) = '" & Str(strId) & "'")
                 If (r.Read) Then
                     strMsg = r("f_추진내용")
                     ToolTipCell.SetToolTip(Me.GrdFind, SetWidth(strMsg, Me.GrdFind.Font, 630, "통합검색"))
                 End If
                 r.Close()
             ElseIf Trim(Me.GrdFind.Rows(RowIndex).Cells(1).Value) = "일메모" Then
-                r = db.ExecuteReader("Select f_년월일, f_일메모 from T_Daymemo where str(f_id) = '" & Str(Kind) & "'")
+                r = db.ExecuteReader("Select f_년월일, f_일메모 from T_Daymemo where str(f_id) = '" & Str(strId) & "'")
                 If (r.Read) Then
                     ' Daily and monthly memos get bare LF turned into CRLF before display;
                     ' schedule and to-do text is shown as stored.
@@ -59,7 +59,7 @@ Partial Public Class frmFind
             ElseIf Trim(Me.GrdFind.Rows(RowIndex).Cells(1).Value) = "월메모" Then
                 ' Unlike the other three kinds, the monthly memo is read through
                 ' ExecuteReader2.
-                r = db.ExecuteReader2("Select f_년월, f_월메모 from T_Monthmemo where str(f_id) = '" & Str(Kind) & "'")
+                r = db.ExecuteReader2("Select f_년월, f_월메모 from T_Monthmemo where str(f_id) = '" & Str(strId) & "'")
                 If (r.Read) Then
                     strMsg = Replace(r("f_월메모"), vbLf, vbCrLf)
                     ToolTipCell.SetToolTip(Me.GrdFind, SetWidth(strMsg, Me.GrdFind.Font, 630, "통합검색"))
