@@ -114,7 +114,7 @@ Partial Public Class frmFind
         Dim i As Short
         Dim rst As OleDbDataReader
 
-        Dim msg As String = ""
+        Dim strSql As String = ""
         ' Grid column 0 is never part of this layout.
         Select Case CType(sender, ToolStripMenuItem).Name
 
@@ -260,67 +260,67 @@ Partial Public Class frmFind
                 For Cnt = 0 To 15
                     If aaa(Cnt, 0) = "" Then Exit For
                     If aaa(Cnt, 0) = 1 And ColTitle <> 1 Then
-                        msg = "Update T_Columnwv set f_col1w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col1w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 2 And ColTitle <> 2 Then
-                        msg = "Update T_Columnwv set f_col2w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col2w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 3 And ColTitle <> 3 Then
-                        msg = "Update T_Columnwv set f_col3w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col3w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 4 And ColTitle <> 4 Then
-                        msg = "Update T_Columnwv set f_col4w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col4w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 5 And ColTitle <> 5 Then
-                        msg = "Update T_Columnwv set f_col5w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col5w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 6 And ColTitle <> 6 Then
-                        msg = "Update T_Columnwv set f_col6w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col6w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 7 And ColTitle <> 7 Then
-                        msg = "Update T_Columnwv set f_col7w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col7w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 8 And ColTitle <> 8 Then
-                        msg = "Update T_Columnwv set f_col8w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col8w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 9 And ColTitle <> 9 Then
-                        msg = "Update T_Columnwv set f_col9w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col9w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 10 And ColTitle <> 10 Then
-                        msg = "Update T_Columnwv set f_col10w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col10w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     End If
                 Next
                 If ColTitle = 1 Then
-                    msg = "Update T_Columnwv set f_col1v = '1' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col1v = '1' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 2 Then
-                    msg = "Update T_Columnwv set f_col2v = '1' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col2v = '1' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 3 Then
-                    msg = "Update T_Columnwv set f_col3v = '1' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col3v = '1' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 4 Then
-                    msg = "Update T_Columnwv set f_col4v = '1' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col4v = '1' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 5 Then
-                    msg = "Update T_Columnwv set f_col5v = '1' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col5v = '1' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 6 Then
-                    msg = "Update T_Columnwv set f_col6v = '1' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col6v = '1' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 7 Then
-                    msg = "Update T_Columnwv set f_col7v = '1' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col7v = '1' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 8 Then
-                    msg = "Update T_Columnwv set f_col8v = '1' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col8v = '1' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 9 Then
-                    msg = "Update T_Columnwv set f_col9v = '1' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col9v = '1' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 10 Then
-                    msg = "Update T_Columnwv set f_col10v = '1' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col10v = '1' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
@@ -463,67 +463,67 @@ Partial Public Class frmFind
                 For Cnt = 0 To 15
                     If aaa(Cnt, 0) = "" Then Exit For
                     If aaa(Cnt, 0) = 1 And ColTitle <> 1 Then
-                        msg = "Update T_Columnwv set f_col1w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col1w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 2 And ColTitle <> 2 Then
-                        msg = "Update T_Columnwv set f_col2w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col2w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 3 And ColTitle <> 3 Then
-                        msg = "Update T_Columnwv set f_col3w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col3w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 4 And ColTitle <> 4 Then
-                        msg = "Update T_Columnwv set f_col4w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col4w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 5 And ColTitle <> 5 Then
-                        msg = "Update T_Columnwv set f_col5w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col5w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 6 And ColTitle <> 6 Then
-                        msg = "Update T_Columnwv set f_col6w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col6w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 7 And ColTitle <> 7 Then
-                        msg = "Update T_Columnwv set f_col7w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col7w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 8 And ColTitle <> 8 Then
-                        msg = "Update T_Columnwv set f_col8w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col8w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 9 And ColTitle <> 9 Then
-                        msg = "Update T_Columnwv set f_col9w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col9w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     ElseIf aaa(Cnt, 0) = 10 And ColTitle <> 10 Then
-                        msg = "Update T_Columnwv set f_col10w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
-                        reCnt = db.ExecuteNonQuery(msg)
+                        strSql = "Update T_Columnwv set f_col10w = '" & aaa(Cnt, 1) & "' where f_name = '통합검색'"
+                        reCnt = db.ExecuteNonQuery(strSql)
                     End If
                 Next
                 If ColTitle = 1 Then
-                    msg = "Update T_Columnwv set f_col1v = '0' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col1v = '0' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 2 Then
-                    msg = "Update T_Columnwv set f_col2v = '0' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col2v = '0' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 3 Then
-                    msg = "Update T_Columnwv set f_col3v = '0' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col3v = '0' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 4 Then
-                    msg = "Update T_Columnwv set f_col4v = '0' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col4v = '0' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 5 Then
-                    msg = "Update T_Columnwv set f_col5v = '0' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col5v = '0' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 6 Then
-                    msg = "Update T_Columnwv set f_col6v = '0' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col6v = '0' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 7 Then
-                    msg = "Update T_Columnwv set f_col7v = '0' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col7v = '0' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 8 Then
-                    msg = "Update T_Columnwv set f_col8v = '0' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col8v = '0' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 9 Then
-                    msg = "Update T_Columnwv set f_col9v = '0' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col9v = '0' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 ElseIf ColTitle = 10 Then
-                    msg = "Update T_Columnwv set f_col10v = '0' where f_name = '통합검색'"
-                    reCnt = db.ExecuteNonQuery(msg)
+                    strSql = "Update T_Columnwv set f_col10v = '0' where f_name = '통합검색'"
+                    reCnt = db.ExecuteNonQuery(strSql)
                 End If
 
                 ' This is inside the Try, unlike on the show path, so a failed read or update
