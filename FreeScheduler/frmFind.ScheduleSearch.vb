@@ -13,8 +13,8 @@ Partial Public Class frmFind
         Try
             Dim rs, rs2, rs3 As OleDbDataReader
             Dim hanname, dayname, stime, etime, stitle, sday, sname, scolor As String
-            Dim sprice, sguest, schuldday, sopendayyn, sbell, sbells, sreddayyn, scolors, skradd, sgro, sfil, sallday As String
-            Dim tmpday, tmpday2, tmpname, ssday, seday As String
+            Dim sprice, sguest, schuldday, sopendayyn, sbell, sbells, sreddayyn, scolors, skradd, sgro, sfil, s참여자 As String
+            Dim sCode, tmpday2, tmpname, ssday, seday As String
 
             stime = ""
             etime = ""
@@ -30,7 +30,7 @@ Partial Public Class frmFind
             scolors = ""
             scolor = ""
             tmpday2 = ""
-            tmpday = ""
+            sCode = ""
             tmpname = ""
 
             ' The connection is opened only when Db_Open_Plag shows it is not yet open.
@@ -111,9 +111,9 @@ Partial Public Class frmFind
                     ' filter instead.
                     rs = db.ExecuteReader("select f_코드 from T_Categori where f_소속 = '일정' and f_이름 = '" & Replace(Trim(cmb일정카테고리.Text), "'", "''") & "'")
                     If rs.Read Then
-                        tmpday = rs("f_코드")
+                        sCode = rs("f_코드")
                     Else
-                        tmpday = "i0"
+                        sCode = "i0"
                     End If
                     rs.Close()
 
@@ -121,11 +121,11 @@ Partial Public Class frmFind
 
                         If chk이전까지.Checked = True Then
                             ssday = dtp이전까지.Value.Year & Format(dtp이전까지.Value.Month, "00") & Format(dtp이전까지.Value.Day, "00")
-                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 <= '" & ssday & "' and f_완료 <> '0' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
+                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 <= '" & ssday & "' and f_완료 <> '0' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
                         Else
                             ssday = dtpFindFirst.Value.Year & Format(dtpFindFirst.Value.Month, "00") & Format(dtpFindFirst.Value.Day, "00")
                             seday = dtpFindLast.Value.Year & Format(dtpFindLast.Value.Month, "00") & Format(dtpFindLast.Value.Day, "00")
-                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_완료 <> '0' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
+                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_완료 <> '0' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
                         End If
 
 
@@ -133,32 +133,32 @@ Partial Public Class frmFind
 
                         If chk이전까지.Checked = True Then
                             ssday = dtp이전까지.Value.Year & Format(dtp이전까지.Value.Month, "00") & Format(dtp이전까지.Value.Day, "00")
-                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 <= '" & ssday & "' and f_완료 = '0' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
+                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 <= '" & ssday & "' and f_완료 = '0' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
                         Else
                             ssday = dtpFindFirst.Value.Year & Format(dtpFindFirst.Value.Month, "00") & Format(dtpFindFirst.Value.Day, "00")
                             seday = dtpFindLast.Value.Year & Format(dtpFindLast.Value.Month, "00") & Format(dtpFindLast.Value.Day, "00")
-                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_완료 = '0' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
+                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_완료 = '0' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
                         End If
                     Else
 
                         If chk전체검색.Checked = True Then
                             If strFind3 <> "" Then
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind3, "'", "''") & "%' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind3, "'", "''") & "%' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
                             ElseIf strFind2 <> "" Then
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
                             Else
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
                             End If
 
                         Else
                             ssday = dtpFindFirst.Value.Year & Format(dtpFindFirst.Value.Month, "00") & Format(dtpFindFirst.Value.Day, "00")
                             seday = dtpFindLast.Value.Year & Format(dtpFindLast.Value.Month, "00") & Format(dtpFindLast.Value.Day, "00")
                             If strFind3 <> "" Then
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind3, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind3, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
                             ElseIf strFind2 <> "" Then
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
                             Else
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_년월일, f_시분초")
                             End If
                         End If
                     End If
@@ -221,9 +221,9 @@ Partial Public Class frmFind
                     If Db_Open_Plag = False Then DbOpen()
                     rs = db.ExecuteReader("select f_코드 from T_Categori where f_소속 = '일정' and f_이름 = '" & Replace(Trim(cmb일정카테고리.Text), "'", "''") & "'")
                     If rs.Read Then
-                        tmpday = rs("f_코드")
+                        sCode = rs("f_코드")
                     Else
-                        tmpday = "i0"
+                        sCode = "i0"
                     End If
                     rs.Close()
 
@@ -231,11 +231,11 @@ Partial Public Class frmFind
 
                         If chk이전까지.Checked = True Then
                             ssday = dtp이전까지.Value.Year & Format(dtp이전까지.Value.Month, "00") & Format(dtp이전까지.Value.Day, "00")
-                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 <= '" & ssday & "' and f_완료 <> '0' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
+                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 <= '" & ssday & "' and f_완료 <> '0' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
                         Else
                             ssday = dtpFindFirst.Value.Year & Format(dtpFindFirst.Value.Month, "00") & Format(dtpFindFirst.Value.Day, "00")
                             seday = dtpFindLast.Value.Year & Format(dtpFindLast.Value.Month, "00") & Format(dtpFindLast.Value.Day, "00")
-                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_완료 <> '0' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
+                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_완료 <> '0' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
                         End If
 
 
@@ -243,11 +243,11 @@ Partial Public Class frmFind
 
                         If chk이전까지.Checked = True Then
                             ssday = dtp이전까지.Value.Year & Format(dtp이전까지.Value.Month, "00") & Format(dtp이전까지.Value.Day, "00")
-                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 <= '" & ssday & "' and f_완료 = '0' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
+                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 <= '" & ssday & "' and f_완료 = '0' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
                         Else
                             ssday = dtpFindFirst.Value.Year & Format(dtpFindFirst.Value.Month, "00") & Format(dtpFindFirst.Value.Day, "00")
                             seday = dtpFindLast.Value.Year & Format(dtpFindLast.Value.Month, "00") & Format(dtpFindLast.Value.Day, "00")
-                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_완료 = '0' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
+                            rs = db.ExecuteReader("Select * from T_Task where f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_완료 = '0' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
                         End If
 
 
@@ -255,22 +255,22 @@ Partial Public Class frmFind
 
                         If chk전체검색.Checked = True Then
                             If strFind3 <> "" Then
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind3, "'", "''") & "%' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind3, "'", "''") & "%' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
                             ElseIf strFind2 <> "" Then
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
                             Else
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
                             End If
 
                         Else
                             ssday = dtpFindFirst.Value.Year & Format(dtpFindFirst.Value.Month, "00") & Format(dtpFindFirst.Value.Day, "00")
                             seday = dtpFindLast.Value.Year & Format(dtpFindLast.Value.Month, "00") & Format(dtpFindLast.Value.Day, "00")
                             If strFind3 <> "" Then
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind3, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind3, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
                             ElseIf strFind2 <> "" Then
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_일정내용 like '%" & Replace(strFind2, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
                             Else
-                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & tmpday & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
+                                rs = db.ExecuteReader("Select * from T_Task where f_일정내용 like '%" & Replace(strFind1, "'", "''") & "%' and f_년월일 >= '" & ssday & "' and f_년월일 <= '" & seday & "' and f_카테고리 = '" & sCode & "' and f_삭제여부 = '0' order by f_연결문자, f_년월일, f_시분초")
                             End If
                         End If
                     End If
@@ -385,7 +385,7 @@ Partial Public Class frmFind
                     End If
 
                     '참여자 처리
-                    sallday = ""
+                    s참여자 = ""
 
                     If Trim(rs("f_인명참여여부")) = "1" Then
                         ' Both sides of this comparison are text made by str. VB's Str puts a
@@ -398,9 +398,9 @@ Partial Public Class frmFind
                             ' the T_TaskJuso row is shown, so removed contacts still appear.
                             rs3 = db.ExecuteReader3("select a.f_id, a.f_성명, b.f_이름 from T_Juso a, T_Categori b where str(a.f_id) = '" & Str(rs2("f_주소록코드")) & "' and a.f_삭제여부 = '0' and b.f_소속 = '주소록' and b.f_코드 =  a.f_그룹")
                             If rs3.Read Then
-                                sallday = sallday & rs3("f_성명") & ", " '참여자들..
+                                s참여자 = s참여자 & rs3("f_성명") & ", " '참여자들..
                             Else
-                                sallday = sallday & rs2("f_이름") & ", " '참여자들..
+                                s참여자 = s참여자 & rs2("f_이름") & ", " '참여자들..
                             End If
                             rs3.Close()
                         Loop
@@ -408,10 +408,10 @@ Partial Public Class frmFind
 
                         ' This strips the trailing ", " left by the loop. For example, "A, B, "
                         ' has length 6 and its character 5 is a comma, so the first 4 characters
-                        ' "A, B" remain. With no participant rows, sallday stays empty and the
+                        ' "A, B" remain. With no participant rows, s참여자 stays empty and the
                         ' check is skipped.
-                        If sallday.Length > 1 AndAlso Mid(sallday, sallday.Length - 1, 1) = "," Then
-                            sallday = Mid(sallday, 1, sallday.Length - 2)
+                        If s참여자.Length > 1 AndAlso Mid(s참여자, s참여자.Length - 1, 1) = "," Then
+                            s참여자 = Mid(s참여자, 1, s참여자.Length - 2)
                         End If
                     End If
 
@@ -421,7 +421,7 @@ Partial Public Class frmFind
                     ' sort key and the last-of-series flag. The sort key is "1_" followed by
                     ' yyyymmdd and f_시분초. A text sort on it therefore follows date and then time,
                     ' as long as both parts keep a fixed width.
-                    GrdFind.Rows.Add(rs("f_id"), "일정", sday, stime, hanname, stitle, sbell, sbells, schuldday, skradd, sallday, "1_" & rs("f_년월일") & rs("f_시분초"), sgro)
+                    GrdFind.Rows.Add(rs("f_id"), "일정", sday, stime, hanname, stitle, sbell, sbells, schuldday, skradd, s참여자, "1_" & rs("f_년월일") & rs("f_시분초"), sgro)
                     If schuldday = "Yes" Then
                         GrdFind.Rows(GrdFind.Rows.Count - 1).DefaultCellStyle.BackColor = Color.FromArgb("-2039584")
                     End If
@@ -507,28 +507,28 @@ Partial Public Class frmFind
                         End If
 
                         '참여자 처리
-                        sallday = ""
+                        s참여자 = ""
 
                         If Trim(rs("f_인명참여여부")) = "1" Then
                             rs2 = db.ExecuteReader("Select * from T_TaskJuso where str(f_일정코드) = '" & Str(rs("f_id")) & "' and f_구분 = '일정'")
                             Do While rs2.Read  '없을 수도 있기에 이렇게 처리한다.
                                 rs3 = db.ExecuteReader3("select a.f_id, a.f_성명, b.f_이름 from T_Juso a, T_Categori b where str(a.f_id) = '" & Str(rs2("f_주소록코드")) & "' and a.f_삭제여부 = '0' and b.f_소속 = '주소록' and b.f_코드 =  a.f_그룹")
                                 If rs3.Read Then
-                                    sallday = sallday & rs3("f_성명") & ", " '참여자들..
+                                    s참여자 = s참여자 & rs3("f_성명") & ", " '참여자들..
                                 Else
-                                    sallday = sallday & rs2("f_이름") & ", " '참여자들..
+                                    s참여자 = s참여자 & rs2("f_이름") & ", " '참여자들..
                                 End If
                                 rs3.Close()
                             Loop
                             rs2.Close()
 
-                            If sallday.Length > 1 AndAlso Mid(sallday, sallday.Length - 1, 1) = "," Then
-                                sallday = Mid(sallday, 1, sallday.Length - 2)
+                            If s참여자.Length > 1 AndAlso Mid(s참여자, s참여자.Length - 1, 1) = "," Then
+                                s참여자 = Mid(s참여자, 1, s참여자.Length - 2)
                             End If
                         End If
 
 
-                        GrdFind.Rows.Add(rs("f_id"), "일정", sday, stime, hanname, stitle, sbell, sbells, schuldday, skradd, sallday, "1_" & rs("f_년월일") & rs("f_시분초"), sgro)
+                        GrdFind.Rows.Add(rs("f_id"), "일정", sday, stime, hanname, stitle, sbell, sbells, schuldday, skradd, s참여자, "1_" & rs("f_년월일") & rs("f_시분초"), sgro)
                         If schuldday = "Yes" Then
                             GrdFind.Rows(GrdFind.Rows.Count - 1).DefaultCellStyle.BackColor = Color.FromArgb("-2039584")
                         End If
@@ -620,28 +620,28 @@ Partial Public Class frmFind
                             End If
 
                             '참여자 처리
-                            sallday = ""
+                            s참여자 = ""
 
                             If Trim(rs("f_인명참여여부")) = "1" Then
                                 rs2 = db.ExecuteReader("Select * from T_TaskJuso where str(f_일정코드) = '" & Str(rs("f_id")) & "' and f_구분 = '일정'")
                                 Do While rs2.Read  '없을 수도 있기에 이렇게 처리한다.
                                     rs3 = db.ExecuteReader3("select a.f_id, a.f_성명, b.f_이름 from T_Juso a, T_Categori b where str(a.f_id) = '" & Str(rs2("f_주소록코드")) & "' and a.f_삭제여부 = '0' and b.f_소속 = '주소록' and b.f_코드 =  a.f_그룹")
                                     If rs3.Read Then
-                                        sallday = sallday & rs3("f_성명") & ", " '참여자들..
+                                        s참여자 = s참여자 & rs3("f_성명") & ", " '참여자들..
                                     Else
-                                        sallday = sallday & rs2("f_이름") & ", " '참여자들..
+                                        s참여자 = s참여자 & rs2("f_이름") & ", " '참여자들..
                                     End If
                                     rs3.Close()
                                 Loop
                                 rs2.Close()
 
-                                If sallday.Length > 1 AndAlso Mid(sallday, sallday.Length - 1, 1) = "," Then
-                                    sallday = Mid(sallday, 1, sallday.Length - 2)
+                                If s참여자.Length > 1 AndAlso Mid(s참여자, s참여자.Length - 1, 1) = "," Then
+                                    s참여자 = Mid(s참여자, 1, s참여자.Length - 2)
                                 End If
                             End If
 
 
-                            GrdFind.Rows.Add(rs("f_id"), "일정", sday, stime, hanname, stitle, sbell, sbells, schuldday, skradd, sallday, "1_" & rs("f_년월일") & rs("f_시분초"), sgro)
+                            GrdFind.Rows.Add(rs("f_id"), "일정", sday, stime, hanname, stitle, sbell, sbells, schuldday, skradd, s참여자, "1_" & rs("f_년월일") & rs("f_시분초"), sgro)
                             If schuldday = "Yes" Then
                                 GrdFind.Rows(GrdFind.Rows.Count - 1).DefaultCellStyle.BackColor = Color.FromArgb("-2039584")
                             End If
