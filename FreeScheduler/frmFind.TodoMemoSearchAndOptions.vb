@@ -19,7 +19,7 @@ Partial Public Class frmFind
             Dim rs, rs2 As OleDbDataReader
             Dim strDeviceTime As String
             Dim strYoil As String
-            Dim Workname As String
+            Dim strCategoriCode As String
             Dim Deviceid As String
             Dim strStatus As String
             Dim strShortInfo As String
@@ -37,7 +37,7 @@ Partial Public Class frmFind
             strFilter = ""
             strEndDate = ""
             strBackColor = ""
-            Workname = ""
+            strCategoriCode = ""
             strStartDate = ""
 
             ' The connection is opened only when the flag shows it closed. Each search method
@@ -84,19 +84,19 @@ Partial Public Class frmFind
                 ' stored with that code.
                 rs = db.ExecuteReader("select f_코드 from T_Categori where f_소속 = '일정' and f_이름 = '" & Replace(Trim(cmb일정카테고리.Text), "'", "''") & "'")
                 If rs.Read = True Then
-                    Workname = rs.Item("f_코드")
+                    strCategoriCode = rs.Item("f_코드")
                 Else
-                    Workname = "i0"
+                    strCategoriCode = "i0"
                 End If
                 rs.Close()
 
                 If chk전체검색.Checked = True Then
                     If strFind3 <> "" Then
-                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_추진내용 like '%" & SqlText(strFind2) & "%' and f_추진내용 like '%" & SqlText(strFind3) & "%' and f_카테고리 = '" & Workname & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
+                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_추진내용 like '%" & SqlText(strFind2) & "%' and f_추진내용 like '%" & SqlText(strFind3) & "%' and f_카테고리 = '" & strCategoriCode & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
                     ElseIf strFind2 <> "" Then
-                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_추진내용 like '%" & SqlText(strFind2) & "%' and f_카테고리 = '" & Workname & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
+                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_추진내용 like '%" & SqlText(strFind2) & "%' and f_카테고리 = '" & strCategoriCode & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
                     Else
-                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_카테고리 = '" & Workname & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
+                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_카테고리 = '" & strCategoriCode & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
                     End If
                 Else
                     Dim FirstDate As String
@@ -106,11 +106,11 @@ Partial Public Class frmFind
                     EndDate = dtpFindLast.Value.Year & Format(dtpFindLast.Value.Month, "00") & Format(dtpFindLast.Value.Day, "00")
 
                     If strFind3 <> "" Then
-                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_추진내용 like '%" & SqlText(strFind2) & "%' and f_추진내용 like '%" & SqlText(strFind3) & "%' and f_시작일시 >= '" & FirstDate & "' and f_시작일시 <= '" & EndDate & "' and f_카테고리 = '" & Workname & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
+                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_추진내용 like '%" & SqlText(strFind2) & "%' and f_추진내용 like '%" & SqlText(strFind3) & "%' and f_시작일시 >= '" & FirstDate & "' and f_시작일시 <= '" & EndDate & "' and f_카테고리 = '" & strCategoriCode & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
                     ElseIf strFind2 <> "" Then
-                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_추진내용 like '%" & SqlText(strFind2) & "%' and f_시작일시 >= '" & FirstDate & "' and f_시작일시 <= '" & EndDate & "' and f_카테고리 = '" & Workname & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
+                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_추진내용 like '%" & SqlText(strFind2) & "%' and f_시작일시 >= '" & FirstDate & "' and f_시작일시 <= '" & EndDate & "' and f_카테고리 = '" & strCategoriCode & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
                     Else
-                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_시작일시 >= '" & FirstDate & "' and f_시작일시 <= '" & EndDate & "' and f_카테고리 = '" & Workname & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
+                        rs = db.ExecuteReader("Select * from T_TodoTask where f_추진내용 like '%" & SqlText(strFind1) & "%' and f_시작일시 >= '" & FirstDate & "' and f_시작일시 <= '" & EndDate & "' and f_카테고리 = '" & strCategoriCode & "' and f_삭제여부 = '0' order by f_시작일시, f_추진내용")
                     End If
                 End If
             End If
@@ -194,8 +194,8 @@ Partial Public Class frmFind
         Try
             Dim mrs As OleDbDataReader
             Dim DTNumString As String
-            Dim DTString As String
-            Dim STime As String
+            Dim strYoil As String
+            Dim strMemo As String
 
             If Db_Open_Plag = False Then DbOpen()
 
@@ -227,17 +227,17 @@ Partial Public Class frmFind
                 ' Unlike the task search, there is no empty-date check here. f_년월일 is taken to
                 ' hold at least eight characters.
                 DTNumString = Mid(mrs.Item("f_년월일"), 1, 4) & "." & Mid(mrs.Item("f_년월일"), 5, 2) & "." & Mid(mrs.Item("f_년월일"), 7, 2)
-                DTString = Yoil(Val(Mid(DTNumString, 1, 4)), Val(Mid(DTNumString, 6, 2)), Val(Mid(DTNumString, 9, 2)))
-                DTNumString = DTNumString & "(" & DTString & ")"
+                strYoil = Yoil(Val(Mid(DTNumString, 1, 4)), Val(Mid(DTNumString, 6, 2)), Val(Mid(DTNumString, 9, 2)))
+                DTNumString = DTNumString & "(" & strYoil & ")"
 
                 If Trim(ReadIni(IniFileName, "fsched", "bln통합검색내용한줄", "True")) = "True" Then
-                    STime = Replace(mrs.Item("f_일메모"), vbCr, " ")
-                    STime = Replace(STime, vbLf, " ")
+                    strMemo = Replace(mrs.Item("f_일메모"), vbCr, " ")
+                    strMemo = Replace(strMemo, vbLf, " ")
                 Else
-                    STime = mrs.Item("f_일메모")
+                    strMemo = mrs.Item("f_일메모")
                 End If
 
-                GrdFind.Rows.Add(mrs.Item("f_id"), "일메모", DTNumString, "", "", STime, "", "", "", "", "", "3_", "")
+                GrdFind.Rows.Add(mrs.Item("f_id"), "일메모", DTNumString, "", "", strMemo, "", "", "", "", "", "3_", "")
             Loop
             mrs.Close()
 
@@ -249,7 +249,7 @@ Partial Public Class frmFind
         Try
             Dim mrs As OleDbDataReader
             Dim DTNumString As String
-            Dim STime As String
+            Dim strMemo As String
             Dim strFirstDate As String
             Dim strEndDate As String
 
@@ -282,13 +282,13 @@ Partial Public Class frmFind
                 DTNumString = Mid(mrs.Item("f_년월"), 1, 4) & "." & Mid(mrs.Item("f_년월"), 5, 2)
 
                 If Trim(ReadIni(IniFileName, "fsched", "bln통합검색내용한줄", "True")) = "True" Then
-                    STime = Replace(mrs.Item("f_월메모"), vbCr, " ")
-                    STime = Replace(STime, vbLf, " ")
+                    strMemo = Replace(mrs.Item("f_월메모"), vbCr, " ")
+                    strMemo = Replace(strMemo, vbLf, " ")
                 Else
-                    STime = mrs.Item("f_월메모")
+                    strMemo = mrs.Item("f_월메모")
                 End If
 
-                GrdFind.Rows.Add(mrs.Item("f_id"), "월메모", DTNumString, "", "", STime, "", "", "", "", "", "4_", "")
+                GrdFind.Rows.Add(mrs.Item("f_id"), "월메모", DTNumString, "", "", strMemo, "", "", "", "", "", "4_", "")
             Loop
             mrs.Close()
 
