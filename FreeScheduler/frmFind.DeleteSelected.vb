@@ -10,7 +10,7 @@ Partial Public Class frmFind
     Private Sub Mnu검색삭제_Click(sender As Object, e As EventArgs) Handles Mnu검색삭제.Click
         Dim i, K As Integer
         Dim strTaskId, strTimeId As String
-        Dim intf_id As Short
+        Dim shtRow As Short
         Dim strTaskPstr, strTaskNewPstr As String
 
         Dim ListRowIndex As Integer
@@ -52,13 +52,13 @@ Partial Public Class frmFind
 
             If i_Count = 1 Then
                 strTaskId = Trim(GrdFind.Item(0, GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value)
-                intf_id = GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+                shtRow = GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)
                 ListRowIndex = GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)
                 If Trim(GrdFind.Item(1, GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일정" Then
                     ' Column 12 = "Y" marks the last occurrence of a repeating appointment, which
                     ' needs its own confirmation before anything else happens.
-                    If Trim(GrdFind.Item(12, intf_id).Value) = "Y" Then
-                        strTaskContent = Microsoft.VisualBasic.Left(GrdFind.Item(5, intf_id).Value, 20) & ControlChars.CrLf & ControlChars.CrLf _
+                    If Trim(GrdFind.Item(12, shtRow).Value) = "Y" Then
+                        strTaskContent = Microsoft.VisualBasic.Left(GrdFind.Item(5, shtRow).Value, 20) & ControlChars.CrLf & ControlChars.CrLf _
                                    & "선택한 위의 일정은 반복일정 중 마지막 일정입니다. ." & ControlChars.CrLf & ControlChars.CrLf _
                                    & "위의 일정을 휴지통에 버리겠습니까?"
                         Retvar = MsgBox(strTaskContent, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "삭제")
@@ -78,8 +78,8 @@ Partial Public Class frmFind
                         If Trim(tempdatareader("f_연결문자")) <> "" Then
                             strPlaceJoin = Trim(tempdatareader("f_연결문자"))
                             tempdatareader.Close()
-                            strTaskPStrText = Microsoft.VisualBasic.Left(GrdFind.Item(5, intf_id).Value, 20)     '삭제하려는 일정
-                            strTaskNewPstr = Trim(GrdFind.Item(2, intf_id).Value)    '삭제하려는 일정의 날짜
+                            strTaskPStrText = Microsoft.VisualBasic.Left(GrdFind.Item(5, shtRow).Value, 20)     '삭제하려는 일정
+                            strTaskNewPstr = Trim(GrdFind.Item(2, shtRow).Value)    '삭제하려는 일정의 날짜
                             Dim dateMove As Date
                             ' Reads characters 1-4, 6-7 and 9-10 of the grid date and skips
                             ' positions 5 and 8, so any single-character separator parses.
