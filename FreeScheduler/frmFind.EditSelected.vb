@@ -5,12 +5,12 @@ Partial Public Class frmFind
         Try
             Dim strFlag As String
             Dim STRPLAG As String
-            Dim strId As String
+            Dim strDate As String
             Dim curDate As Date
             Dim rs As OleDb.OleDbDataReader
 
-            Dim dblJob3 As String
-            Dim strID1 As String
+            Dim strTodoId As String
+            Dim strDate1 As String
             Dim curDate1 As Date
             Dim strMonth As String
             Dim curMonth As Date
@@ -51,10 +51,10 @@ Partial Public Class frmFind
                     Exit Sub
                 End If
 
-                strId = Trim(GrdFind.Item(2, iRowIndex).Value)
+                strDate = Trim(GrdFind.Item(2, iRowIndex).Value)
                 ' Characters 1–4 give the year, 6–7 the month and 9–10 the day; the separators at
                 ' positions 5 and 8 are skipped, so any separator works.
-                curDate = CDate(Mid(strId, 1, 4) & "-" & Mid(strId, 6, 2) & "-" & Mid(strId, 9, 2))
+                curDate = CDate(Mid(strDate, 1, 4) & "-" & Mid(strDate, 6, 2) & "-" & Mid(strDate, 9, 2))
 
                 ' The link value is compared as a string, so any value other than blank or "0"
                 ' that sorts after "0" opens the recurrence choice.
@@ -83,12 +83,12 @@ Partial Public Class frmFind
                 If GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected) = -1 Then
                     Exit Sub
                 End If
-                dblJob3 = Trim(GrdFind.Item(0, GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value)
-                frmTodoadd.ShowDialog(Me, True, dblJob3)
+                strTodoId = Trim(GrdFind.Item(0, GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value)
+                frmTodoadd.ShowDialog(Me, True, strTodoId)
             ElseIf Trim(GrdFind.Item(1, GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) = "일메모" Then
                 iRowIndex = GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)
-                strID1 = Trim(GrdFind.Item(2, iRowIndex).Value)
-                curDate1 = CDate(Mid(strID1, 1, 4) & "-" & Mid(strID1, 6, 2) & "-" & Mid(strID1, 9, 2))
+                strDate1 = Trim(GrdFind.Item(2, iRowIndex).Value)
+                curDate1 = CDate(Mid(strDate1, 1, 4) & "-" & Mid(strDate1, 6, 2) & "-" & Mid(strDate1, 9, 2))
                 ' One memo form serves both day and month memos, told apart by its caption, so an
                 ' open form in the other mode is only brought forward.
                 If frmDayMemo.Visible = True Then
