@@ -14,8 +14,8 @@ Partial Public Class frmJusoMain
         Dim StrGroupCode As String = "" '선택된 Cmb그룹명의 코드
         Dim i_selectRowCount As Integer
         Dim str_GroupName As String = "" '=f_그룹
-        Dim 읽은년도 As String
-        Dim str_so속 As String
+        Dim str기념일 As String
+        Dim str생일 As String
         Dim rd As System.Data.OleDb.OleDbDataReader
         Dim rd2 As System.Data.OleDb.OleDbDataReader
 
@@ -184,20 +184,20 @@ Partial Public Class frmJusoMain
             ' non-zero f_생일음력 adds "(-)", giving "1985.03.14(-)". A blank or whitespace-only value
             ' shows as empty.
             If Trim(rd("f_생일")) = "" Then
-                str_so속 = ""
+                str생일 = ""
             Else
-                ' str_so속 holds the formatted birthday and 읽은년도 holds the formatted anniversary.
+                ' str생일 holds the formatted birthday and str기념일 holds the formatted anniversary.
                 ' Both feed the grid columns that come after the e-mail column.
-                str_so속 = Mid(rd("f_생일"), 1, 4) & "." & _
+                str생일 = Mid(rd("f_생일"), 1, 4) & "." & _
                            Mid(rd("f_생일"), 5, 2) & "." & _
                            Mid(rd("f_생일"), 7, 2) & IIf(rd("f_생일음력") = 0, "", "(-)")
             End If
             ' Same yyyyMMdd layout and "(-)" lunar marker as the birthday, taken from f_기념일 and
             ' f_기념일음력.
             If Trim(rd("f_기념일")) = "" Then
-                읽은년도 = ""
+                str기념일 = ""
             Else
-                읽은년도 = Mid(rd("f_기념일"), 1, 4) & "." & _
+                str기념일 = Mid(rd("f_기념일"), 1, 4) & "." & _
                         Mid(rd("f_기념일"), 5, 2) & "." & _
                         Mid(rd("f_기념일"), 7, 2) & IIf(rd("f_기념일음력") = 0, "", "(-)")
             End If
@@ -215,7 +215,7 @@ Partial Public Class frmJusoMain
             GrdJuso.Rows.Add( _
                  rd!f_id, rd!f_성명, rd!f_휴대폰, _
                  rd!f_회사명, str_GroupName, rd!f_직책, rd!f_부서, rd!f_회사전화, rd!f_자택전화, rd!f_팩스, rd!f_홈페이지, rd!f_이메일, _
-                 str_so속, 읽은년도, rd!f_회사우편, rd!f_회사주소1, rd!f_회사주소2, rd!f_자택우편, rd!f_자택주소1, rd!f_자택주소2, _
+                 str생일, str기념일, rd!f_회사우편, rd!f_회사주소1, rd!f_회사주소2, rd!f_자택우편, rd!f_자택주소1, rd!f_자택주소2, _
                  rd!f_사용자1, rd!f_사용자2, rd!f_사용자3, rd!f_사용자4, rd!f_사용자5, rd!f_사용자6)
             GrdSelectChangeStop = False
         Loop
