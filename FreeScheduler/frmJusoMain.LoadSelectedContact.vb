@@ -9,16 +9,16 @@ Partial Public Class frmJusoMain
     Public Sub BonmunLoad()
 
         Dim stri As String
-        Dim selection As DataGridViewCellStyle
+        Dim oStyle_완료 As DataGridViewCellStyle
 
         Dim DR As OleDb.OleDbDataReader
         Dim DR2 As OleDb.OleDbDataReader
         Dim strMemo As String
 
-        Dim Old년월일 As String
-        Dim strProperty As String
+        Dim Old연결문자 As String
+        Dim str홀수줄배경색여부 As String
         Dim Fold As String
-        Dim str숨김 As String
+        Dim str홀수줄배경색 As String
 
         BonmunClear()
 
@@ -157,25 +157,25 @@ Partial Public Class frmJusoMain
 
             DR.Close()
 
-            Old년월일 = ""
+            Old연결문자 = ""
             ' With "0" defaults, alternating row colouring stays off when T_Option has no row.
-            str숨김 = "0"
-            strProperty = "0"
+            str홀수줄배경색 = "0"
+            str홀수줄배경색여부 = "0"
             DR2 = db.ExecuteReader2("Select f_홀수줄배경색,f_홀수줄배경색여부 from T_Option")
             If DR2.Read = True Then
-                strProperty = Trim(DR2("f_홀수줄배경색여부"))
-                str숨김 = Trim(DR2("f_홀수줄배경색"))
+                str홀수줄배경색여부 = Trim(DR2("f_홀수줄배경색여부"))
+                str홀수줄배경색 = Trim(DR2("f_홀수줄배경색"))
             End If
             DR2.Close()
 
-            selection = New DataGridViewCellStyle
+            oStyle_완료 = New DataGridViewCellStyle
 
             ' Only links marked as schedule entries are listed.
             DR = db.ExecuteReader("Select * from T_TaskJuso where str(f_주소록코드) = '" & Str(txtiMiD.Text) & "' and f_구분 = '일정'")
             Do Until DR.Read = False
-                If Trim(strProperty) = "1" Then
+                If Trim(str홀수줄배경색여부) = "1" Then
                     ' f_홀수줄배경색 holds an ARGB integer as text.
-                    grdiLjung.AlternatingRowsDefaultCellStyle.BackColor = Color.FromArgb(CInt(str숨김))
+                    grdiLjung.AlternatingRowsDefaultCellStyle.BackColor = Color.FromArgb(CInt(str홀수줄배경색))
                 Else
                     grdiLjung.AlternatingRowsDefaultCellStyle.BackColor = grdiLjung.BackgroundColor
                 End If
@@ -196,11 +196,11 @@ Partial Public Class frmJusoMain
                         End If
 
                         If Trim(DR2("f_완료")) <> "0" Then
-                            selection.Font = New Font(grdiLjung.Font, FontStyle.Strikeout)
+                            oStyle_완료.Font = New Font(grdiLjung.Font, FontStyle.Strikeout)
                             ' Rows.Count - 1 is the row just added. One shared style object is
                             ' assigned to every completed row, and it stays with the row when the
                             ' grid is sorted later.
-                            grdiLjung.Rows.Item(grdiLjung.Rows.Count - 1).DefaultCellStyle = selection
+                            grdiLjung.Rows.Item(grdiLjung.Rows.Count - 1).DefaultCellStyle = oStyle_완료
                         End If
                     End If
 
@@ -220,8 +220,8 @@ Partial Public Class frmJusoMain
                                 ' Only the most recently shown series key is remembered, and it is
                                 ' not reset between links, so consecutive links from one repeat
                                 ' series add just the first row.
-                                If Trim(DR2("f_연결문자")) <> Old년월일 Then
-                                    Old년월일 = Trim(DR2("f_연결문자"))
+                                If Trim(DR2("f_연결문자")) <> Old연결문자 Then
+                                    Old연결문자 = Trim(DR2("f_연결문자"))
                                     strMemo = Replace(DR2("f_일정내용"), Chr(13), " ")
                                     strMemo = Replace(strMemo, Chr(10), " ")
                                     grdiLjung.Rows.Add(DR2("f_id"), Mid(DR2("f_년월일"), 1, 4) & "." & Mid(DR2("f_년월일"), 5, 2) & "." & Mid(DR2("f_년월일"), 7, 2), strMemo, DR2("f_연결문자"))
@@ -234,16 +234,16 @@ Partial Public Class frmJusoMain
                             Else
                                 ' Only the most recently shown series key is remembered, so
                                 ' consecutive links from one series collapse to a single row.
-                                If Trim(DR2("f_연결문자")) <> Old년월일 Then
-                                    Old년월일 = Trim(DR2("f_연결문자"))
+                                If Trim(DR2("f_연결문자")) <> Old연결문자 Then
+                                    Old연결문자 = Trim(DR2("f_연결문자"))
                                     strMemo = DR2("f_일정내용")
                                     grdiLjung.Rows.Add(DR2("f_id"), Mid(DR2("f_년월일"), 1, 4) & "." & Mid(DR2("f_년월일"), 5, 2) & "." & Mid(DR2("f_년월일"), 7, 2), strMemo, DR2("f_연결문자"))
                                 End If
                             End If
                         End If
                         If Trim(DR2("f_완료")) <> "0" Then
-                            selection.Font = New Font(grdiLjung.Font, FontStyle.Strikeout)
-                            grdiLjung.Rows.Item(grdiLjung.Rows.Count - 1).DefaultCellStyle = selection
+                            oStyle_완료.Font = New Font(grdiLjung.Font, FontStyle.Strikeout)
+                            grdiLjung.Rows.Item(grdiLjung.Rows.Count - 1).DefaultCellStyle = oStyle_완료
                         End If
                     End If
 
