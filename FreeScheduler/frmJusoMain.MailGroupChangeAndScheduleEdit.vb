@@ -188,7 +188,7 @@ Partial Public Class frmJusoMain
         Dim intTopRows As Int16
         Dim intNoMailCnt As Int16
 
-        Dim strMailAdd As String
+        Dim strId As String
         Dim myData As Data.OleDb.OleDbDataReader
         Dim intSelItemCount As Int32
 
@@ -234,11 +234,11 @@ Partial Public Class frmJusoMain
                     strMail = ""
 
                     For appendCnt = 0 To intSelItemCount - 1
-                        strMailAdd = Trim(GrdJuso.Item(0, IntRows(appendCnt)).Value)
+                        strId = Trim(GrdJuso.Item(0, IntRows(appendCnt)).Value)
 
                         ' Both sides of the comparison go through str, so the id is matched as
                         ' text of the same kind rather than as a number.
-                        myData = db.ExecuteReader("Select f_이메일 from T_Juso where str(f_id) = '" & Str(strMailAdd) & "'")
+                        myData = db.ExecuteReader("Select f_이메일 from T_Juso where str(f_id) = '" & Str(strId) & "'")
                         If myData.Read Then
                             ' Only contacts whose record is found are counted. A selected id with
                             ' no record is neither mailed nor counted as missing.
