@@ -8,7 +8,7 @@ Partial Class frmDaily
         Try
 
             ' While this is True, setting DisplayIndex below does not save the order back.
-            ' ColumnDisplayIndexChanged exits at 213. Both the normal path and the error path
+            ' ColumnDisplayIndexChanged exits at its iM추진칼럼순서조정 check. Both the normal path and the error path
             ' reset it.
             iM추진칼럼순서조정 = True
 
@@ -24,7 +24,7 @@ Partial Class frmDaily
                 With Grd추진사항
                     ' The stored order is two-digit display indices, one pair per column starting
                     ' with column 0. Example: "0200..." puts column 0 at display position 2. It is
-                    ' written in this layout at 220-229, and only the first 18 characters are
+                    ' written in this layout by the Buf lines of the save below, and only the first 18 characters are
                     ' read.
                     .Columns(0).DisplayIndex = Val(Mid(rd("f_추진란표시순서"), 1, 2))
                     .Columns(1).DisplayIndex = Val(Mid(rd("f_추진란표시순서"), 3, 2))
@@ -159,7 +159,7 @@ Partial Class frmDaily
         Try
 
             ' Recorded before the queries run, so a repeated DateChanged for the same day exits at
-            ' 148.
+            ' its Str이전날짜 check.
             Str이전날짜 = MCalen.SelectionStart.Date
             Str달력이전시작날짜 = MCalen.GetDisplayRange(True).Start.Date
 
@@ -227,7 +227,7 @@ Partial Class frmDaily
             Buf = Buf + Format(Grd추진사항.Columns(8).DisplayIndex, "00")
             Buf = Buf & "101112131415161718192021222324252627"
 
-            ' There is no WHERE clause, so every T_Option row gets the same order. The read at 37
+            ' There is no WHERE clause, so every T_Option row gets the same order. Grd추진칼럼순서조정's read
             ' uses the first row returned.
             strupdate = "Update T_Option set " & _
                          "f_추진란표시순서 = '" & Buf & "'"
@@ -268,8 +268,8 @@ Partial Class frmDaily
     End Sub
 
     ''' <summary>
-    ''' Runs only after a header drag sets Grd할일헤더클릭. The flag is cleared at 294, so the width
-    ''' changes made below re-enter here and exit at 271. The visible columns are stretched or
+    ''' Runs only after a header drag sets Grd할일헤더클릭. The flag is cleared before any width is set, so the width
+    ''' changes made below re-enter here and exit at the Grd할일헤더클릭 check. The visible columns are stretched or
     ''' shrunk through the rightmost one so their total matches the grid width.
     ''' </summary>
     Private Sub Grd할일_ColumnWidthChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles Grd할일.ColumnWidthChanged
@@ -383,8 +383,8 @@ Partial Class frmDaily
 
             ToDb = "0"
 
-            ' Str converts iMid to a number first, so a non-numeric id throws and is reported at
-            ' 405. Deleted tasks are excluded. If no row matches, no dialog opens.
+            ' Str converts iMid to a number first, so a non-numeric id throws and is reported by
+            ' the Catch below. Deleted tasks are excluded. If no row matches, no dialog opens.
             rd = db.ExecuteReader("Select f_연결문자 from T_Task where str(f_id) = '" & Str(iMid) & "'" & " and f_삭제여부 = '0'")
 
             If rd.Read Then

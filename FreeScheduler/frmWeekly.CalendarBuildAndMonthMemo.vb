@@ -187,20 +187,20 @@ Partial Public Class frmWeekly
 
     End Sub
 
-    Private Sub Grd초기화(ByVal ctrl3 As DataGridView)
+    Private Sub Grd초기화(ByVal GrdDay As DataGridView)
 
         Try
             ' Clearing the columns and setting ColumnCount builds six fresh columns each time.
             ' Only column 1 is visible, and it fills the grid width.
-            ctrl3.Rows.Clear()
-            ctrl3.Columns.Clear()
-            ctrl3.ColumnCount = 6
+            GrdDay.Rows.Clear()
+            GrdDay.Columns.Clear()
+            GrdDay.ColumnCount = 6
 
 
             Me.ToolTip1.ToolTipTitle = ""
-            ToolTip1.SetToolTip(ctrl3, "")
+            ToolTip1.SetToolTip(GrdDay, "")
 
-            With ctrl3
+            With GrdDay
                 .EditMode = DataGridViewEditMode.EditOnEnter
                 .AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.DisplayedCellsExceptHeaders
                 .GridColor = System.Drawing.SystemColors.ActiveBorder

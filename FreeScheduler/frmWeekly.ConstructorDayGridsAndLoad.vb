@@ -4,7 +4,7 @@ Partial Public Class frmWeekly
     Dim iM일요일배경색 As String = ""
     Dim iM평일배경색 As String = ""
     Dim bln삭제중 As Boolean = False
-    Dim str다른달날짜선택 As Boolean = False
+    Dim bln다른달날짜선택 As Boolean = False
 
     Dim MytableLayoutPanel As New TableLayoutPanel
 
