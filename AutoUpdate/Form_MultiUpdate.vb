@@ -103,6 +103,7 @@ Public Class Form_MultiUpdate
                 isBusy = True
             Catch
                 lsvFileList.Items(strFileList(intFileNo)).SubItems(3).Text = "전송실패"
+                btnUpdate.Enabled = True
             End Try
         End If
     End Sub
@@ -124,6 +125,7 @@ Public Class Form_MultiUpdate
 
         Else
             lsvFileList.Items(strFileList(intFileNo)).SubItems(3).Text = "전송실패"
+            btnUpdate.Enabled = True
         End If
     End Sub
 
