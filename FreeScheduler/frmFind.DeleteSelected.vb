@@ -49,6 +49,10 @@ Partial Public Class frmFind
             End If
 
             i_Count = GrdFind.Rows.GetRowCount(DataGridViewElementStates.Selected)
+            If i_Count = 0 Then
+                MsgBox("삭제할 선택된 일정이 없습니다.")
+                Exit Sub
+            End If
 
             If i_Count = 1 Then
                 strTaskId = Trim(GrdFind.Item(0, GrdFind.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value)
