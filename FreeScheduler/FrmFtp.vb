@@ -124,8 +124,9 @@ Public Class frmFtp
         pgbCurrentFile.Maximum = 100
         pgbCurrentFile.Value = 0
 
+        Dim strm As Stream = Nothing
         Try
-            Dim strm As Stream = reqFTP.GetRequestStream()
+            strm = reqFTP.GetRequestStream()
             contentLen = fs.Read(buff, 0, buffLength)
             Do While contentLen <> 0
                 strm.Write(buff, 0, contentLen)
@@ -152,6 +153,13 @@ Public Class frmFtp
             btnCancel.Enabled = True
             Me.Cursor = Cursors.Default
             lbl상태.Text = "자료파일 업로드 실패!"
+            fs.Close()
+            If strm IsNot Nothing Then
+                Try
+                    strm.Close()
+                Catch
+                End Try
+            End If
             System.Windows.Forms.MessageBox.Show("다음 오류로 인해 정상적으로 파일을 업로드 하지 못했습니다." + ControlChars.NewLine + "설정값과 인터넷 연결 여부를 체크해보세요." + ControlChars.NewLine + ControlChars.NewLine + ex.ToString, "파일 업로드 오류", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
@@ -317,6 +325,12 @@ Public Class frmFtp
                 Me.Cursor = Cursors.Default
                 lbl상태.Text = "자료파일 다운로드 실패!"
                 MsgBox(ex.Message)
+                If fs IsNot Nothing Then fs.Close()
+                Try
+                    If resstm IsNot Nothing Then resstm.Close()
+                    If myftpresponse IsNot Nothing Then myftpresponse.Close()
+                Catch
+                End Try
             End Try
         Catch ex As System.Exception
             btnSave.Enabled = True
