@@ -22,14 +22,18 @@ Partial Public Class frmJusoMain
     ''' </summary>
     Private Sub sub위치조정(ByVal ctlLabel As Label, ByVal ctlCtrl As Control, ByVal iMPos As String)
         Try
-            ' Both are made visible first so a control hidden by an earlier layout comes back. The
-            ' address handler then hides whichever address set is not chosen, and "숨김" hides last,
-            ' so the order matters.
+            ' Both are made visible first so a control hidden by an earlier layout comes back. This
+            ' pair is then hidden if it belongs to the address set that is not chosen, and "숨김"
+            ' hides last, so the order matters.
             ctlLabel.Visible = True : ctlCtrl.Visible = True
-            rbtn자택주소_CheckedChanged(Nothing, Nothing) '해당되는 옵션을 선택여부에 따라 숨기기
+            If rbtn자택주소.Checked = True Then '해당되는 옵션을 선택여부에 따라 숨기기
+                If ctlCtrl Is txt회사우편 OrElse ctlCtrl Is txt회사주소1 OrElse ctlCtrl Is txt회사주소2 Then ctlLabel.Visible = False : ctlCtrl.Visible = False
+            Else
+                If ctlCtrl Is txt자택우편 OrElse ctlCtrl Is txt자택주소1 OrElse ctlCtrl Is txt자택주소2 Then ctlLabel.Visible = False : ctlCtrl.Visible = False
+            End If
             Select Case iMPos
                 Case "숨김"
-                    ctlLabel.Visible = False : ctlCtrl.Visible = False
+                    ctlLabel.Visible = False : ctlCtrl.Visible = False : Exit Sub
                 Case "1-1"
                     ctlLabel.Top = 8 : ctlCtrl.Top = 8 : ctlLabel.Left = 6 : ctlCtrl.Left = 78
                 Case "2-1"
@@ -88,10 +92,12 @@ Partial Public Class frmJusoMain
                     ctlLabel.Top = 392 : ctlCtrl.Top = 392 : ctlLabel.Left = 6 : ctlCtrl.Left = 78
                 Case "17-2"
                     ctlLabel.Top = 392 : ctlCtrl.Top = 392 : ctlLabel.Left = 244 : ctlCtrl.Left = 316
+                Case Else
+                    Exit Sub
             End Select
             ' The label of a second address line is raised one row step (24 px). With "9-1" the
-            ' control stays at 200 and the label moves to 176. This runs after the Select, so it
-            ' applies to every position string.
+            ' control stays at 200 and the label moves to 176. This runs only for the listed
+            ' positions, so a repeated layout does not move the label again.
             If ctlCtrl.Name = "txt회사주소2" Or ctlCtrl.Name = "txt자택주소2" Then
                 ctlLabel.Top = ctlLabel.Top - 24
             End If
@@ -188,12 +194,13 @@ Partial Public Class frmJusoMain
             ' The honorific list is rebuilt from distinct values on non-deleted contacts. Values
             ' that are blank after trimming are skipped, and any error leaves the list empty after
             ' the clear above.
-            Dim rs As OleDbDataReader = mdl1.db.ExecuteReader("Select distinct f_라벨인쇄존칭 from T_Juso where f_삭제여부 = '0' order by f_라벨인쇄존칭")
-            While rs.Read()
-                If Trim(rs("f_라벨인쇄존칭")) <> "" Then
-                    cmb라벨존칭.Items.Add(rs("f_라벨인쇄존칭"))
-                End If
-            End While : rs.Close()
+            Using rs As OleDbDataReader = mdl1.db.ExecuteReader("Select distinct f_라벨인쇄존칭 from T_Juso where f_삭제여부 = '0' order by f_라벨인쇄존칭")
+                While rs.Read()
+                    If Trim(rs("f_라벨인쇄존칭")) <> "" Then
+                        cmb라벨존칭.Items.Add(rs("f_라벨인쇄존칭"))
+                    End If
+                End While : rs.Close()
+            End Using
         Catch ex As Exception
 
         End Try
