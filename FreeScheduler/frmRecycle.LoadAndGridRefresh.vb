@@ -193,10 +193,17 @@ Partial Public Class frmRecycle
             Dim rdr As OleDb.OleDbDataReader = db.ExecuteReader2("Select f_홀수줄배경색, f_홀수줄배경색여부 from T_Option")
             ' Only the first T_Option row is read. With no row, the previous alternating color
             ' stays.
-            If rdr.Read() Then
-                GrdRecycle.AlternatingRowsDefaultCellStyle.BackColor = Color.FromArgb(CInt(rdr!f_홀수줄배경색))
-            End If
-            rdr.Close()
+            Try
+                If rdr.Read() Then
+                    If CBool(rdr!f_홀수줄배경색여부) Then
+                        GrdRecycle.AlternatingRowsDefaultCellStyle.BackColor = Color.FromArgb(CInt(rdr!f_홀수줄배경색))
+                    Else
+                        GrdRecycle.AlternatingRowsDefaultCellStyle.BackColor = Color.Empty
+                    End If
+                End If
+            Finally
+                rdr.Close()
+            End Try
 
             GrdRecycle.Rows.Clear()
             GrdRecycle.Columns.Clear()
