@@ -50,8 +50,11 @@ Public Class clsColorCombo
             g.FillRectangle(myBrush1, Rect2)
 
             e.Graphics.DrawRectangle(p, Rect)
+            myBrush1.Dispose()
+            myFont.Dispose()
 
         End If
+        p.Dispose()
     End Sub
 
     ''' <summary>
