@@ -72,15 +72,19 @@ Public Class frmAbout
             ' Lets the static text paint before the download, which blocks the UI thread.
             Application.DoEvents()
             If My.Computer.Network.IsAvailable Then
-                strUpdateTXT = client.DownloadString("http://www.homepage.example/fshuwon.txt")
-                ' Fetched text is appended only when its first three characters match the expected
-                ' marker, so an unrelated page is not shown.
-                If Mid(strUpdateTXT, 1, 3) = "이영희" Then
-                    txt안내.Text = txt안내.Text & vbCrLf & strUpdateTXT
-                End If
+                Try
+                    strUpdateTXT = client.DownloadString("http://www.homepage.example/fshuwon.txt")
+                    ' Fetched text is appended only when its first three characters match the expected
+                    ' marker, so an unrelated page is not shown.
+                    If Mid(strUpdateTXT, 1, 3) = "이영희" Then
+                        txt안내.Text = txt안내.Text & vbCrLf & strUpdateTXT
+                    End If
+                Catch ex As WebException
+                    ' The static text alone is shown when the server cannot be reached.
+                End Try
             End If
 
-            txt후원.SelectionStart = 0
+            txt안내.SelectionStart = 0
         End If
         btn확인.Focus()
     End Sub
