@@ -452,7 +452,9 @@ Public Class frmAlarm
                     ' Every row is postponed from the current time, not from its own alarm time.
                     str알람시간 = fun알람시간계산(int알람분)
                     sel_id = grdAlarm.Item(0, int첫줄).Value
-                    If grdAlarm.Item(5, int첫줄).Value = "일정" Then
+                    If Not grdAlarm.Rows(int첫줄).Selected Then
+                        int첫줄 = int첫줄 + 1
+                    ElseIf grdAlarm.Item(5, int첫줄).Value = "일정" Then
                         Dim 실행sql As String
                         Dim aff_count As Integer
 
@@ -531,10 +533,14 @@ Public Class frmAlarm
             ElseIf iRowCount > 1 Then
                 Dim i As Int16
                 Dim int첫줄 As Int16 = grdAlarm.Rows.GetFirstRow(DataGridViewElementStates.Selected)
-                ' Removes at the first selected index once for each row in the first-to-last span.
+                ' Walks the first-to-last span and removes only the selected rows.
                 ' Each removal moves the next row up into that index.
                 For i = int첫줄 To grdAlarm.Rows.GetLastRow(DataGridViewElementStates.Selected)
-                    grdAlarm.Rows.RemoveAt(int첫줄)
+                    If grdAlarm.Rows(int첫줄).Selected Then
+                        grdAlarm.Rows.RemoveAt(int첫줄)
+                    Else
+                        int첫줄 = int첫줄 + 1
+                    End If
                 Next
             End If
 
