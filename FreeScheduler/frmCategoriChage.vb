@@ -176,7 +176,7 @@ Public Class frmCategoriChage
                     strSql = "Update T_Task set f_카테고리 = '" & Replace(Trim(GrdCategori.Item(1, GrdCategori.CurrentRow.Index).Value), "'", "''") & "'where str(f_id) = '" & Str(strMid) & "'"
                     imsi = db.ExecuteNonQuery(strSql)
                 Else
-                    If Trim(strCate) <> Trim(GrdCategori.Item(0, GrdCategori.CurrentRow.Index).Value) Then
+                    If Trim(strCate) <> Trim(GrdCategori.Item(1, GrdCategori.CurrentRow.Index).Value) Then
                         strSql = "Update T_Task set f_카테고리 = '" & Replace(Trim(GrdCategori.Item(1, GrdCategori.CurrentRow.Index).Value), "'", "''") & "'where f_연결문자 = '" & Replace(strYunGuan, "'", "''") & "'"
                         imsi = db.ExecuteNonQuery(strSql)
                     End If
