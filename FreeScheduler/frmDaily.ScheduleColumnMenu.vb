@@ -310,12 +310,12 @@ Partial Class frmDaily
                 tmp(intDrawPos, 1) = Trim(Str(CSng(tmp(intDrawPos, 1)) + CSng(tmp(oldcol, 1))))
 
 
-                ' The sum still counts the hidden column's leftover entry. Whatever differs from
+                ' The sum skips the hidden column's leftover entry. Whatever differs from
                 ' 100 goes to column 5.
                 sngtotal = 0
                 For intPos = 0 To 15
                     If tmp(intPos, 0) = "" Then Exit For
-                    sngtotal += CSng(tmp(intPos, 1))
+                    If intPos <> oldcol Then sngtotal += CSng(tmp(intPos, 1))
                 Next intPos
                 sngtotal = 100 - sngtotal
                 tmp(intDrawPos, 1) = Trim(Str(Math.Round(CSng(tmp(intDrawPos, 1)) + sngtotal, 2)))
