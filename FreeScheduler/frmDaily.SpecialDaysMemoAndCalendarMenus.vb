@@ -267,7 +267,7 @@ Partial Class frmDaily
             j = Grd특기사항.Rows.GetLastRow(DataGridViewElementStates.Selected)
 
             For k = i To j
-                If VB.Trim(Grd특기사항.Item(6, k).Value) = "Y" Then    '완료란'
+                If Grd특기사항.Rows(k).Selected AndAlso VB.Trim(Grd특기사항.Item(6, k).Value) = "Y" Then    '완료란'
                     코드 = VB.Trim(Grd특기사항.Item(0, k).Value)
                     ' Repeating entries (column 5 "Y") are not marked here. The user is told to
                     ' complete them on their own day instead.
