@@ -120,11 +120,12 @@ Partial Class frmDaily
         SUB일정추진(e.Data.GetData(DataFormats.Text).ToString())
     End Sub
     Public Sub SUB일정추진(ByVal imText As String)
+        Dim reader As OleDb.OleDbDataReader = Nothing
         Try
             Dim yn As Short, start1 As String, start2 As String
             Dim sContents As String, sLink1 As String, sLink2 As String, sLink3 As String, sLink4 As String, sLink5 As String, sFlag As String, sEndDate As String, sPct As String
             Dim sCategory As String, sBold As String, sColor As String, sTimeC As String, sColorCh As String, sOrder As String, sLInkYn As String, sConCode As String
-            Dim reader As OleDb.OleDbDataReader, ssql As String, sCode1 As String, max As Integer
+            Dim ssql As String, sCode1 As String, max As Integer
             Dim n As Integer
 
             sContents = "" : sLInkYn = ""
@@ -175,15 +176,15 @@ Partial Class frmDaily
                 While reader.Read
                     yn = yn + 1
                     If yn = 1 Then
-                        sLink1 = IIf(IsDBNull(reader("f_링크")), "", Trim(reader("f_링크")))
+                        sLink1 = If(IsDBNull(reader("f_링크")), "", Trim(reader("f_링크")))
                     ElseIf yn = 2 Then
-                        sLink2 = IIf(IsDBNull(reader("f_링크")), "", Trim(reader("f_링크")))
+                        sLink2 = If(IsDBNull(reader("f_링크")), "", Trim(reader("f_링크")))
                     ElseIf yn = 3 Then
-                        sLink3 = IIf(IsDBNull(reader("f_링크")), "", Trim(reader("f_링크")))
+                        sLink3 = If(IsDBNull(reader("f_링크")), "", Trim(reader("f_링크")))
                     ElseIf yn = 4 Then
-                        sLink4 = IIf(IsDBNull(reader("f_링크")), "", Trim(reader("f_링크")))
+                        sLink4 = If(IsDBNull(reader("f_링크")), "", Trim(reader("f_링크")))
                     ElseIf yn = 5 Then
-                        sLink5 = IIf(IsDBNull(reader("f_링크")), "", Trim(reader("f_링크")))
+                        sLink5 = If(IsDBNull(reader("f_링크")), "", Trim(reader("f_링크")))
                     End If
                 End While
                 reader.Close()
@@ -244,6 +245,7 @@ Partial Class frmDaily
             frmMain.grd오늘알람조회()
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
             Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Me.Text)
         End Try
