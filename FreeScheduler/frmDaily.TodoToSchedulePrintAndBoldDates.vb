@@ -11,8 +11,8 @@ Partial Friend Class frmDaily
 #End Region
 
     Public Sub SUB추진일정(ByVal imText As String)
+        Dim imD_또Dr As OleDbDataReader = Nothing
         Try
-            Dim imD_또Dr As OleDbDataReader
             Dim ImQuery As String
             Dim ImInsertCnt As Integer
             Dim im링크카운트 As Int16
@@ -91,15 +91,15 @@ Partial Friend Class frmDaily
                 Do While imD_또Dr.Read
                     im링크카운트 = im링크카운트 + 1
                     If im링크카운트 = 1 Then
-                        imFstr링크1 = IIf(IsDBNull(imD_또Dr.Item("f_링크")) = True, "", Trim(imD_또Dr.Item("f_링크")))
+                        imFstr링크1 = If(IsDBNull(imD_또Dr.Item("f_링크")) = True, "", Trim(imD_또Dr.Item("f_링크")))
                     ElseIf im링크카운트 = 2 Then
-                        imFstr링크2 = IIf(IsDBNull(imD_또Dr.Item("f_링크")) = True, "", Trim(imD_또Dr.Item("f_링크")))
+                        imFstr링크2 = If(IsDBNull(imD_또Dr.Item("f_링크")) = True, "", Trim(imD_또Dr.Item("f_링크")))
                     ElseIf im링크카운트 = 3 Then
-                        imFstr링크3 = IIf(IsDBNull(imD_또Dr.Item("f_링크")) = True, "", Trim(imD_또Dr.Item("f_링크")))
+                        imFstr링크3 = If(IsDBNull(imD_또Dr.Item("f_링크")) = True, "", Trim(imD_또Dr.Item("f_링크")))
                     ElseIf im링크카운트 = 4 Then
-                        imFstr링크4 = IIf(IsDBNull(imD_또Dr.Item("f_링크")) = True, "", Trim(imD_또Dr.Item("f_링크")))
+                        imFstr링크4 = If(IsDBNull(imD_또Dr.Item("f_링크")) = True, "", Trim(imD_또Dr.Item("f_링크")))
                     ElseIf im링크카운트 = 5 Then
-                        imFstr링크5 = IIf(IsDBNull(imD_또Dr.Item("f_링크")) = True, "", Trim(imD_또Dr.Item("f_링크")))
+                        imFstr링크5 = If(IsDBNull(imD_또Dr.Item("f_링크")) = True, "", Trim(imD_또Dr.Item("f_링크")))
                     End If
                 Loop
                 imD_또Dr.Close()
@@ -178,6 +178,7 @@ Partial Friend Class frmDaily
 
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            If imD_또Dr IsNot Nothing AndAlso Not imD_또Dr.IsClosed Then imD_또Dr.Close()
             Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
