@@ -18,7 +18,7 @@ Partial Friend Class frmDaily
         Dim strSQL11 As String
         Dim li_ret As Integer
 
-        Dim reader As OleDbDataReader
+        Dim reader As OleDbDataReader = Nothing
         Dim vEveCount, vAftCount, vCount As Integer
 
         Try
@@ -327,6 +327,7 @@ Partial Friend Class frmDaily
             ' The cursor is reset here as well, because an error skips the reset at the end of the
             ' Try.
             Me.Cursor = Cursors.Default
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
         End Try
