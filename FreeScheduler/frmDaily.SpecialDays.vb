@@ -150,7 +150,7 @@ Partial Friend Class frmDaily
             ' together with the solar ones. When it is True, only solar entries are read, so a
             ' lunar entry never matches a day flagged this way.
             If WhenRepeatedMonthMustAbsentDay = False Then
-                RecordSet1 = db.ExecuteReader("select * from T_Holiday where (f_년월일 = '" & Ftmp_년월일 & "' and f_반복 = '0' and f_음력 = '0') or (f_년월일 = '" & Tmp_LunDate & "' and f_반복 = '0' and f_음력 = '1') and f_삭제여부 = '0' order by f_년월일")
+                RecordSet1 = db.ExecuteReader("select * from T_Holiday where ((f_년월일 = '" & Ftmp_년월일 & "' and f_반복 = '0' and f_음력 = '0') or (f_년월일 = '" & Tmp_LunDate & "' and f_반복 = '0' and f_음력 = '1')) and f_삭제여부 = '0' order by f_년월일")
                 Do While RecordSet1.Read
                     f_카테고리 = RecordSet1("f_카테고리")
                     f_구분 = "특기"
@@ -418,7 +418,7 @@ Partial Friend Class frmDaily
                             ' the next month. Any other error is shown, and the entry then goes on
                             ' with whatever tYear, tMonth and tDay hold.
                             If Err.Number = 5 Then
-                                MDate3 = CDate(Mid(RecordSet1("f_년월일"), 1, 4) & "-" & Mid(RecordSet1("f_년월일"), 5, 2) & "-" & Mid(RecordSet1("f_년월일"), 7, 2))
+                                MDate3 = CDate(Mid(RecordSet1("f_년월일"), 1, 4) & "-" & Mid(RecordSet1("f_년월일"), 5, 2) & "-" & "01")
                                 MDate3 = DateAdd(DateInterval.Month, 1, MDate3)
                                 t_Tmp_SolDate2 = Format(MDate3, "yyyy") & Format(MDate3, "MM") & Format(MDate3, "dd")
                                 ' The conversion of the stored date failed, so the 1st of the
@@ -512,7 +512,7 @@ Readnextrecord1:
                 ' example, today 1120 and end 0610 match 1201 and 0305 but not 0701.
                 If Mid(Tmp_LunDate, 5, 2) > Mid(Ftmp_음력_년월일_BC, 5, 2) Then
 
-                    RecordSet1 = db.ExecuteReader("select * from T_Holiday where (mid(f_년월일,5,4) > '" & Mid(Tmp_LunDate, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(Ftmp_음력_년월일_BC, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') and f_삭제여부 = '0' order by f_년월일 asc")
+                    RecordSet1 = db.ExecuteReader("select * from T_Holiday where ((mid(f_년월일,5,4) > '" & Mid(Tmp_LunDate, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(Ftmp_음력_년월일_BC, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0')) and f_삭제여부 = '0' order by f_년월일 asc")
                 Else
                     RecordSet1 = db.ExecuteReader("select * from T_Holiday where mid(f_년월일,5,4) > '" & Mid(Tmp_LunDate, 5, 4) & "' and mid(f_년월일,5,4) <= '" & Mid(Ftmp_음력_년월일_BC, 5, 4) & "' and f_반복 = '1' and f_음력 = '1' and f_이전예고일 > '0' and f_삭제여부 = '0' order by f_년월일 asc")
                 End If
@@ -707,7 +707,7 @@ Readnextrecord2:
             ' Same wrap test for solar yearly entries. For example, selected 20241120 gives window
             ' end 20250608, so MMDD after 1120 OR up to 0608 match.
             If Mid(Ftmp_년월일, 5, 2) > Mid(Ftmp_년월일_BC, 5, 2) Then
-                RecordSet1 = db.ExecuteReader("select * from T_Holiday where (mid(f_년월일,5,4) > '" & Mid(Ftmp_년월일, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(Ftmp_년월일_BC, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') and f_삭제여부 = '0' order by f_년월일 asc")
+                RecordSet1 = db.ExecuteReader("select * from T_Holiday where ((mid(f_년월일,5,4) > '" & Mid(Ftmp_년월일, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0') or (mid(f_년월일,5,4) <= '" & Mid(Ftmp_년월일_BC, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0')) and f_삭제여부 = '0' order by f_년월일 asc")
             Else
                 RecordSet1 = db.ExecuteReader("select * from T_Holiday where mid(f_년월일,5,4) > '" & Mid(Ftmp_년월일, 5, 4) & "' and mid(f_년월일,5,4) <= '" & Mid(Ftmp_년월일_BC, 5, 4) & "' and f_반복 = '1' and f_음력 = '0' and f_이전예고일 > '0' and f_삭제여부 = '0' order by f_년월일 asc")
             End If
@@ -757,9 +757,9 @@ Readnextrecord2:
                             End If
                             Tmp_Period = DateDiff("d", MDate, MDate3)
                             If diff_date = 0 Then
-                                Grd특기사항.Rows.Add(RecordSet1("f_id"), 기념일뒤 & "예고 D-" & DateDiff("d", MDate, MDate3) & "] " & RecordSet1("f_특기내용"), "", "03" & Mid(MDate3, 1, 4) & Mid(RecordSet1("f_년월일"), 5, 4), Tmp_Period, "", "")
+                                Grd특기사항.Rows.Add(RecordSet1("f_id"), 기념일뒤 & "예고 D-" & DateDiff("d", MDate, MDate3) & "] " & RecordSet1("f_특기내용"), "", "03" & Format(MDate3, "yyyy") & Mid(RecordSet1("f_년월일"), 5, 4), Tmp_Period, "", "")
                             Else
-                                Grd특기사항.Rows.Add(RecordSet1("f_id"), 기념일뒤 & "예고 D-" & DateDiff("d", MDate, MDate3) & "] " & RecordSet1("f_특기내용") & " [" & diff_date & "주년" & "]", "", "03" & Mid(MDate3, 1, 4) & Mid(RecordSet1("f_년월일"), 5, 4), Tmp_Period, "", "")
+                                Grd특기사항.Rows.Add(RecordSet1("f_id"), 기념일뒤 & "예고 D-" & DateDiff("d", MDate, MDate3) & "] " & RecordSet1("f_특기내용") & " [" & diff_date & "주년" & "]", "", "03" & Format(MDate3, "yyyy") & Mid(RecordSet1("f_년월일"), 5, 4), Tmp_Period, "", "")
                             End If
 
                             Dim oStyle_일정 As System.Windows.Forms.DataGridViewCellStyle
