@@ -85,13 +85,13 @@ Partial Class frmDaily
 
         If iM폼완전실행이후 = False Then Exit Sub
 
+        Dim rs As OleDbDataReader = Nothing
         Try
 
             If Db_Open_Plag = False Then
                 DbOpen()
             End If
 
-            Dim rs As OleDbDataReader
             rs = db.ExecuteReader2("Select * from T_Columnwv where f_name = " & "'" & "특기" & "'")
 
             If rs.Read = True Then
@@ -114,6 +114,8 @@ Partial Class frmDaily
             If Err.Number <> 5 Then
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
             End If
+        Finally
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
         End Try
 
     End Sub
@@ -131,7 +133,8 @@ Partial Class frmDaily
         Dim late_DateTime As String
         Dim completion As String
         Dim Completion_Text As String
-        Dim rs As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing
+        Dim rs3 As OleDbDataReader = Nothing
         Dim Description As String
         Dim filtercheck As String = ""
         Dim 글자색여부 As String = ""
@@ -248,7 +251,6 @@ Partial Class frmDaily
             End If
 
 
-            Dim rs3 As OleDbDataReader
             If 완료제외포함 = True Then
                 ' yyyyMMdd strings sort like dates, so the text comparison keeps tasks completed
                 ' after the cutoff. Deleted tasks are excluded in both queries.
@@ -468,6 +470,9 @@ Partial Class frmDaily
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
+        Finally
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
+            If rs3 IsNot Nothing AndAlso Not rs3.IsClosed Then rs3.Close()
         End Try
 
     End Sub
