@@ -3,7 +3,7 @@ Partial Class frmDaily
 
     Private Sub Grd추진칼럼순서조정()
 
-        Dim rd As OleDb.OleDbDataReader
+        Dim rd As OleDb.OleDbDataReader = Nothing
 
         Try
 
@@ -46,6 +46,7 @@ Partial Class frmDaily
             End If
 
         Catch ex As Exception
+            If rd IsNot Nothing Then rd.Close()
             If iM추진칼럼순서조정 = True Then
                 iM추진칼럼순서조정 = False
             End If
@@ -57,9 +58,8 @@ Partial Class frmDaily
         If iM폼완전실행이후 = False Then Exit Sub
 
 
+        Dim rd As OleDb.OleDbDataReader = Nothing
         Try
-
-            Dim rd As OleDb.OleDbDataReader
 
             If Db_Open_Plag = False Then
                 DbOpen()
@@ -99,6 +99,7 @@ Partial Class frmDaily
 
 
         Catch ex As Exception
+            If rd IsNot Nothing Then rd.Close()
             If Err.Number <> 5 Then ' 폼클로즈중 처리
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
             End If
@@ -190,8 +191,8 @@ Partial Class frmDaily
         ' Sets how many months fit across and down. Example: panel 500 and month width 220 gives
         ' 2. MCalen_W and MCalen_H must be nonzero, because a zero gives Infinity and the
         ' conversion to Short throws.
-        BufWcnt = Math.Floor(PnlCalen.Width / MCalen_W)
-        BufHcnt = Math.Floor(PnlCalen.Height / MCalen_H)
+        BufWcnt = Math.Max(1.0, Math.Floor(PnlCalen.Width / MCalen_W))
+        BufHcnt = Math.Max(1.0, Math.Floor(PnlCalen.Height / MCalen_H))
 
         MCalen.CalendarDimensions = New Size(BufWcnt, BufHcnt)
         ' Centres the calendar block. Example: panel 500 and calendar 440 gives Left 30.
