@@ -507,7 +507,7 @@ Public Class frmDayMemo
             Dim SimpleData As OleDb.OleDbDataReader = db.ExecuteReader("Select f_id from T_Daymemo where f_년월일 = '" & tmpDateTime & "' and f_삭제여부 = '0'")
             If SimpleData.Read Then
                 SimpleData.Close()
-                strSql = "Update T_Daymemo set f_일메모 = '" & Replace(txtMemo.Text, "'", "''") & "'where f_년월일 = '" & tmpDateTime & "'"
+                strSql = "Update T_Daymemo set f_일메모 = '" & Replace(txtMemo.Text, "'", "''") & "'where f_년월일 = '" & tmpDateTime & "' and f_삭제여부 = '0'"
                 UpdateCont = db.ExecuteNonQuery(strSql)
             Else
                 SimpleData.Close()
@@ -590,7 +590,7 @@ Public Class frmDayMemo
             Dim SimpleData As OleDb.OleDbDataReader = db.ExecuteReader("Select f_id from T_Monthmemo where f_년월 = '" & tmpDateTime & "' and f_삭제여부 = '0'")
             If SimpleData.Read Then
                 SimpleData.Close()
-                strSql = "Update T_Monthmemo set f_월메모 = '" & Replace(txtMemo.Text, "'", "''") & "'where f_년월 = '" & tmpDateTime & "'"
+                strSql = "Update T_Monthmemo set f_월메모 = '" & Replace(txtMemo.Text, "'", "''") & "'where f_년월 = '" & tmpDateTime & "' and f_삭제여부 = '0'"
                 UpdateCont = db.ExecuteNonQuery(strSql)
             Else
                 SimpleData.Close()
@@ -688,7 +688,7 @@ Public Class frmDayMemo
                 DtpDayMemo.Value = New Date(Val(Mid(CStr(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value), 1, 4)), Val(Mid(CStr(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value), 5, 2)), 1)
             Else
                 ' Month mode keeps the picker's month and day and changes only the year.
-                dtpMonthMemo.Value = New Date(Val(Mid(CStr(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value), 1, 4)), dtpMonthMemo.Value.Month, dtpMonthMemo.Value.Day())
+                dtpMonthMemo.Value = dtpMonthMemo.Value.AddYears(Val(Mid(CStr(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value), 1, 4)) - dtpMonthMemo.Value.Year)
             End If
             bln그룹변경중 = False
         End If
@@ -711,7 +711,7 @@ Public Class frmDayMemo
                 ' every row belongs to the month already shown.
                 DtpDayMemo.Value = New Date(DtpDayMemo.Value.Year, Val(Mid(CStr(GrdGroup2(0, GrdGroup2.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value), 5, 2)), Val(Mid(CStr(GrdGroup2(0, GrdGroup2.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value), 7, 2)))
             Else
-                dtpMonthMemo.Value = New Date(dtpMonthMemo.Value.Year, Val(Mid(CStr(GrdGroup2(0, GrdGroup2.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value), 5, 2)), dtpMonthMemo.Value.Day())
+                dtpMonthMemo.Value = dtpMonthMemo.Value.AddMonths(Val(Mid(CStr(GrdGroup2(0, GrdGroup2.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value), 5, 2)) - dtpMonthMemo.Value.Month)
             End If
             bln그룹변경중 = False
         End If
@@ -913,7 +913,7 @@ Public Class frmDayMemo
                 ' Trash is a soft delete. f_삭제여부 gets the deletion time (yyyyMMddHHmmss) instead
                 ' of '0', which drops the row from every query here that filters on '0'.
                 vDelTime = Format(Now.Date(), "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
-                strSql = "Update T_Daymemo set f_삭제여부 = '" & vDelTime & "'where f_년월일 = '" & vDateTime & "'"
+                strSql = "Update T_Daymemo set f_삭제여부 = '" & vDelTime & "'where f_년월일 = '" & vDateTime & "' and f_삭제여부 = '0'"
                 UpdateCont = db.ExecuteNonQuery(strSql)
                 ' Clears the edit flag so a later close does not offer to save the discarded text.
                 MemoChange_Plag = False
