@@ -9,8 +9,6 @@ Public Class frmDbCompact
         Try
             Dim source As String = mdl1.DbFile_Path
             Dim dest1 As String = My.Application.Info.DirectoryPath & "\" & "zfs30909.mdb"
-            ' Works on a copy so the original stays intact until compaction succeeds.
-            System.IO.File.Copy(source, dest1, True)
             Dim dest2 As String = My.Application.Info.DirectoryPath & "\" & "yfs30909.mdb"
 
             Dim JE As New JRO.JetEngine
@@ -22,6 +20,12 @@ Public Class frmDbCompact
             Catch ex As Exception
 
             End Try
+
+            ' Works on a copy so the original stays intact until compaction succeeds.
+            System.IO.File.Copy(source, dest1, True)
+            If System.IO.File.Exists(dest2) Then
+                System.IO.File.Delete(dest2)
+            End If
 
             ' Compacts the copy into a second file; Engine Type 5 writes Jet 4.0 format. If this
             ' throws, the original file is never overwritten.
