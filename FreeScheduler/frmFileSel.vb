@@ -115,8 +115,8 @@ Public Class frmFileSel
                 Exit Sub
             End If
             ' Both connection strings point at the same file. The path sits inside single quotes.
-            m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-            m_strConn2 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+            m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path.Replace("'", "''") & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+            m_strConn2 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path.Replace("'", "''") & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
             frmMain.MMnu자료파일1.Checked = True
             frmMain.MainSijak()
         ElseIf ReadIni(IniFileName, "fsched", "fsDbPathStart", "") = "2" Then
@@ -126,8 +126,8 @@ Public Class frmFileSel
                 Exit Sub
             End If
             DbFile_Path = ReadIni(IniFileName, "fsched", "fsDbPath2", "").Replace(vbNullChar, "")
-            m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-            m_strConn2 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+            m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path.Replace("'", "''") & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+            m_strConn2 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path.Replace("'", "''") & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
             frmMain.MMnu자료파일2.Checked = True
             frmMain.MainSijak()
         ElseIf ReadIni(IniFileName, "fsched", "fsDbPathStart", "") = "3" Then
@@ -137,8 +137,8 @@ Public Class frmFileSel
                 Exit Sub
             End If
             DbFile_Path = ReadIni(IniFileName, "fsched", "fsDbPath3", "").Replace(vbNullChar, "")
-            m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
-            m_strConn2 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+            m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path.Replace("'", "''") & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+            m_strConn2 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path.Replace("'", "''") & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
             frmMain.MMnu자료파일3.Checked = True
             frmMain.MainSijak()
         End If
