@@ -110,12 +110,14 @@ Partial Public Class frmFileTran
             ' later run against objCDb90 and so change only zfs90909.mdb, never the file the user
             ' picked.
             System.IO.File.Copy(DbPath, ip_filename, True)
+            Dim objCDb90 As clscdb = Nothing
+            Dim db90단일연결Plag As Boolean = False
 
             Try
 
                 Dim strDbCon90 As String = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=|DataDirectory|\zfs90909.mdb;Jet OLEDB:Database Password=YOUR_OLD_DB_PASSWORD; Mode=Share Deny None"
-                Dim objCDb90 As New clscdb(strDbCon90)
-                Dim db90단일연결Plag As Boolean = True
+                objCDb90 = New clscdb(strDbCon90)
+                db90단일연결Plag = True
 
                 Dim dr90 As OleDbDataReader
                 Dim dr30 As OleDbDataReader
@@ -140,6 +142,11 @@ Partial Public Class frmFileTran
                         ' Dates strictly between 20060801 and 20070325 belong to files not yet
                         ' upgraded to 2.82, and the import stops here.
                         If Val(dr90("db수정일자")) < 20070325 And Val(dr90("db수정일자")) > 20060801 Then
+                            objCDb30.Close()
+                            db30단일연결Plag = False
+                            If mdl1.Db_Open_Plag = False Then
+                                mdl1.DbOpen()
+                            End If
                             MsgBox("현재 가져오고자 하는 이전버전의 파일은 아직 2.82로 업그레이드 되지 않았습니다." & vbCrLf & vbCrLf & "2.82버전을 홈페이지에서 다운로드 받아 설치한 후 가져오고자 하는 파일을 2.82버전이 설치된 폴더에 덮어쓰고 2.82를 실행시키면 자동으로 업그레이드 됩니다." & vbCrLf & vbCrLf & "그 후에 다시 [이전버전 자료가져오기]를 실행하십시오.")
                             dr90.Close()
                             objCDb90.Close()
@@ -149,6 +156,11 @@ Partial Public Class frmFileTran
                         End If
 
                         If Trim(dr90("db수정일자")) = "20060801" Then
+                            objCDb30.Close()
+                            db30단일연결Plag = False
+                            If mdl1.Db_Open_Plag = False Then
+                                mdl1.DbOpen()
+                            End If
                             MsgBox("현재 가져오고자 하는 이전버전의 파일은 2.7버전의 파일입니다." & vbCrLf & vbCrLf & "[프리스케줄러 v2.7 -> 프리스케줄러 v3.0]을 선택한 후 재 시도하세요.")
                             dr90.Close()
                             objCDb90.Close()
@@ -161,6 +173,11 @@ Partial Public Class frmFileTran
                         ' numeric order, for example "20051201" < "20060801". An empty date also
                         ' sorts before it and is rejected as older than 2.7.
                         If Trim(dr90("db수정일자")) < "20060801" Then
+                            objCDb30.Close()
+                            db30단일연결Plag = False
+                            If mdl1.Db_Open_Plag = False Then
+                                mdl1.DbOpen()
+                            End If
                             MsgBox("현재 가져오고자 하는 이전버전의 파일은 v2.7 하위버전입니다." & vbCrLf & vbCrLf & "2.7버전을 홈페이지에서 다운로드 받아 설치한 후 이 파일을 2.7버전이 설치된 폴더에 덮어쓰고 2.7을 실행시키면 자동으로 업그레이드 됩니다." & vbCrLf & vbCrLf & "그 후에 다시 [이전버전 자료가져오기]를 실행해 [프리스케줄러 v2.7 -> 프리스케줄러 v3.0]을 선택한 후 재 시도하십시오.")
                             dr90.Close()
                             objCDb90.Close()
@@ -188,6 +205,11 @@ Partial Public Class frmFileTran
                         frmLogin.ShowDialog(Me, bl_password, "tray")
 
                         If blnPass_Plag = False Then
+                            objCDb30.Close()
+                            db30단일연결Plag = False
+                            If mdl1.Db_Open_Plag = False Then
+                                mdl1.DbOpen()
+                            End If
                             dr90.Close()
                             objCDb90.Close()
                             db90단일연결Plag = False
@@ -497,10 +519,26 @@ Partial Public Class frmFileTran
 
                     ' Null fields fall back to "20080101", "000000" and "내용없음", so every task row
                     ' gets a date, a time and some text.
-                    v8 = IIf(IsDBNull(dr90("db년월일")) = True, "20080101", Trim(dr90("db년월일")))
-                    v5 = IIf(IsDBNull(dr90("db시분초")) = True, "000000", Trim(dr90("db시분초")))
-                    v2 = IIf(IsDBNull(dr90("db일정내용")) = True, "내용없음", Trim(dr90("db일정내용")))
-                    현재문자 = IIf(IsDBNull(dr90("db연결문자")) = True, "", Trim(dr90("db연결문자")))
+                    If IsDBNull(dr90("db년월일")) = True Then
+                        v8 = "20080101"
+                    Else
+                        v8 = Trim(dr90("db년월일"))
+                    End If
+                    If IsDBNull(dr90("db시분초")) = True Then
+                        v5 = "000000"
+                    Else
+                        v5 = Trim(dr90("db시분초"))
+                    End If
+                    If IsDBNull(dr90("db일정내용")) = True Then
+                        v2 = "내용없음"
+                    Else
+                        v2 = Trim(dr90("db일정내용"))
+                    End If
+                    If IsDBNull(dr90("db연결문자")) = True Then
+                        현재문자 = ""
+                    Else
+                        현재문자 = Trim(dr90("db연결문자"))
+                    End If
 
                     If 현재문자 = 이전문자 Then
                         v3 = 임시문자
@@ -694,11 +732,11 @@ Partial Public Class frmFileTran
                     v8 = IIf(IsDBNull(dr90("db년월일")) = True, "", Trim(dr90("db년월일")))
                     v5 = "000000"
                     v2 = IIf(IsDBNull(dr90("db기념일제목")) = True, "", Trim(dr90("db기념일제목")))
-                    ' If the count query built from the raw title throws, the title is stored one
+                    ' If the count query built from the title throws, the title is stored one
                     ' character shorter. The same probe-and-trim is applied to the address-book
                     ' group name and to most contact fields below.
                     Try
-                        sql30 = "Select count(id) from T_Holiday where db기념일제목 = '" & v2 & "'"
+                        sql30 = "Select count(id) from T_Holiday where db기념일제목 = '" & v2.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
                     Catch ex As Exception
                         v2 = Strings.Left(v2, Len(v2) - 1)
@@ -1292,6 +1330,15 @@ Partial Public Class frmFileTran
 
                 Me.Cursor = Cursors.Default
 
+                If db90단일연결Plag = True Then
+                    objCDb90.Close()
+                    db90단일연결Plag = False
+                End If
+                If db30단일연결Plag = True Then
+                    objCDb30.Close()
+                    db30단일연결Plag = False
+                End If
+
                 ' On failure the live file has not been replaced yet, so reopening it restores the
                 ' state before the import. The partly written zfs30909.mdb is left behind and is
                 ' overwritten on the next run.
@@ -1304,6 +1351,9 @@ Partial Public Class frmFileTran
             End Try
 
         Catch ex As Exception
+            If mdl1.Db_Open_Plag = False Then
+                mdl1.DbOpen()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
