@@ -89,15 +89,15 @@ Partial Public Class frmFileTran
 
             db번역Dbc = New clsCdb(strProfile1) '틀설정된 레코드셋 초기화.
             db번역 = True '클래스 열기,닫기 식별기호.
-
-            str전환파일명 = Trim(txtFileName.Text)
-            str변경파일명 = My.Application.Info.DirectoryPath + "\zfs90909.mdb"
-            System.IO.File.Copy(str전환파일명, str변경파일명, True) '작업할 데이터 베이스로 카피한다(덮어씌우기옵션:true).
             '************************************************************************************
             ' 0.옵션테이블작업
             '************************************************************************************
 
             Try
+
+                str전환파일명 = Trim(txtFileName.Text)
+                str변경파일명 = My.Application.Info.DirectoryPath + "\zfs90909.mdb"
+                System.IO.File.Copy(str전환파일명, str변경파일명, True) '작업할 데이터 베이스로 카피한다(덮어씌우기옵션:true).
 
                 Dim strProfile2 As String = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=|DataDirectory|\zfs90909.mdb;Jet OLEDB:Database Password=<LEGACY_DB_PASSWORD>; Mode=Share Deny None"
 
@@ -112,6 +112,7 @@ Partial Public Class frmFileTran
                     If Trim(rsRecord1("db수정일자")) = "20070325" Then
                         MsgBox("현재 가져오고자 하는 이전버전의 파일은 2.82버전의 파일입니다." + vbCrLf + vbCrLf + _
                                "[프리스케줄러 v2.82 -> 프리스케줄러 v3.0]을 선택한 후 재 시도하세요.")
+                        If Db_Open_Plag = False Then DbOpen()
                         rsRecord1.Close()
                         db원본Dbc.Close()
                         db원본 = False '클래스 열기,닫기 식별기호.
@@ -123,6 +124,7 @@ Partial Public Class frmFileTran
                         MsgBox("현재 가져오고자 하는 이전버전의 파일은 아직 2.82로 업그레이드 되지 않았습니다." + vbCrLf + vbCrLf + _
                                "2.82버전을 홈페이지에서 다운로드 받아 설치한 후 가져오고자 하는 파일을 2.82버전이 설치된 폴더에 덮어쓰고 2.82를 실행시키면 자동으로 업그레이드 됩니다." + vbCrLf + vbCrLf + _
                                "그 후에 다시 [이전버전 자료가져오기]를 실행하십시오.")
+                        If Db_Open_Plag = False Then DbOpen()
                         rsRecord1.Close()
                         db원본Dbc.Close()
                         db원본 = False '클래스 열기,닫기 식별기호.
@@ -135,6 +137,7 @@ Partial Public Class frmFileTran
                         MsgBox("현재 가져오고자 하는 이전버전의 파일은 v2.7 하위버전입니다." + vbCrLf + vbCrLf + _
                                "2.7버전을 홈페이지에서 다운로드 받아 설치한 후 이 파일을 2.7버전이 설치된 폴더에 덮어쓰고 2.7을 실행시키면 자동으로 업그레이드 됩니다." + vbCrLf + vbCrLf + _
                                "그 후에 다시 [이전버전 자료가져오기]를 실행해 [프리스케줄러 v2.7 -> 프리스케줄러 v3.0]을 선택한 후 재 시도하십시오.")
+                        If Db_Open_Plag = False Then DbOpen()
                         rsRecord1.Close()
                         db원본Dbc.Close()
                         db원본 = False '클래스 열기,닫기 식별기호.
@@ -158,6 +161,7 @@ Partial Public Class frmFileTran
                         blnPass_Plag = False
                         frmLogin.ShowDialog(Me, strDeb비번, "tray") '비밀번호 팝업form을 로드한다.
                         If blnPass_Plag = False Then
+                            If Db_Open_Plag = False Then DbOpen()
                             rsRecord1.Close()
                             db원본Dbc.Close()
                             db원본 = False '클래스 열기,닫기 식별기호.
@@ -348,7 +352,7 @@ Partial Public Class frmFileTran
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_Daymemo order by db년월일")
                 Do While rsRecord1.Read()
 
-                    str순서 = IIf(IsDBNull(rsRecord1("db일메모")), "", Trim(rsRecord1("db일메모")))
+                    str순서 = IIf(IsDBNull(rsRecord1("db일메모")), "", Trim(rsRecord1("db일메모").ToString()))
 
                     str사용 = IIf(IsDBNull(rsRecord1("db년월일")), "", Trim(rsRecord1("db년월일")))
 
@@ -652,7 +656,7 @@ Partial Public Class frmFileTran
                     str일 = IIf(IsDBNull(rsRecord1("db기념일제목")), "", Trim(rsRecord1("db기념일제목")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Holiday where db기념일제목 = '" + str일 + "'"
+                        strItemRs = "Select count(id) from T_Holiday where db기념일제목 = '" + str일.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str일 = Strings.Left(str일, Len(str일) - 1)
@@ -739,7 +743,7 @@ Partial Public Class frmFileTran
                     End If
 
                     Try
-                        strItemRs = "Select count(id) from T_Group where db그룹이름 = '" + str일 + "'"
+                        strItemRs = "Select count(id) from T_Group where db그룹이름 = '" + str일.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str일 = Strings.Left(str일, Len(str일) - 1)
@@ -807,7 +811,7 @@ Partial Public Class frmFileTran
                     str일 = IIf(IsDBNull(rsRecord1("db성명")), "", Trim(rsRecord1("db성명")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str일 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str일.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str일 = Strings.Left(str일, Len(str일) - 1)
@@ -816,7 +820,7 @@ Partial Public Class frmFileTran
                     str월 = IIf(IsDBNull(rsRecord1("db직책")), "", Trim(rsRecord1("db직책")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str월 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str월.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str월 = Strings.Left(str월, Len(str월) - 1)
@@ -825,7 +829,7 @@ Partial Public Class frmFileTran
                     str화 = IIf(IsDBNull(rsRecord1("db회사")), "", Trim(rsRecord1("db회사")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str화 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str화.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str화 = Strings.Left(str화, Len(str화) - 1)
@@ -834,7 +838,7 @@ Partial Public Class frmFileTran
                     str수 = IIf(IsDBNull(rsRecord1("db회사전화")), "", Trim(rsRecord1("db회사전화")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str수 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str수.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str수 = Strings.Left(str수, Len(str수) - 1)
@@ -843,7 +847,7 @@ Partial Public Class frmFileTran
                     str목 = IIf(IsDBNull(rsRecord1("db자택전화")), "", Trim(rsRecord1("db자택전화")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str목 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str목.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str목 = Strings.Left(str목, Len(str목) - 1)
@@ -852,7 +856,7 @@ Partial Public Class frmFileTran
                     str금 = IIf(IsDBNull(rsRecord1("db휴대폰")), "", Trim(rsRecord1("db휴대폰")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str금 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str금.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str금 = Strings.Left(str금, Len(str금) - 1)
@@ -861,7 +865,7 @@ Partial Public Class frmFileTran
                     str토 = IIf(IsDBNull(rsRecord1("db팩스")), "", Trim(rsRecord1("db팩스")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str토 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str토.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str토 = Strings.Left(str토, Len(str토) - 1)
@@ -893,7 +897,7 @@ Partial Public Class frmFileTran
                     str회사우편 = IIf(IsDBNull(rsRecord1("db회사우편")), "", Trim(rsRecord1("db회사우편")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str회사우편 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str회사우편.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str회사우편 = Strings.Left(str회사우편, Len(str회사우편) - 1)
@@ -902,7 +906,7 @@ Partial Public Class frmFileTran
                     str회사주소1 = IIf(IsDBNull(rsRecord1("db회사주소")), "", Trim(rsRecord1("db회사주소")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str회사주소1 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str회사주소1.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str회사주소1 = Strings.Left(str회사주소1, Len(str회사주소1) - 1)
@@ -911,7 +915,7 @@ Partial Public Class frmFileTran
                     str회사주소2 = IIf(IsDBNull(rsRecord1("db회사주소2")), "", Trim(rsRecord1("db회사주소2")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str회사주소2 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str회사주소2.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str회사주소2 = Strings.Left(str회사주소2, Len(str회사주소2) - 1)
@@ -925,7 +929,7 @@ Partial Public Class frmFileTran
                     str자택우편 = IIf(IsDBNull(rsRecord1("db자택우편")), "", Trim(rsRecord1("db자택우편")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str자택우편 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str자택우편.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str자택우편 = Strings.Left(str자택우편, Len(str자택우편) - 1)
@@ -934,7 +938,7 @@ Partial Public Class frmFileTran
                     str자택주소1 = IIf(IsDBNull(rsRecord1("db자택주소")), "", Trim(rsRecord1("db자택주소")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str자택주소1 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str자택주소1.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str자택주소1 = Strings.Left(str자택주소1, Len(str자택주소1) - 1)
@@ -943,7 +947,7 @@ Partial Public Class frmFileTran
                     str자택주소2 = IIf(IsDBNull(rsRecord1("db자택주소2")), "", Trim(rsRecord1("db자택주소2")))
 
                     Try
-                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str자택주소2 + "'"
+                        strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str자택주소2.Replace("'", "''") + "'"
                         int건수 = db원본Dbc.ExecuteScalar(strItemRs)
                     Catch ex As Exception
                         str자택주소2 = Strings.Left(str자택주소2, Len(str자택주소2) - 1)
@@ -1154,7 +1158,8 @@ Partial Public Class frmFileTran
 
                 frmForm = frmMain.ActiveMdiChild
 
-                If frmForm.Name = "frmDaily" Then
+                If frmForm Is Nothing Then
+                ElseIf frmForm.Name = "frmDaily" Then
                     frmDaily.Grd할일조회()
                     frmDaily.Grd추진사항조회()
                     frmDaily.Grd특기사항조회()
@@ -1175,6 +1180,18 @@ Partial Public Class frmFileTran
 
                 Me.Cursor = Cursors.Default
 
+                If rsRecord1 IsNot Nothing AndAlso Not rsRecord1.IsClosed Then rsRecord1.Close()
+                If rsRecord2 IsNot Nothing AndAlso Not rsRecord2.IsClosed Then rsRecord2.Close()
+                If Ors IsNot Nothing AndAlso Not Ors.IsClosed Then Ors.Close()
+                If db번역 = True Then
+                    db번역Dbc.Close() '클래스 닫기
+                    db번역 = False '클래스 열기,닫기 식별기호.
+                End If
+                If db원본 = True Then
+                    db원본Dbc.Close() '클래스 닫기
+                    db원본 = False '클래스 열기,닫기 식별기호.
+                End If
+
                 If Db_Open_Plag = False Then DbOpen()
 
                 Lbl진행.Text = "가져오기 작업을 정상적으로 실행하지 못했습니다."
@@ -1183,6 +1200,7 @@ Partial Public Class frmFileTran
             End Try
 
         Catch ex As Exception
+            If Db_Open_Plag = False Then DbOpen()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 
