@@ -10,8 +10,9 @@ Partial Public Class frmFind
     ''' </summary>
     Private Sub Grid일정조회() '일정은 2번째 칼럼
 
+        Dim rs As OleDbDataReader = Nothing, rs2 As OleDbDataReader = Nothing, rs3 As OleDbDataReader = Nothing
+
         Try
-            Dim rs, rs2, rs3 As OleDbDataReader
             Dim hanname, dayname, stime, etime, stitle, sday, sname, scolor As String
             Dim sprice, sguest, schuldday, sopendayyn, sbell, sbells, sreddayyn, scolors, skradd, sgro, sfil, s참여자 As String
             Dim sCode, tmpday2, tmpname, ssday, seday As String
@@ -353,13 +354,15 @@ Partial Public Class frmFind
                         schuldday = ""
                     End If
 
-                    ' If the category code has no matching row, hanname and sfil keep their values
-                    ' from the previous row.
+                    ' If the category code has no matching row, hanname and sfil are left empty.
                     rs2 = db.ExecuteReader2("Select f_이름,f_필터 from T_Categori where f_소속 = '일정' and f_코드 = '" + rs("f_카테고리") + "'")
 
                     If rs2.Read Then
                         hanname = rs2("f_이름")
                         sfil = Trim(rs2("f_필터"))
+                    Else
+                        hanname = ""
+                        sfil = ""
                     End If
                     rs2.Close()
 
@@ -422,7 +425,7 @@ Partial Public Class frmFind
                     ' yyyymmdd and f_시분초. A text sort on it therefore follows date and then time,
                     ' as long as both parts keep a fixed width.
                     GrdFind.Rows.Add(rs("f_id"), "일정", sday, stime, hanname, stitle, sbell, sbells, schuldday, skradd, s참여자, "1_" & rs("f_년월일") & rs("f_시분초"), sgro)
-                    If schuldday = "Yes" Then
+                    If schuldday <> "" Then
                         GrdFind.Rows(GrdFind.Rows.Count - 1).DefaultCellStyle.BackColor = Color.FromArgb("-2039584")
                     End If
 
@@ -488,6 +491,9 @@ Partial Public Class frmFind
                         If rs2.Read Then
                             hanname = rs2("f_이름")
                             sfil = Trim(rs2("f_필터"))
+                        Else
+                            hanname = ""
+                            sfil = ""
                         End If
                         rs2.Close()
 
@@ -529,7 +535,7 @@ Partial Public Class frmFind
 
 
                         GrdFind.Rows.Add(rs("f_id"), "일정", sday, stime, hanname, stitle, sbell, sbells, schuldday, skradd, s참여자, "1_" & rs("f_년월일") & rs("f_시분초"), sgro)
-                        If schuldday = "Yes" Then
+                        If schuldday <> "" Then
                             GrdFind.Rows(GrdFind.Rows.Count - 1).DefaultCellStyle.BackColor = Color.FromArgb("-2039584")
                         End If
 
@@ -598,6 +604,9 @@ Partial Public Class frmFind
                             If rs2.Read Then
                                 hanname = rs2("f_이름")
                                 sfil = Trim(rs2("f_필터"))
+                            Else
+                                hanname = ""
+                                sfil = ""
                             End If
                             rs2.Close()
 
@@ -642,7 +651,7 @@ Partial Public Class frmFind
 
 
                             GrdFind.Rows.Add(rs("f_id"), "일정", sday, stime, hanname, stitle, sbell, sbells, schuldday, skradd, s참여자, "1_" & rs("f_년월일") & rs("f_시분초"), sgro)
-                            If schuldday = "Yes" Then
+                            If schuldday <> "" Then
                                 GrdFind.Rows(GrdFind.Rows.Count - 1).DefaultCellStyle.BackColor = Color.FromArgb("-2039584")
                             End If
 
@@ -660,6 +669,10 @@ Partial Public Class frmFind
             ' Any failure shows its message under the form's caption. Rows added before the
             ' failure stay in the grid.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
+        Finally
+            If rs3 IsNot Nothing AndAlso Not rs3.IsClosed Then rs3.Close()
+            If rs2 IsNot Nothing AndAlso Not rs2.IsClosed Then rs2.Close()
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
         End Try
 
 
