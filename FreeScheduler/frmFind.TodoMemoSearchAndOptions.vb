@@ -163,6 +163,7 @@ Partial Public Class frmFind
                     strStatus = ""
                 End If
 
+                strCategoriName = ""
                 rs2 = db.ExecuteReader2("Select f_이름,f_필터 from T_Categori where f_소속 = '일정' and f_코드 = '" + rs.Item("f_카테고리") + "'")
                 If rs2.Read = True Then
                     strCategoriName = rs2.Item("f_이름")
