@@ -62,7 +62,7 @@ Partial Public Class frmFind
             Mnu메모형보기.Checked = False
             GrdFind.AllowUserToResizeColumns = True
         End If
-        WriteIni(IniFileName, "fsched", "bln통합검색일정형", "True")
+        WriteIni(IniFileName, "fsched", "bln통합검색일정형", CStr(Mnu일정형보기.Checked))
         GrdFind칼럼넓이와보이기()
     End Sub
 
@@ -80,7 +80,7 @@ Partial Public Class frmFind
             Mnu메모형보기.Checked = True
             GrdFind.AllowUserToResizeColumns = False
         End If
-        WriteIni(IniFileName, "fsched", "bln통합검색일정형", "False")
+        WriteIni(IniFileName, "fsched", "bln통합검색일정형", CStr(Mnu일정형보기.Checked))
         GrdFind칼럼넓이와보이기()
     End Sub
 
@@ -449,7 +449,7 @@ Partial Public Class frmFind
 
                 For Cnt = 0 To 15
                     If aaa(Cnt, 0) = "" Then Exit For
-                    CellPointer = CellPointer + CSng(aaa(Cnt, 1))
+                    If Cnt <> ColPos Then CellPointer = CellPointer + CSng(aaa(Cnt, 1))
                 Next
 
                 CellPointer = 100 - CellPointer
