@@ -4,7 +4,7 @@ Partial Public Class frmFind
     Inherits System.Windows.Forms.Form
 
     Private Sub GrdFind칼럼넓이와보이기()
-        Dim dr As OleDbDataReader
+        Dim dr As OleDbDataReader = Nothing
 
         iM검색칼럼순서조정 = True
         Try
@@ -71,6 +71,10 @@ Partial Public Class frmFind
             ' Errors with Err.Number 5 are dropped silently; all other errors are shown.
             If Err.Number <> 5 Then
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+            End If
+        Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then
+                dr.Close()
             End If
         End Try
 
