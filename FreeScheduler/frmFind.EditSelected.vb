@@ -40,7 +40,7 @@ Partial Public Class frmFind
                 ' nothing is opened.
                 rs = db.ExecuteReader("Select f_연결문자 from T_Task where str(f_id) = '" + Str(STRPLAG) + "'")
                 If rs.Read = True Then
-                    If Trim(rs("f_연결문자")) = "" Then
+                    If IsDBNull(rs("f_연결문자")) OrElse Trim(rs("f_연결문자")) = "" Then
                         strFlag = "0"
                     Else
                         strFlag = rs("f_연결문자")
