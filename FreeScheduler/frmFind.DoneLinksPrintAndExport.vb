@@ -181,12 +181,11 @@ Partial Public Class frmFind
         iRecordCnt = db.ExecuteNonQuery(strSql)
 
         For i = 0 To (GrdFind.RowCount - 1)
-            ' Only the content column has its single quotes doubled. The other values go into the
-            ' SQL text as they are.
+            ' Every column has its single quotes doubled before it goes into the SQL text.
             strSql = "insert into T_PrintTask (f_종류,f_일자,f_시간,f_카테고리,f_내용,f_알람,f_예고일,f_완료,f_반복기간)" & _
-                         "values ('" + Trim(GrdFind.Item(1, i).Value) + "','" + GrdFind.Item(2, i).Value + "','" + GrdFind.Item(3, i).Value + "','" + _
-                    GrdFind.Item(4, i).Value + "','" + Replace(GrdFind.Item(5, i).Value, "'", "''") + "','" + GrdFind.Item(6, i).Value + "','" + GrdFind.Item(7, i).Value + "','" + GrdFind.Item(8, i).Value + "','" + _
-                    GrdFind.Item(9, i).Value + "')"
+                         "values ('" + Replace(Trim(GrdFind.Item(1, i).Value), "'", "''") + "','" + Replace(GrdFind.Item(2, i).Value, "'", "''") + "','" + Replace(GrdFind.Item(3, i).Value, "'", "''") + "','" + _
+                    Replace(GrdFind.Item(4, i).Value, "'", "''") + "','" + Replace(GrdFind.Item(5, i).Value, "'", "''") + "','" + Replace(GrdFind.Item(6, i).Value, "'", "''") + "','" + Replace(GrdFind.Item(7, i).Value, "'", "''") + "','" + Replace(GrdFind.Item(8, i).Value, "'", "''") + "','" + _
+                    Replace(GrdFind.Item(9, i).Value, "'", "''") + "')"
             iRecordCnt = db.ExecuteNonQuery(strSql)
         Next i
 
