@@ -42,7 +42,7 @@ Partial Public Class frmFind
         PnlFind.Top = 97
         ' The panel tracks the form size. For example, a form 1000 wide and 700 high gives a panel
         ' 988 by 580.
-        PnlFind.Left = Me.Left + 7
+        PnlFind.Left = 7
         PnlFind.Width = Me.Width - 12
         PnlFind.Height = Me.Height - 120
         LblFindSu.Left = Me.Width - LblFindSu.Width - 20
@@ -233,10 +233,10 @@ Partial Public Class frmFind
             txtFind3.SelectAll()
 
             If rbtn내용검색.Checked = True Then
-                ' Only 일정, 일메모 and 월메모 count toward this check, so 추진 checked on its own is
-                ' rejected. Layout and cursor are restored here because Exit Sub skips the restore
+                ' All four targets count toward this check, so any one of them checked is enough.
+                ' Layout and cursor are restored here because Exit Sub skips the restore
                 ' further down.
-                If chk일정.Checked = False And chk일메모.Checked = False And chk월메모.Checked = False Then
+                If chk일정.Checked = False And chk추진.Checked = False And chk일메모.Checked = False And chk월메모.Checked = False Then
                     MsgBox("검색대상이 하나이상은 선택되어야 합니다.", MsgBoxStyle.OkOnly)
                     GrdFind.ResumeLayout()
                     Cursor = Cursors.Default
