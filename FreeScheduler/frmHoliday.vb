@@ -80,7 +80,7 @@ Public Class frmHoliday
         Dim nYY As Integer
         Dim nMM As Integer
         Dim nDD As Integer
-        Dim dbReader As OleDb.OleDbDataReader
+        Dim dbReader As OleDb.OleDbDataReader = Nothing
         Dim str양음력 As String
         Dim str전체카테고리 As String = ""
         Dim bln카테고리존재 As Boolean
@@ -297,6 +297,7 @@ Public Class frmHoliday
             Lbl건수.Text = "현위치/총건수  :  " & i & " / " & Grd특기사항.Rows.Count
 
         Catch ex As Exception
+            If dbReader IsNot Nothing AndAlso Not dbReader.IsClosed Then dbReader.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 
