@@ -269,6 +269,7 @@ Public Class frmHolidayadd
                         End If
 
                     End If
+                    dr.Close()
 
                     ' Maps the stored code back to a name and then to an index. The search starts
                     ' at 1 to skip 없음, and no match selects index 0.
@@ -507,9 +508,7 @@ Public Class frmHolidayadd
                 s알람구분 = "0"
 
                 sQuery = "update T_Holiday set f_년월일 = '" & s년월일 & "',f_시분초 = '" & s시분초 & "',f_특기내용 = '" & Replace(txt특기사항내용.Text, "'", "''") & "',f_음력 = '" & s음력 & "',f_반복 = '1',f_주순서 = '',"
-                ' Editing here always blanks f_특기연결1 and f_특기연결2. A row created from a contact
-                ' then loses the key Save주소록 uses to find it.
-                sQuery = sQuery & "f_요일 = '9',f_카테고리 = '" & sCategori_Code & "',f_이전예고일 = '" & Trim(Txt예고일1.Text) & "',f_이후예고일 = '" & Trim(txt예고일2.Text) & "',f_특기연결1 = '',f_특기연결2 = '',"
+                sQuery = sQuery & "f_요일 = '9',f_카테고리 = '" & sCategori_Code & "',f_이전예고일 = '" & Trim(Txt예고일1.Text) & "',f_이후예고일 = '" & Trim(txt예고일2.Text) & "',"
                 sQuery = sQuery & "f_글자색 = '" & sColor & "',f_글자색여부 = '" & sColorUse & "',f_글자굵게 = '" & sBold & "',f_주년표시 = '" & s주년표시 & "',f_알람예고일 = '" & s알람예고일 & "',f_알람구분 = '" & s알람구분 & "'"
                 sQuery = sQuery & "where str(f_id) = '" & Str(SujungiD) & "'"
 
@@ -532,7 +531,7 @@ Public Class frmHolidayadd
                 s알람구분 = "0"
 
                 sQuery = "update T_Holiday set f_년월일 = '" & s년월일 & "',f_시분초 = '" & s시분초 & "',f_특기내용 = '" & Replace(txt특기사항내용.Text, "'", "''") & "',f_음력 = '" & s음력 & "',f_반복 = '0',f_주순서 = '',"
-                sQuery = sQuery & "f_요일 = '9',f_카테고리 = '" & sCategori_Code & "',f_이전예고일 = '" & Trim(Txt예고일1.Text) & "',f_이후예고일 = '" & Trim(txt예고일2.Text) & "',f_특기연결1 = '',f_특기연결2 = '',"
+                sQuery = sQuery & "f_요일 = '9',f_카테고리 = '" & sCategori_Code & "',f_이전예고일 = '" & Trim(Txt예고일1.Text) & "',f_이후예고일 = '" & Trim(txt예고일2.Text) & "',"
                 sQuery = sQuery & "f_주년표시 = '" & s주년표시 & "',f_글자굵게 = '" & sBold & "',f_글자색 = '" & sColor & "',f_글자색여부 = '" & sColorUse & "',f_알람예고일 = '" & s알람예고일 & "',f_알람구분 = '" & s알람구분 & "'"
                 sQuery = sQuery & "where str(f_id) = '" & Str(SujungiD) & "'"
 
