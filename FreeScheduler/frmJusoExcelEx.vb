@@ -90,6 +90,7 @@ Public Class frmJusoExcelEx
             str사용자6 = dr("f_사용자6")
 
         End If
+        dr.Close()
 
         Call cmb그룹조회()
         ' The saved choice is one character per checkbox, read by 1-based position in the order
@@ -143,8 +144,7 @@ Public Class frmJusoExcelEx
     End Sub
     Private Sub btn출력_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn출력.Click
         Dim str출력항목 As String
-        ' This checks only that the grid has rows, not that any row is selected.
-        If rbtn선택영역출력.Checked And frmJusoMain.GrdJuso.Rows.Count = 0 Then
+        If rbtn선택영역출력.Checked And frmJusoMain.GrdJuso.Rows.GetFirstRow(DataGridViewElementStates.Selected) < 0 Then
             MsgBox("선택한주소록 항목이 없습니다.")
             Exit Sub
         End If
@@ -501,11 +501,17 @@ Public Class frmJusoExcelEx
                 k = 0
             End While
             rs.Close()
-            ' On failure the Catch below skips this line, so the partly filled Excel instance
-            ' stays hidden.
+            ' On failure the Catch below skips this line and quits the partly filled Excel
+            ' instance instead.
             obj_excel.Visible = True '목록을 보이게 설정
 
         Catch ex As Exception
+            If rs2 IsNot Nothing AndAlso Not rs2.IsClosed Then rs2.Close()
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
+            If obj_excel IsNot Nothing Then
+                obj_excel.DisplayAlerts = False
+                obj_excel.Quit()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
@@ -723,6 +729,12 @@ Public Class frmJusoExcelEx
             Next
             obj_excel.Visible = True '목록을 보이게 설정
         Catch ex As Exception
+            If rs2 IsNot Nothing AndAlso Not rs2.IsClosed Then rs2.Close()
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
+            If obj_excel IsNot Nothing Then
+                obj_excel.DisplayAlerts = False
+                obj_excel.Quit()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
