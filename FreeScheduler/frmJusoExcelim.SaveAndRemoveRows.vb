@@ -134,10 +134,7 @@ ii01:
                             ' 1-4, month at 6-7 and day at 9-10. The characters at 5 and 8 are not
                             ' checked. "YYYY-MM-DD" becomes "YYYYMMDD"; anything else stores an
                             ' empty string.
-                            If Len(Trim(GrdJuso.Item(Ixii, Iy).Value)) = 10 Then
-                                ' These comparisons turn the text into a number, so a part that is
-                                ' not numeric makes the comparison throw rather than clear the
-                                ' date.
+                            If Len(Trim(GrdJuso.Item(Ixii, Iy).Value)) = 10 AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 1, 4)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 6, 2)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 9, 2)) Then
                                 If Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 1, 4) > 9999 Or Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 1, 4) < 1000 Then
                                     JUSO_BIRTH = ""
                                 Else
@@ -157,7 +154,7 @@ ii01:
                                 JUSO_BIRTH = ""
                             End If
                         Case 13
-                            If Len(Trim(GrdJuso.Item(Ixii, Iy).Value)) = 10 Then
+                            If Len(Trim(GrdJuso.Item(Ixii, Iy).Value)) = 10 AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 1, 4)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 6, 2)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 9, 2)) Then
                                 If Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 1, 4) > 9999 Or Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 1, 4) < 1000 Then
                                     JUSO_BRIDAY = ""
                                 Else
@@ -201,7 +198,7 @@ ii01:
                         Case 26
                             JUSO_User6 = Trim(GrdJuso.Item(Ixii, Iy).Value)
                         Case 27
-                            If Len(Trim(GrdJuso.Item(Ixii, Iy).Value)) = 10 Then
+                            If Len(Trim(GrdJuso.Item(Ixii, Iy).Value)) = 10 AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 1, 4)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 6, 2)) AndAlso IsNumeric(Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 9, 2)) Then
                                 If Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 1, 4) > 9999 Or Mid(Trim(GrdJuso.Item(Ixii, Iy).Value), 1, 4) < 1000 Then
                                     JUSO_REGDATE = ""
                                 Else
