@@ -81,9 +81,8 @@ Partial Public Class frmJusoExcelim
 
         DataReader.Close()
 
-        ' At least one 주소록 category must exist; with an empty result, index 0 raises
-        ' ArgumentOutOfRangeException.
-        Cmb기본그룹.SelectedIndex = 0
+        ' Selects the first 주소록 category; with an empty result nothing is selected.
+        If Cmb기본그룹.Items.Count > 0 Then Cmb기본그룹.SelectedIndex = 0
 
     End Sub
 
