@@ -39,7 +39,11 @@ Partial Public Class frmJusoFind
         Dim 생일월일 As String = ""
         Dim 기념월일 As String = ""
 
+        If Db_Open_Plag = False Then
+            Call DbOpen()
+        End If
         mrd = db.ExecuteReader("Select f_코드 from T_Categori")
+        mrd.Close()
 
         '예) 문자열 "0900" 값을  숫자형 900 으로 변환시키기 위해 사전 체크...
         If chk생일.Checked = True Then
@@ -587,6 +591,8 @@ Partial Public Class frmJusoFind
             mrd2 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" + mrd.Item("f_그룹") + "'")
             If mrd2.Read Then
                 그룹 = mrd2.Item("f_이름")
+            Else
+                그룹 = ""
             End If
             ' The lookup reader is closed on every pass, so only one lookup reader is open at a
             ' time.
