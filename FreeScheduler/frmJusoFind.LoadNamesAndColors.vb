@@ -17,6 +17,7 @@ Partial Public Class frmJusoFind
             Dim rs색깔 = db.ExecuteReader("Select f_구분,f_그룹,f_성명,f_직책,f_회사명,f_부서,f_회사전화,f_자택전화,f_휴대폰,f_팩스,f_홈페이지,f_이메일,f_생일,f_기념일" & _
                                           ",f_회사우편,f_회사주소,f_자택우편,f_자택주소,f_라벨인쇄,f_사용자1,f_사용자2,f_사용자3,f_사용자4,f_사용자5,f_사용자6,f_메모,f_테두리옵션 from T_JusoName")
 
+            Try
             Do While rs색깔.Read
                 ' Every column is read by name, so the column order in the SELECT does not matter,
                 ' but each name used below must be in it.
@@ -145,7 +146,9 @@ Partial Public Class frmJusoFind
                     Me.lbl사용자6.ForeColor = Color.FromArgb(rs색깔("f_사용자6"))
                 End If
             Loop
-            rs색깔.Close()
+            Finally
+                rs색깔.Close()
+            End Try
 
         Catch ex As Exception
             ' Any failure, such as the open, a missing column or a value that cannot be converted,
