@@ -315,7 +315,9 @@ Partial Public Class frmJusoMain
             End If
 
             ' Image.FromFile keeps the file open for as long as the image is in use.
+            Dim imgOld As Image = PBSajin.Image
             PBSajin.Image = Image.FromFile(OFDial.FileName)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
             ' The Tag keeps the path without its first three characters, e.g. "D:\pics\a.jpg"
             ' becomes "pics\a.jpg", so the stored path depends on the configured drive.
             PBSajin.Tag = Strings.Right(OFDial.FileName, Len(OFDial.FileName) - 3)
@@ -325,7 +327,9 @@ Partial Public Class frmJusoMain
     End Sub
 
     Private Sub btn사진삭제_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn사진삭제.Click
+        Dim imgOld As Image = PBSajin.Image
         PBSajin.Image = Nothing
+        If imgOld IsNot Nothing Then imgOld.Dispose()
         PBSajin.Refresh()
         ' An empty Tag marks the contact as having no photo.
         PBSajin.Tag = ""
