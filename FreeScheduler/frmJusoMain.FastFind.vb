@@ -113,6 +113,7 @@ Partial Public Class frmJusoMain
 
                 Else
                     iVisibled = iVisibled + 1
+                    i = -1
                 End If
             End If
         Next
@@ -301,6 +302,7 @@ Partial Public Class frmJusoMain
         While Reader.Read
             ' Maps the stored group code to its display name through T_Categori rows owned by the
             ' address book. This lookup runs while Reader is still open on the outer query.
+            FindGroup = ""
             Reader2 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '" + "주소록" + "' and f_코드 = '" + Reader("f_그룹") + "'")
             If Reader2.Read Then
                 FindGroup = Reader2("f_이름")
