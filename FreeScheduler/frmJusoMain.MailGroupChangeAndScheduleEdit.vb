@@ -71,6 +71,7 @@ Partial Public Class frmJusoMain
             Else
                 btn생일등록.BackColor = btnClose.BackColor
             End If
+            c20Data.Close()
 
         Else
             MsgBox("먼저 주소록을 저장한 후 등록하셔야 합니다.")
@@ -96,6 +97,7 @@ Partial Public Class frmJusoMain
             Else
                 btn기념일등록.BackColor = btnClose.BackColor
             End If
+            c20Data.Close()
         Else
             MsgBox("먼저 주소록을 저장한 후 등록하셔야 합니다.")
         End If
@@ -522,7 +524,7 @@ Partial Public Class frmJusoMain
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
         End Try
 
     End Sub
