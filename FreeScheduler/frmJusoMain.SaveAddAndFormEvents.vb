@@ -37,7 +37,7 @@ Partial Public Class frmJusoMain
                 If Rs.Read Then
                     Dim str성명 As String = txt성명.Text + " 이라는 " + Lbl성명.Text + "이 이미 존재합니다." + vbCrLf + vbCrLf + "계속하시겠습니까?"
                     Dim lRTn As Long = MsgBox(str성명, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "중복확인")
-                    If lRTn = MsgBoxResult.No Then txt성명.Focus() : Exit Sub
+                    If lRTn = MsgBoxResult.No Then Rs.Close() : txt성명.Focus() : Exit Sub
                 End If
                 Rs.Close()
             Else
@@ -47,7 +47,7 @@ Partial Public Class frmJusoMain
                 If Rs.Read Then
                     Dim str성명 As String = txt성명.Text + " 이라는 " + Lbl성명.Text + "이 이미 존재합니다." + vbCrLf + vbCrLf + "계속하시겠습니까?"
                     Dim lRTn As Long = MsgBox(str성명, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "중복확인")
-                    If lRTn = MsgBoxResult.No Then txt성명.Focus() : Exit Sub
+                    If lRTn = MsgBoxResult.No Then Rs.Close() : txt성명.Focus() : Exit Sub
                 End If
                 Rs.Close()
             End If
