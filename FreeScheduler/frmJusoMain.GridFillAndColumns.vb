@@ -70,6 +70,7 @@ Partial Public Class frmJusoMain
                     Exit For
                 End If
                 TargetCol = CType(TargetCol + 1, Short)
+                i = -1
             End If
         Next i
 
@@ -92,6 +93,7 @@ Partial Public Class frmJusoMain
 
         Do While re.Read()
 
+            그룹변환 = ""
             ' re is still open during this lookup, so it goes through ExecuteReader2.
             R2 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" + re("f_그룹") + "'")
             If R2.Read Then
