@@ -8,12 +8,12 @@ Partial Public Class frmJusoMain
 		' designer's column settings.
 		If iM폼완전실행이후 = False Then Exit Sub
 		'로드된 후 실행해야 함
+		Dim rsRs As OleDb.OleDbDataReader = Nothing
 		Try
 			If Db_Open_Plag = False Then
 				DbOpen()
 			End If
 
-			Dim rsRs As OleDb.OleDbDataReader
 			' Two rows split the grid: 주소록1 holds columns 1 to 13 and 주소록2 holds columns 14 to 25.
 			' Column 0 is never changed here.
 			rsRs = db.ExecuteReader("Select * from T_Columnwv where f_name = '주소록1' or f_name = '주소록2'")
@@ -97,6 +97,7 @@ Partial Public Class frmJusoMain
 			If Err.Number <> 5 Then
 				MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
 			End If
+			If rsRs IsNot Nothing AndAlso Not rsRs.IsClosed Then rsRs.Close()
 		End Try
 	End Sub
 
