@@ -11,7 +11,7 @@ Partial Public Class frmJusoMain
         Dim aHti As System.Windows.Forms.DataGridView.HitTestInfo
         Dim aCnt As Integer
         Dim aSQL As String
-        Dim rs As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 aHti = GrdJuso.HitTest(e.X, e.Y)
@@ -124,6 +124,10 @@ Partial Public Class frmJusoMain
             ' Any failure on either button, from the database or from a bad value, ends up here as
             ' a message box titled with the form's caption. The error is not rethrown.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
+        Finally
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then
+                rs.Close()
+            End If
         End Try
     End Sub
 
