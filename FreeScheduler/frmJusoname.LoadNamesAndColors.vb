@@ -9,13 +9,14 @@ Partial Public Class frmJusoname
     ''' nothing. If two rows share a kind, the one read last wins.
     ''' </summary>
     Private Sub frm이름색깔로드()
+        Dim rs As OleDbDataReader = Nothing
         Try
             If Db_Open_Plag = False Then DbOpen()
             Dim SelectCmd As String = ""
             ' Every column is read by name, so a new field must also be added to this select list.
             ' Otherwise the reader throws when asked for a column it did not return. The same
             ' columns hold caption text in "이름" rows and colour integers in the colour rows.
-            Dim rs As OleDbDataReader = db.ExecuteReader("Select f_구분,f_그룹,f_성명,f_직책,f_회사명,f_부서,f_회사전화,f_자택전화,f_휴대폰,f_팩스,f_홈페이지,f_이메일,f_생일,f_기념일,f_회사우편,f_회사주소,f_자택우편,f_자택주소,f_라벨인쇄,f_사용자1,f_사용자2,f_사용자3,f_사용자4,f_사용자5,f_사용자6,f_메모,f_테두리옵션 from T_JusoName")
+            rs = db.ExecuteReader("Select f_구분,f_그룹,f_성명,f_직책,f_회사명,f_부서,f_회사전화,f_자택전화,f_휴대폰,f_팩스,f_홈페이지,f_이메일,f_생일,f_기념일,f_회사우편,f_회사주소,f_자택우편,f_자택주소,f_라벨인쇄,f_사용자1,f_사용자2,f_사용자3,f_사용자4,f_사용자5,f_사용자6,f_메모,f_테두리옵션 from T_JusoName")
 
             ' There is no ORDER BY, so rows may come back in any order. This is fine because each
             ' kind sets a different property: Text and BorderStyle, BackColor, or ForeColor plus
@@ -252,6 +253,7 @@ Partial Public Class frmJusoname
             ' Any failure, whether opening, reading or converting, ends up here. The message box
             ' uses the form caption as its title, and the method then returns normally, leaving
             ' partly applied settings in place.
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
