@@ -22,6 +22,7 @@ Partial Public Class frmJusoname
 		' There is no WHERE clause, so every row of T_JusoName is read and sorted out by f_구분
 		' inside the loop.
 		Dim rs As OleDb.OleDbDataReader = db.ExecuteReader(wSQL)
+		Try
 
 		Dim a As String = ""
 		Dim iMPos As String
@@ -275,8 +276,10 @@ Partial Public Class frmJusoname
 				End If
 			End If
 		Loop
-		' The reader is closed only after every row has been applied.
+		Finally
+		' The reader is closed once reading ends, even when a row fails.
 		rs.Close()
+		End Try
 	End Sub
 
 	''' <summary>
