@@ -157,7 +157,7 @@ Public Class frmLink
             TmpTxt = IIf(ReadIni(IniFileName, "fsched", "str링크마지막폴더", "") = "", My.Application.Info.DirectoryPath, ReadIni(IniFileName, "fsched", "str링크마지막폴더", "").Replace(vbNullChar, ""))
             With OFDial
                 .Reset()
-                If TxtCtr.Text = "" Or UCase(Strings.Left(TxtCtr.Text, 4)) = "HTTP" Or Not (UCase(Strings.Left(TxtCtr.Text, 3)) = "WWW") Then
+                If TxtCtr.Text = "" Or UCase(Strings.Left(TxtCtr.Text, 4)) = "HTTP" Or UCase(Strings.Left(TxtCtr.Text, 3)) = "WWW" Then
                     .InitialDirectory = TmpTxt
                 Else
                     .InitialDirectory = TxtCtr.Text
