@@ -18,6 +18,7 @@ Partial Public Class frmMain
         Dim insSQL As String
         Dim mySQL As String
         Dim cnt As Integer
+        Dim dr As OleDb.OleDbDataReader = Nothing
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -292,7 +293,6 @@ Partial Public Class frmMain
             mySQL = "ALTER TABLE T_Task ALTER COLUMN f_완료 Text(12)"
             db.ExecuteNonQuery(mySQL)
 
-            Dim dr As OleDb.OleDbDataReader
             dr = db.ExecuteReader("Select f_id, f_년월일 from T_Task where f_완료 = '1'")
             While dr.Read
                 ' Replaces the old '1' flag with the first 8 characters of f_년월일; for example
@@ -310,6 +310,7 @@ Partial Public Class frmMain
             lbl업데이트중.Visible = False
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
             lbl업데이트중.Visible = False
             Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
