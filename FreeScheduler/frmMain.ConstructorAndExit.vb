@@ -183,6 +183,7 @@ Partial Public Class frmMain
         Dim rs1 As OleDbDataReader
         Dim str기준일시 As String = ""
 
+        If Db_Open_Plag = False Then DbOpen()
         rs1 = db.ExecuteReader("Select * from T_Option2")
         If rs1.Read = True Then
             f_ftp주소 = Trim(rs1.Item("f_ftp주소"))
