@@ -159,7 +159,8 @@ Partial Public Class frmMain
 
                 ' Mode "1" plays the sound once. Any other value, including none when T_Option has
                 ' no row, loops it until Audio.Stop runs after the message box closes.
-                If 알람울림모드 = "1" Then
+                If 알람소리 = "" OrElse Not My.Computer.FileSystem.FileExists(알람소리) Then
+                ElseIf 알람울림모드 = "1" Then
                     My.Computer.Audio.Play(알람소리, AudioPlayMode.Background)
                 Else
                     My.Computer.Audio.Play(알람소리, AudioPlayMode.BackgroundLoop)
@@ -224,7 +225,9 @@ Partial Public Class frmMain
         Dim frm As System.Windows.Forms.Form = Me.ActiveMdiChild
         Dim SelDay As Date
 
-        If frm.Name = "frmDaily" Then
+        If frm Is Nothing Then
+            SelDay = Now.Date
+        ElseIf frm.Name = "frmDaily" Then
             SelDay = frmDaily.MCalen.SelectionStart.Date
         ElseIf frm.Name = "frmMonthly" Then
             SelDay = frmMonthly.DtpMdate.Value
