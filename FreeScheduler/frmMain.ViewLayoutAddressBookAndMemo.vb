@@ -9,6 +9,7 @@ Partial Public Class frmMain
         '이동일자 만큼 이동한다.
 
         Dim frm As Form = ActiveMdiChild
+        If frm Is Nothing Then Exit Sub
 
         ' When the find window is active the year jump does nothing, and no other window type is
         ' handled here.
@@ -40,6 +41,7 @@ Partial Public Class frmMain
         '이동일자 만큼 이동한다.
 
         Dim frm As Form = ActiveMdiChild
+        If frm Is Nothing Then Exit Sub
 
         If ActiveMdiChild.Name = "frmFind" Then
         ElseIf ActiveMdiChild.Name = "frmDaily" Then
