@@ -30,6 +30,11 @@ Partial Public Class frmMain
                     Exit Sub
                 End If
 
+                If My.Computer.FileSystem.FileExists(ReadIni(IniFileName, "fsched", "fsDbPath2", "").Replace(vbNullChar, "")) = False Then
+                    MsgBox("[자료파일2]의 지정 위치를 연결할 수 없거나 자료파일이 없습니다.")
+                    Exit Sub
+                End If
+
                 'DB가 연결되어 있다면 DB연결 해제
                 frmJusoMain.Close()
                 frmMemo.Close()
@@ -45,9 +50,7 @@ Partial Public Class frmMain
 
                 Bln_DB처음연결 = False
 
-                ' The menus and the tool strip stay disabled from here on. If the file check below
-                ' fails, the method exits in this state with DbFile_Path empty and no file
-                ' connected.
+                ' The menus and the tool strip stay disabled until MainSijak runs.
                 MMnu인쇄.Enabled = False
                 Mnu자료파일압축.Enabled = False
                 MMnu자료백업.Enabled = False
@@ -115,6 +118,11 @@ Partial Public Class frmMain
 
                 Dim result = MsgBox(Msg, CType(vbYesNo + vbQuestion, MsgBoxStyle), "확인") '경고창 사용
                 If result = vbNo Then '버튼 사용
+                    Exit Sub
+                End If
+
+                If My.Computer.FileSystem.FileExists(ReadIni(IniFileName, "fsched", "fsDbPath3", "").Replace(vbNullChar, "")) = False Then
+                    MsgBox("[자료파일3]의 지정 위치를 연결할 수 없거나 자료파일이 없습니다.")
                     Exit Sub
                 End If
 
@@ -245,19 +253,25 @@ Partial Public Class frmMain
 
         Dim pass As String = ""
         Dim tPass As String = ""
-        Dim rs As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing
 
-        'DB열기
-        If Db_Open_Plag = False Then DbOpen()
+        Try
+            'DB열기
+            If Db_Open_Plag = False Then DbOpen()
 
-        rs = db.ExecuteReader("Select f_비번 from T_Option")
-        ' Only the first T_Option row is read. With no row the password stays empty and the form
-        ' opens without a prompt.
-        If rs.Read Then
-            tPass = Trim(CStr(rs.Item("f_비번")))
+            rs = db.ExecuteReader("Select f_비번 from T_Option")
+            ' Only the first T_Option row is read. With no row the password stays empty and the form
+            ' opens without a prompt.
+            If rs.Read Then
+                tPass = Trim(rs.Item("f_비번").ToString)
 
-        End If
-        rs.Close()
+            End If
+            rs.Close()
+        Catch ex As Exception
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
+            Exit Sub
+        End Try
 
         If Trim(tPass) = "" Then
             frmDataDel.Show()
@@ -296,7 +310,7 @@ Partial Public Class frmMain
 
         Dim pass As String = ""
         Dim tPass As String = ""
-        Dim rs As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing
 
         Try
 
@@ -347,7 +361,8 @@ Partial Public Class frmMain
                 End If
             End If
         Catch ex As Exception
-
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
         End Try
 
     End Sub
@@ -499,10 +514,10 @@ Partial Public Class frmMain
                                 Using MyReader_head2 As New Microsoft.VisualBasic.FileIO.TextFieldParser(My.Application.Info.DirectoryPath & "\phrase.txt", Encoding.Default)
                                     MyReader_head2.TextFieldType = FileIO.FieldType.Delimited
                                     MyReader_head2.SetDelimiters("%%%%%%%")
-                                    ' In this pass the parser drops lines starting with "//" and
-                                    ' they are not counted in read_Phrase. The stored position
-                                    ' then counts only the other records.
-                                    MyReader_head2.CommentTokens = New String() {"//"}
+                                    ' In this pass, as in the first, lines starting with "//" are
+                                    ' read and counted in read_Phrase. The stored position
+                                    ' then counts every record.
+                                    MyReader_head2.CommentTokens = New String() {}
 
                                     While Not MyReader_head2.EndOfData
                                         Try
