@@ -108,6 +108,7 @@ Partial Public Class frmMemo
                         ' The folder titled "휴지통복원메모" is never moved, and the tree is left
                         ' unchanged.
                         If Trim(dr("f_메모철제목")) = "휴지통복원메모" Then
+                            dr.Close()
                             Exit Sub
                         End If
                     End If
