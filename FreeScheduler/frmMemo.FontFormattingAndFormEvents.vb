@@ -15,10 +15,10 @@ Partial Public Class frmMemo
                 Dim s0 As Integer = rtxtMemo.SelectionStart ' Record the current selection, if any
                 Dim l0 As Integer = rtxtMemo.SelectionLength
 
-                ' The character after the selection start decides the toggle for the whole
+                ' The first selected character decides the toggle for the whole
                 ' selection: if it is bold, bold is removed everywhere, otherwise it is added
-                ' everywhere. For example, with a selection from 4, character 5 is read.
-                rtxtMemo.SelectionStart = s0 + 1 '' Find the Font at the selection
+                ' everywhere. For example, with a selection from 4, character 4 is read.
+                rtxtMemo.SelectionStart = s0 '' Find the Font at the selection
 
                 rtxtMemo.SelectionLength = 1
 
@@ -248,9 +248,10 @@ Partial Public Class frmMemo
     End Sub
 
     Private Sub tlsFontColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlsFontColor.Click
-        ColorDialog1.ShowDialog()
-        rtxtMemo.SelectionColor = ColorDialog1.Color
-        LblColor.BackColor = ColorDialog1.Color
+        If ColorDialog1.ShowDialog() = DialogResult.OK Then
+            rtxtMemo.SelectionColor = ColorDialog1.Color
+            LblColor.BackColor = ColorDialog1.Color
+        End If
         SetAll()
     End Sub
 
@@ -333,6 +334,7 @@ Partial Public Class frmMemo
     Private Sub frmMemo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim strMsg As String
         Dim vbReturn As MsgBoxResult
+        Dim strTitle As String = ""
         Try
             ' The save prompt appears only when the body changed and the memo is not shown as
             ' protected.
@@ -341,7 +343,9 @@ Partial Public Class frmMemo
                     If GrdTitle.RowCount > 0 Then
                         ' In search mode the title comes from column 2 of the first selected grid
                         ' row. In tree mode it comes from the selected node's text.
-                        strMsg = "메모 : [" & Trim(GrdTitle(2, GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) & "]의 내용이 변경되었습니다." & vbCrLf & vbCrLf & _
+                        Dim selRow As Integer = GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+                        If selRow >= 0 Then strTitle = Trim(GrdTitle(2, selRow).Value)
+                        strMsg = "메모 : [" & strTitle & "]의 내용이 변경되었습니다." & vbCrLf & vbCrLf & _
                                         "변경된 내용을 저장하시겠습니까?"
                         vbReturn = MsgBox(strMsg, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "저장")
                         If vbReturn = vbYes Then
@@ -349,7 +353,8 @@ Partial Public Class frmMemo
                         End If
                     End If
                 Else
-                    strMsg = "메모 : [" & TreeView1.SelectedNode.Text & "]의 내용이 변경되었습니다." & vbCrLf & vbCrLf & _
+                    If TreeView1.SelectedNode IsNot Nothing Then strTitle = TreeView1.SelectedNode.Text
+                    strMsg = "메모 : [" & strTitle & "]의 내용이 변경되었습니다." & vbCrLf & vbCrLf & _
                                      "변경된 내용을 저장하시겠습니까?"
                     vbReturn = MsgBox(strMsg, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "저장")
                     If vbReturn = vbYes Then
