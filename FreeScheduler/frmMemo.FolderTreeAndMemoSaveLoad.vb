@@ -189,6 +189,7 @@ Partial Public Class frmMemo
                         txtTitle.Text = "휴지통복원메모"
                     ElseIf txtTitle.Text.Trim = "휴지통복원메모" Then
                         MsgBox("휴지통복원메모 이름은 사용할 수 없습니다.")
+                        dr.Close()
                         Exit Sub
                     End If
                 End If
@@ -306,6 +307,7 @@ Partial Public Class frmMemo
                                 lbl보호중.Visible = False
                             Else
                                 lbl보호중.Visible = True
+                                dr1.Close()
                                 Exit Sub
                             End If
                         Else
@@ -342,6 +344,7 @@ Partial Public Class frmMemo
                                     lbl보호중.Visible = False
                                 Else
                                     lbl보호중.Visible = True
+                                    dr.Close()
                                     Exit Sub
                                 End If
                             Else
