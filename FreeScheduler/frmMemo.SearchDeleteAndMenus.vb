@@ -74,6 +74,8 @@ Partial Public Class frmMemo
                 rs2 = db.ExecuteReader("Select f_메모철제목 from T_MemoChul where f_메모철코드 = '" + rs1("f_메모철코드") + "'")
                 If rs2.Read Then
                     sCode = rs2("f_메모철제목")
+                Else
+                    sCode = ""
                 End If
                 rs2.Close()
                 GrdTitle.Rows.Add(rs1("f_id"), sCode, rs1("f_제목"))
@@ -136,6 +138,7 @@ Partial Public Class frmMemo
                 ' This folder is never deleted. The method returns without asking or changing
                 ' anything.
                 If Trim(rs1("f_메모철제목")) = "휴지통복원메모" Then
+                    rs1.Close()
                     Exit Sub
                 Else
                     sCode = rs1("f_메모철코드")
