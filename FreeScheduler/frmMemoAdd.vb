@@ -74,6 +74,7 @@ Public Class frmMemoAdd
                         If Trim(dr_Memochul("f_메모철제목")) <> "휴지통복원메모" Then
                             If txtMemo.Text.Trim = "휴지통복원메모" Then
                                 MsgBox("휴지통복원메모 이름으로 변경할 수 없습니다.")
+                                dr_Memochul.Close()
                                 Exit Sub
                             End If
                             strUpdateSql = "Update T_MemoChul set f_메모철제목 = '" + Replace(txtMemo.Text.Trim, "'", "''") + "' where str(f_id) = '" + Str(strMemoChulId) + "'"
