@@ -80,6 +80,7 @@ Public Class frmMemoFind
 
     Private Sub txtFindorReplace_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFindorReplace.TextChanged
         btnFind.Enabled = True
+        btnFind.Text = "찾기(&F)"
     End Sub
 
     Private Sub frmMemoFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
