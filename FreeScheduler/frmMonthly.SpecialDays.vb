@@ -128,6 +128,13 @@ Partial Public Class frmMonthly
                 Next i
                 '-----------------------------------------
             Else
+                ReDim Preserve AA(2, DayCnt - 1)
+                dt1 = Mid(strsqlYmd1, 1, 4) + "-" + Mid(strsqlYmd1, 5, 2) + "-" + Mid(strsqlYmd1, 7, 2)
+                For i = 0 To DayCnt - 1
+                    csd = DateAdd(DateInterval.Day, i, dt1)
+                    AA(1, i) = Format(csd.Year, "0000") + Format(csd.Month, "00") + Format(csd.Day, "00")
+                    AA(2, i) = "0"
+                Next i
                 firstday = 1000
                 endday = 1000
             End If
@@ -487,7 +494,9 @@ Partial Public Class frmMonthly
 
 
                 grd.Rows(0).Frozen = 1
-                If MnuLunarView.Checked() Then
+                If AA(0, i) = "" Then
+                    ' Past the lunar calendar's last year there is no lunar date to show.
+                ElseIf MnuLunarView.Checked() Then
                     If AA(2, i) = "1" Then
                         grd.Rows(0).Cells(1).Value = grd.Rows(0).Cells(1).Value & "    (윤)" & Format(Val(Mid(AA(0, i), 5, 2)), "##") & "/" & Format(Val(Mid(AA(0, i), 7, 2)), "##")
                     Else
