@@ -380,6 +380,8 @@ Partial Public Class frmMonthly
             RsTemp.Close()
 
         Catch ex As Exception
+            If RsTemp3 IsNot Nothing Then RsTemp3.Close()
+            If RsTemp IsNot Nothing Then RsTemp.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
     End Sub
