@@ -164,6 +164,7 @@ Partial Public Class frmMonthly
 
             ' If no row is found the fields stay "", and the date conversion below throws. The
             ' message box is shown and nothing is inserted.
+            Try
             If reader_sub.Read = True Then
                 ' Apart from the two columns checked with IsDBNull, a null column here throws.
                 il_ld_str일정내용 = reader_sub("f_일정내용")
@@ -193,7 +194,9 @@ Partial Public Class frmMonthly
                     il_ld_str인명참여여부 = Trim(reader_sub("f_인명참여여부"))
                 End If
             End If
+            Finally
             reader_sub.Close()
+            End Try
 
             Dim strTarget As String = Mid(TargetGrid(5, 0).Value, 1, 4) & Mid(TargetGrid(5, 0).Value, 5, 2) & Mid(TargetGrid(5, 0).Value, 7, 2)
             Dim Check_Date As Date
@@ -231,6 +234,7 @@ Partial Public Class frmMonthly
                 ' Rows whose f_알람몇분전 is "000n" are skipped. Only the last remaining row is kept,
                 ' and a single alarm row is written below.
                 reader_sub = db.ExecuteReader("Select * from T_Halalarm where str(f_일정코드) = '" & Str(il_ld_str속성) & "'")
+                Try
                 While reader_sub.Read = True
                     If reader_sub("f_알람몇분전") <> "000n" Then
                         Check_Date = CDate(Mid(strTarget, 1, 4) & "-" & Mid(strTarget, 5, 2) & "-" & Mid(strTarget, 7, 2))
@@ -245,7 +249,9 @@ Partial Public Class frmMonthly
                         il_ld_str알람소리 = reader_sub("f_알람소리")
                     End If
                 End While
+                Finally
                 reader_sub.Close()
+                End Try
             End If
 
 
