@@ -470,6 +470,9 @@ Partial Public Class frmMonthly
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
 
         Finally
+            If F IsNot Nothing AndAlso Not F.IsClosed Then
+                F.Close()
+            End If
             bln삭제중 = False
 
         End Try
