@@ -376,6 +376,7 @@ Public Class frmMove
             End If
 
         Catch ex As Exception
+            If dbrT IsNot Nothing AndAlso Not dbrT.IsClosed Then dbrT.Close()
             Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
