@@ -47,13 +47,14 @@ Partial Public Class frmOption
 
         '//옵션 설정
 
+        Dim db_rs As OleDbDataReader = Nothing
+
         Try
             ' The shared connection is opened only when it is not already open.
             If Db_Open_Plag = False Then
                 DbOpen()
             End If
 
-            Dim db_rs As OleDbDataReader
             Dim category1 As String = ""
 
             ' Only the first row is read, so T_Option is treated as a single-row settings table.
@@ -395,6 +396,10 @@ Partial Public Class frmOption
 
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, Me.Text)
+        Finally
+            If db_rs IsNot Nothing AndAlso Not db_rs.IsClosed Then
+                db_rs.Close()
+            End If
         End Try
 
 
