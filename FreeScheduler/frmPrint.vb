@@ -71,9 +71,8 @@ Public Class frmPrint
                 Else
                     If Db_Open_Plag = False Then DbOpen()
                     aDbDataReader = db.ExecuteReader("select f_코드 from T_Categori where f_소속 = '" & "일정" & "' and f_이름 = '" & Replace(Me.cmb일정카테고리.Text, "'", "''") & "'")
-                    ' If no category row matches, sCode stays "" and the query filters on an empty
-                    ' category code.
-                    If aDbDataReader.Read Then sCode = aDbDataReader("f_코드")
+                    ' No row matches the "없음" entry, the default category with an empty name.
+                    If aDbDataReader.Read Then sCode = aDbDataReader("f_코드") Else sCode = "i0"
                     aDbDataReader.Close()
 
                     strschd = "일정 자료(" & Me.cmb일정카테고리.Text & ")"
@@ -112,7 +111,7 @@ Public Class frmPrint
                     ' To-do categories are looked up under f_소속 "일정", the same set that fills
                     ' cmb추진카테고리 in Load.
                     aDbDataReader = db.ExecuteReader("select f_코드 from T_Categori where f_소속 = '" & "일정" & "' and f_이름 = '" & Replace(Me.cmb추진카테고리.Text, "'", "''") & "'")
-                    If aDbDataReader.Read Then sCode = aDbDataReader("f_코드")
+                    If aDbDataReader.Read Then sCode = aDbDataReader("f_코드") Else sCode = "i0"
                     aDbDataReader.Close()
 
                     strschd = "추진사항(" & Me.cmb추진카테고리.Text & ")"
@@ -203,7 +202,7 @@ Public Class frmPrint
                 Else
                     '--- 카테고리 선택
                     aDbDataReader = db.ExecuteReader("select f_코드 from T_Categori where f_소속 = '" & "특기" & "' and f_이름 = '" & Replace(Me.cmb특기카테고리.Text, "'", "''") & "'")
-                    If aDbDataReader.Read Then sCode = aDbDataReader("f_코드")
+                    If aDbDataReader.Read Then sCode = aDbDataReader("f_코드") Else sCode = "t0"
                     aDbDataReader.Close()
 
                     If rbtn제목.Checked = True Then
@@ -217,9 +216,8 @@ Public Class frmPrint
                     ' The outer reader is still open here, so the category name is fetched through
                     ' ExecuteReader2.
                     aDbDataReader2 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '특기' and f_코드 = '" + Replace(aDbDataReader("f_카테고리").ToString(), "'", "''") + "'")
-                    ' When no name is found, strBuf1 keeps the previous row's name, or "" on the
-                    ' first row.
-                    If aDbDataReader2.Read Then strBuf1 = aDbDataReader2("f_이름")
+                    ' When no name is found, strBuf1 is "".
+                    If aDbDataReader2.Read Then strBuf1 = aDbDataReader2("f_이름") Else strBuf1 = ""
                     aDbDataReader2.Close()
 
                     ' f_반복 "0" prints as a one-year entry. Any other value prints as yearly.
