@@ -16,8 +16,8 @@ Partial Public Class frmRecycle
     ''' </summary>
     Private Sub Grid일정조회()
 
-        Dim rs As OleDbDataReader
-        Dim rs1 As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing
+        Dim rs1 As OleDbDataReader = Nothing
         Dim Rtime1, Rtime2, Stime As String
         Dim Gday_youil, Gday_Sigan As String
         Dim Cate_cd As String, Cate_name As String = ""
@@ -128,6 +128,9 @@ Partial Public Class frmRecycle
                 If rs1.Read Then
                     Cate_name = rs1("f_이름")
                     Cate_name2 = Trim(rs1("f_필터"))
+                Else
+                    Cate_name = ""
+                    Cate_name2 = ""
                 End If
                 rs1.Close()
 
@@ -150,6 +153,9 @@ Partial Public Class frmRecycle
         Catch Ex As Exception
             ' On failure, rows added before the error stay in the grid.
             MsgBox(Ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        Finally
+            If rs1 IsNot Nothing AndAlso Not rs1.IsClosed Then rs1.Close()
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
         End Try
 
     End Sub
@@ -237,6 +243,9 @@ Partial Public Class frmRecycle
                 If rs1.Read Then
                     Cate_name = rs1("f_이름")
                     Cate_name2 = Trim(rs1("f_필터"))
+                Else
+                    Cate_name = ""
+                    Cate_name2 = ""
                 End If
                 rs1.Close()
 
