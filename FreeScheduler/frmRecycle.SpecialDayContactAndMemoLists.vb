@@ -93,6 +93,8 @@ Partial Public Class frmRecycle
         Catch ex As Exception
             ' Any failure ends this listing here, keeping the rows already added.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        Finally
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
         End Try
     End Sub
 
@@ -118,10 +120,12 @@ Partial Public Class frmRecycle
             S_To = Format(Now.Date, "yyyyMMdd")
             rs = db.ExecuteReader("Select * from T_Juso where Mid(f_삭제여부,1,8) >= '" & S_from & "' and Mid(f_삭제여부,1,8) <= '" & S_To & "'" & w_orderby)
         End If
+        Try
         Do While rs.Read = True
             ' Single quotes in the group code are doubled so the SQL literal stays intact.
             rs주소록 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" & Replace(rs!f_그룹.ToString(), "'", "''") & "'")
 
+            wk_name = ""
             If rs주소록.Read = True Then
                 wk_name = rs주소록.Item("f_이름")
             End If
@@ -141,7 +145,9 @@ Partial Public Class frmRecycle
             s삭제일자 = Mid(rs!f_삭제여부, 1, 4) & "." & Mid(rs!f_삭제여부, 5, 2) & "." & Mid(rs!f_삭제여부, 7, 2)
             Me.GrdRecycle.Rows.Add(rs.Item("f_id"), " ", "주소록", s삭제일자, wk_name, "", rs.Item("f_성명"), rs.Item("f_휴대폰"), rs.Item("f_회사명"), rs.Item("f_직책"))
         Loop
-        rs.Close()
+        Finally
+            rs.Close()
+        End Try
     End Sub
     Public Sub Grid메모관리조회()
         If Db_Open_Plag = False Then Call DbOpen()
