@@ -124,8 +124,8 @@ Partial Public Class frmRecycle
                         ' removed.
                         rs = db.ExecuteReader("Select f_특기연결1, f_특기연결2 from T_Juso where str(f_id) = '" & Str(strDel) & "'")
                         If rs.Read = True Then
-                            특기연결1 = Trim(rs.Item("f_특기연결1"))
-                            특기연결2 = Trim(rs.Item("f_특기연결2"))
+                            특기연결1 = Trim(rs.Item("f_특기연결1").ToString())
+                            특기연결2 = Trim(rs.Item("f_특기연결2").ToString())
                         End If
                         rs.Close()
 
@@ -269,8 +269,8 @@ Partial Public Class frmRecycle
                         ' the T_Holiday rows, then the T_Juso row.
                         rs2 = db.ExecuteReader("Select f_특기연결1, f_특기연결2 from T_Juso where str(f_id) = '" & Str(strDel) & "'")
                         If rs2.Read = True Then
-                            특기연결1_2 = Trim(rs2.Item("f_특기연결1"))
-                            특기연결2_2 = Trim(rs2.Item("f_특기연결2"))
+                            특기연결1_2 = Trim(rs2.Item("f_특기연결1").ToString())
+                            특기연결2_2 = Trim(rs2.Item("f_특기연결2").ToString())
                         End If
                         rs2.Close()
 
