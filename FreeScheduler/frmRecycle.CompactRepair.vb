@@ -11,9 +11,6 @@ Partial Public Class frmRecycle
             Dim strFileName1, strFileName2 As String
             strFileName1 = DbFile_Path
             strFileName2 = My.Application.Info.DirectoryPath & "\" & "zfs30909.mdb"
-            ' Overwrite is allowed so a working file left by an earlier failed run does not block
-            ' this one.
-            File.Copy(strFileName1, strFileName2, True)
             Dim strnewdbspec As String 'New Database file name
             strnewdbspec = My.Application.Info.DirectoryPath & "\" & "yfs30909.mdb"
 
@@ -28,6 +25,11 @@ Partial Public Class frmRecycle
             Catch ex As Exception
 
             End Try
+            ' Overwrite is allowed so a working file left by an earlier failed run does not block
+            ' this one.
+            File.Copy(strFileName1, strFileName2, True)
+            ' A compacted file left by an earlier failed run would block compaction.
+            File.Delete(strnewdbspec)
             With jrengine
                 ' Engine Type=5 writes the compacted file in the Jet 4.0 format.
                 .CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strFileName2 & ";Jet OLEDB:Database Password=<DB_PASSWORD>", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strnewdbspec & ";Jet OLEDB:Engine Type=5;Jet OLEDB:Database Password=<DB_PASSWORD>")
