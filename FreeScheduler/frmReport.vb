@@ -29,6 +29,7 @@ Public Class frmReport
 
         strSql = strQuery
         sqlcon = New OleDb.OleDbConnection(m_strConn)
+        Try
         sqlcon.Open()
         sqlcmd = New OleDb.OleDbCommand
         sqlcmd.CommandText = strSql
@@ -59,9 +60,11 @@ Public Class frmReport
             ReportViewer1.LocalReport.SetParameters(rptParams)
         End If
         ReportViewer1.RefreshReport()
-        sqlcmd.Dispose()
+        Finally
+        If sqlcmd IsNot Nothing Then sqlcmd.Dispose()
         sqlcon.Close()
         adp.Dispose()
+        End Try
     End Sub
 
     Private Sub frmReport_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
