@@ -80,8 +80,8 @@ Public Class frmTodoadd
         lbl링크3.Text = ""
         lbl링크4.Text = ""
         lbl링크5.Text = ""
-        Dtp시작일시.Value = Now
         Dtp예정일시.Value = Now
+        Dtp시작일시.Value = frmDaily.MCalen.SelectionStart.Date.Add(Now.TimeOfDay)
         Dtp완료일시.Value = Now
         Lbl글자색.Visible = False
         If Db_Open_Plag = False Then DbOpen()
@@ -129,7 +129,9 @@ Public Class frmTodoadd
                 If dr.Item("f_상태") = "100" Then
                     ' The completion picker is filled before SelectedIndex 2 is set, because that
                     ' handler enables the picker and sets txt완료 to "100".
-                    Dtp완료일시.Value = New Date(Val(Mid(dr.Item("f_완료일시"), 1, 4)), Val(Mid(dr.Item("f_완료일시"), 5, 2)), Val(Mid(dr.Item("f_완료일시"), 7, 2)), Val(Mid(dr.Item("f_완료일시"), 9, 2)), Val(Mid(dr.Item("f_완료일시"), 11, 2)), Val(Mid(dr.Item("f_완료일시"), 13, 2)))
+                    If dr.Item("f_완료일시") <> "" Then
+                        Dtp완료일시.Value = New Date(Val(Mid(dr.Item("f_완료일시"), 1, 4)), Val(Mid(dr.Item("f_완료일시"), 5, 2)), Val(Mid(dr.Item("f_완료일시"), 7, 2)), Val(Mid(dr.Item("f_완료일시"), 9, 2)), Val(Mid(dr.Item("f_완료일시"), 11, 2)), Val(Mid(dr.Item("f_완료일시"), 13, 2)))
+                    End If
                     cmb상태.SelectedIndex = 2
                 ElseIf dr.Item("f_상태") = "999" Then
                     cmb상태.SelectedIndex = 0
