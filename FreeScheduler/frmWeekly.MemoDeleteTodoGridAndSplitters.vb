@@ -116,7 +116,7 @@ Partial Public Class frmWeekly
 
     Public Sub GrdTodoQuery()
         Dim SQL As String
-        Dim DBr As OleDb.OleDbDataReader, DBr_Option As OleDb.OleDbDataReader
+        Dim DBr As OleDb.OleDbDataReader = Nothing, DBr_Option As OleDb.OleDbDataReader = Nothing
 
         Dim B_추진, B_추진1 As String
         Dim B_카테고리, B_카테고리2, B_카테고리_상위 As String
@@ -367,6 +367,9 @@ Partial Public Class frmWeekly
             GrdTodo.ClearSelection()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
+        Finally
+            If DBr_Option IsNot Nothing AndAlso Not DBr_Option.IsClosed Then DBr_Option.Close()
+            If DBr IsNot Nothing AndAlso Not DBr.IsClosed Then DBr.Close()
         End Try
 
     End Sub
