@@ -113,6 +113,7 @@ Partial Public Class frmWeekly
             chkMonthMemo.Checked = True
             chkTodo.Checked = True
             chkCategoryiLjung.Checked = True
+            I = 4
         End If
 
         '///주간에 할꺼는 숨김
@@ -422,6 +423,7 @@ Partial Public Class frmWeekly
                     WeekCalen.ShowWeekNumbers = True
                 Else
                     mnuWeekNum.Checked = False
+                    WeekCalen.ShowWeekNumbers = False
                 End If
             End If
             rd.Close()
