@@ -545,12 +545,12 @@ Partial Public Class frmWeekly
                         If strHolidayYmd(1, idx2) = aryHoliday_ymd(i) Then
                             If MnuTimeView.Checked Then
                                 If aryHoliday_bold(i) = "1" Then
-                                    hDgv.Rows.Add(aryHoliday_ID, strSpace2 & aryHoliday_content(i), "01" & aryHoliday_ymd(i), "0", "", "")
+                                    hDgv.Rows.Add(aryHoliday_ID(i), strSpace2 & aryHoliday_content(i), "01" & aryHoliday_ymd(i), "0", "", "")
                                 Else
-                                    hDgv.Rows.Add(aryHoliday_ID, strSpace & aryHoliday_content(i), "01" & aryHoliday_ymd(i), "0", "", "")
+                                    hDgv.Rows.Add(aryHoliday_ID(i), strSpace & aryHoliday_content(i), "01" & aryHoliday_ymd(i), "0", "", "")
                                 End If
                             Else
-                                hDgv.Rows.Add(aryHoliday_ID, aryHoliday_content(i), "01" & aryHoliday_ymd(i), "0", "", "")
+                                hDgv.Rows.Add(aryHoliday_ID(i), aryHoliday_content(i), "01" & aryHoliday_ymd(i), "0", "", "")
                             End If
                             cDgvCellStyle = New DataGridViewCellStyle
                             If aryHoliday_bold(i) = "1" Then
