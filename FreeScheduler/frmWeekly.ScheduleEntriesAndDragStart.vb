@@ -6,8 +6,8 @@ Partial Public Class frmWeekly
 
     Private Sub View_일정(ByVal strsqlYmd1 As String, ByVal strsqlYmd2 As String)
 
-        Dim rs As OleDbDataReader
-        Dim rs1 As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing
+        Dim rs1 As OleDbDataReader = Nothing
 
         Dim dteCalen As Date
         Dim dteBasic As Date
@@ -391,6 +391,9 @@ Partial Public Class frmWeekly
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        Finally
+            If rs1 IsNot Nothing AndAlso Not rs1.IsClosed Then rs1.Close()
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
         End Try
 
     End Sub
