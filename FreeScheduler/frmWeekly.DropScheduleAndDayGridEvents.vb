@@ -214,7 +214,7 @@ Partial Public Class frmWeekly
                                                 str인명참여여부 & "')"
             id = db.ExecuteNonQuery(strSQL)
 
-            If str링크유무 = "1" Then
+            If Trim(str링크유무) = "1" Then
                 str함수 = "select max(f_id) from T_Task"
                 ' The new entry's id is taken as the largest f_id. This lookup must run after the
                 ' T_Task insert and before anything else inserts into T_Task. The same lookup is
