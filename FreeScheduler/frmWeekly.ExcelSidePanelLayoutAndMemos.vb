@@ -16,18 +16,19 @@ Partial Public Class frmWeekly
                 System.IO.File.Copy(copy_file, move_file, True)
 
             Catch ex As Exception
-                ' A failed copy is only reported. Execution goes on to open move_file, and any
-                ' error there is caught by the inner Try.
+                ' A failed copy is reported and the export stops, so the earlier sheet is not
+                ' reused.
                 MsgBox(ex.ToString())
+                Exit Sub
 
             End Try
 
+            ' These are declared without a type, so every Excel call is late-bound through
+            ' COM.
+            Dim oXL, oWB, oWSs, oWS, range
+
             'create an Excel application
             Try
-                ' These are declared without a type, so every Excel call is late-bound through
-                ' COM.
-                Dim oXL, oWB, oWSs, oWS, range
-
                 oXL = CreateObject("excel.application")
                 oWB = oXL.Workbooks
                 oWSs = oWB
@@ -87,6 +88,10 @@ Partial Public Class frmWeekly
 
             Catch ex As Exception
                 MsgBox(ex.ToString())
+                If oXL IsNot Nothing Then
+                    oXL.DisplayAlerts = False
+                    oXL.Quit()
+                End If
             End Try
 
         Catch ex As Exception
@@ -439,8 +444,8 @@ Partial Public Class frmWeekly
     End Sub
 
     Public Sub DayMemoQuery()
+        Dim RstIn As System.Data.OleDb.OleDbDataReader = Nothing
         Try
-            Dim RstIn As System.Data.OleDb.OleDbDataReader
             Dim StrTemp As String
             Dim StrTemp2 As Object
             If Db_Open_Plag = False Then DbOpen()
@@ -471,6 +476,7 @@ Partial Public Class frmWeekly
         Catch ex As Exception
             ' Any failure, including in the query, is reported with the form title and leaves the
             ' text box as it was.
+            If RstIn IsNot Nothing AndAlso Not RstIn.IsClosed Then RstIn.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
         End Try
     End Sub
