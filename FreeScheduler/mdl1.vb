@@ -503,16 +503,20 @@ Module mdl1
 
 
             ' Each pass moves i just past the next space and measures from the last line break up
-            ' to there. When that is wider than width pixels, a line break is inserted right after
-            ' that space. When InStr finds no space it returns 0, i becomes 1 and the loop ends.
-            Do While i < str.Length
-                i = InStr(i, s, " ") + 1
-                If i = 1 Then Exit Do
-                tmp = InStrRev(s, Environment.NewLine, i)
-                If frm.CreateGraphics.MeasureString(Mid(s, tmp, i - tmp + 1), fnt).Width > width Then
-                    s = s.Insert(InStrRev(s, " ", i - 1), Environment.NewLine)
-                End If
-            Loop
+            ' to there. When that is wider than width pixels, a line break is inserted after the
+            ' space before the last word, if that space lies on the current line. When InStr finds
+            ' no space it returns 0, i becomes 1 and the loop ends.
+            Using g As Graphics = frm.CreateGraphics
+                Do While i < s.Length
+                    i = InStr(i, s, " ") + 1
+                    If i = 1 Then Exit Do
+                    tmp = InStrRev(s, Environment.NewLine, i)
+                    If g.MeasureString(Mid(s, tmp, i - tmp + 1), fnt).Width > width Then
+                        Dim sp As Integer = InStrRev(s, " ", i - 2)
+                        If sp > tmp Then s = s.Insert(sp, Environment.NewLine)
+                    End If
+                Loop
+            End Using
             ' Drops the added leading CR LF. On an exception the partly wrapped text is returned
             ' with the break still at the front.
             s = Mid(s, InStr(s, vbCr) + 2)
