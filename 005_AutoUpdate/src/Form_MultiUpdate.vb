@@ -92,6 +92,7 @@ Public Class Form_MultiUpdate
                 isBusy = True
             Catch
                 lsvFileList.Items(strFileList(intFileNo)).SubItems(3).Text = "Transfer Fail"
+                btnUpdate.Enabled = True
             End Try
         End If
 
@@ -112,6 +113,7 @@ Public Class Form_MultiUpdate
             End If
         Else
             lsvFileList.Items(strFileList(intFileNo)).SubItems(3).Text = "Transfer Fail"
+            btnUpdate.Enabled = True
         End If
 
     End Sub
