@@ -107,7 +107,7 @@ Module Starter
 
                 '해쉬테이블에 변경&없는 파일 추가
                 If blnUpdateFile = True Then
-                    UpdateFileList.Add(UpFile.Name, UpFile)
+                    UpdateFileList.Add(SetBackslash(UpFile.Path) & UpFile.Name, UpFile)
                 End If
             Next
 
