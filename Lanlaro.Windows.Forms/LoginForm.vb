@@ -40,10 +40,9 @@ Public Class LoginForm
 
 
     Private Sub txtUserPwd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtUserPwd.KeyDown
-        ' Key code 13 is Enter, which goes to ProCommandControlBox rather than ProCommand, so
-        ' overriding only ProCommand still leaves Enter on the default message box.
+        ' Key code 13 is Enter, which goes to ProCommand like the login label click.
         If e.KeyCode = 13 Then
-            ProCommandControlBox("LOGIN")
+            ProCommand("LOGIN")
         End If
     End Sub
 
