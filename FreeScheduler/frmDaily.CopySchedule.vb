@@ -196,15 +196,15 @@ Partial Friend Class frmDaily
                 While reader.Read
                     li_count = li_count + 1
                     If li_count = 1 Then
-                        strLink1 = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
+                        strLink1 = If(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
                     ElseIf li_count = 2 Then
-                        strLink2 = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
+                        strLink2 = If(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
                     ElseIf li_count = 3 Then
-                        strLink3 = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
+                        strLink3 = If(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
                     ElseIf li_count = 4 Then
-                        strLink4 = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
+                        strLink4 = If(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
                     ElseIf li_count = 5 Then
-                        strLink5 = IIf(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
+                        strLink5 = If(IsDBNull(reader.Item("f_링크")), "", Trim(reader.Item("f_링크")))
                     End If
 
                 End While
