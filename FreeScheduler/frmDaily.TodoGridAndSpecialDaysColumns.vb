@@ -357,19 +357,19 @@ Partial Class frmDaily
                     Do While rs.Read
                         rg행삭제번호 = rg행삭제번호 + 1
                         If rg행삭제번호 = 1 Then
-                            linkstr = IIf(IsDBNull(rs("f_링크")) = True, "", Trim(rs("f_링크")))
+                            linkstr = If(IsDBNull(rs("f_링크")) = True, "", Trim(rs("f_링크")))
                             Exit Do
                         ElseIf rg행삭제번호 = 2 Then
-                            linkstr = IIf(IsDBNull(rs("f_링크")) = True, "", Trim(rs("f_링크")))
+                            linkstr = If(IsDBNull(rs("f_링크")) = True, "", Trim(rs("f_링크")))
                             Exit Do
                         ElseIf rg행삭제번호 = 3 Then
-                            linkstr = IIf(IsDBNull(rs("f_링크")) = True, "", Trim(rs("f_링크")))
+                            linkstr = If(IsDBNull(rs("f_링크")) = True, "", Trim(rs("f_링크")))
                             Exit Do
                         ElseIf rg행삭제번호 = 4 Then
-                            linkstr = IIf(IsDBNull(rs("f_링크")) = True, "", Trim(rs("f_링크")))
+                            linkstr = If(IsDBNull(rs("f_링크")) = True, "", Trim(rs("f_링크")))
                             Exit Do
                         ElseIf rg행삭제번호 = 5 Then
-                            linkstr = IIf(IsDBNull(rs("f_링크")) = True, "", Trim(rs("f_링크")))
+                            linkstr = If(IsDBNull(rs("f_링크")) = True, "", Trim(rs("f_링크")))
                             Exit Do
                         End If
                     Loop
