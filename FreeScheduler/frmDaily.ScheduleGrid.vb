@@ -301,7 +301,7 @@ Partial Friend Class frmDaily
                         cmd.Parameters.AddWithValue("@f_코드", Str(rs("f_id")))
                         rs2 = cmd.ExecuteReader()
                         If rs2.Read Then
-                            linkstr = IIf(IsDBNull(rs2("f_링크")) = True, "", Trim(rs2("f_링크")))
+                            linkstr = If(IsDBNull(rs2("f_링크")) = True, "", Trim(rs2("f_링크")))
                         End If
                         rs2.Close()
                     End If
