@@ -552,7 +552,7 @@ Readnextrecord1:
                                 End If
                             Catch ex As Exception
                                 If Err.Number = 5 Then
-                                    MDate3 = CDate(Mid(RecordSet1("f_년월일"), 1, 4) & "-" & Mid(RecordSet1("f_년월일"), 5, 2) & "-" & Mid(RecordSet1("f_년월일"), 7, 2))
+                                    MDate3 = CDate(Mid(RecordSet1("f_년월일"), 1, 4) & "-" & Mid(RecordSet1("f_년월일"), 5, 2) & "-" & "01")
                                     MDate3 = DateAdd(DateInterval.Month, 1, MDate3)
                                     t_Tmp_SolDate2 = Format(MDate3, "yyyy") & Format(MDate3, "MM") & Format(MDate3, "dd")
                                     If Mid(Tmp_LunDate, 5, 2) > Mid(t_Tmp_SolDate2, 5, 2) Then
