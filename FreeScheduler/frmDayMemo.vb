@@ -924,7 +924,7 @@ Public Class frmDayMemo
                 If vMsgret = MsgBoxResult.No Then Exit Sub
                 If Db_Open_Plag = False Then DbOpen()
                 vDelTime = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
-                strSql = "Update T_Monthmemo set f_삭제여부 = '" & vDelTime & "'where f_년월 = '" & vDateTime & "'"
+                strSql = "Update T_Monthmemo set f_삭제여부 = '" & vDelTime & "'where f_년월 = '" & vDateTime & "' and f_삭제여부 = '0'"
                 UpdateCont = db.ExecuteNonQuery(strSql)
                 MemoChange_Plag = False
             End If
