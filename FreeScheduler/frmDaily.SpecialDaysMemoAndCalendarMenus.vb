@@ -374,7 +374,7 @@ Partial Class frmDaily
             If 응답 = MsgBoxResult.Yes Then
                 If Not Db_Open_Plag Then DbOpen()
                 삭제일자 = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
-                SQL = "Update T_Daymemo set f_삭제여부 = '" & 삭제일자 & "'where f_년월일 = '" & 년월일 & "'"
+                SQL = "Update T_Daymemo set f_삭제여부 = '" & 삭제일자 & "'where f_년월일 = '" & 년월일 & "' and f_삭제여부 = '0'"
                 건수 = db.ExecuteNonQuery(SQL)
                 DayMemo조회()
             End If
@@ -401,7 +401,7 @@ Partial Class frmDaily
                 삭제일자 = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
                 ' Same binning as the daily memo, but the key is the six-digit year and month, so
                 ' it affects the memo for the whole month.
-                SQL = "Update T_Monthmemo set f_삭제여부 = '" & 삭제일자 & "'where f_년월 = '" & 년월 & "'"
+                SQL = "Update T_Monthmemo set f_삭제여부 = '" & 삭제일자 & "'where f_년월 = '" & 년월 & "' and f_삭제여부 = '0'"
                 건수 = db.ExecuteNonQuery(SQL)
                 MonthMemo조회()
             End If
