@@ -29,6 +29,7 @@ Public Class DailyViewsTests
     Public Sub 일별보기는_그날의_일정_추진_특기와_일메모_월메모를_보여준다()
         mdl1.db.ExecuteNonQuery("insert into T_TodoTask (f_추진내용,f_카테고리,f_시작일시,f_예정일시,f_완료일시,f_완료,f_상태,f_우선순위,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부) values ('보고서 쓰기','i0','20300301090000','20300310090000','','0','0','5','0','0','-16777216','0','20300301090000','0')")
         mdl1.db.ExecuteNonQuery("insert into T_Holiday (f_년월일,f_시분초,f_특기내용,f_음력,f_반복,f_주순서,f_요일,f_카테고리,f_이전예고일,f_이후예고일,f_특기연결1,f_특기연결2,f_주년표시,f_알람구분,f_알람예고일,f_글자색,f_글자굵게,f_글자색여부,f_삭제여부) values ('20300304','000000','창립 기념일','0','0','0','9','t0','0','0','','','0','0','0','-16777216','0','0','0')")
+        mdl1.db.ExecuteNonQuery("insert into T_Holiday (f_년월일,f_시분초,f_특기내용,f_음력,f_반복,f_주순서,f_요일,f_카테고리,f_이전예고일,f_이후예고일,f_특기연결1,f_특기연결2,f_주년표시,f_알람구분,f_알람예고일,f_글자색,f_글자굵게,f_글자색여부,f_삭제여부) values ('20300304','000000','버린 기념일','0','0','0','9','t0','0','0','','','0','0','0','-16777216','0','0','20300301090000')")
         mdl1.db.ExecuteNonQuery("update T_Option set f_첫화면 = '일별'")
         m_시작.시작(m_파일)
         Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
@@ -41,6 +42,7 @@ Public Class DailyViewsTests
         Assert.Contains("오후 점검", 칸(일별.Grd할일))
         Assert.Contains(칸(일별.Grd추진사항), Function(s) s.Contains("보고서 쓰기"))
         Assert.Contains(칸(일별.Grd특기사항), Function(s) s.Contains("창립 기념일"))
+        Assert.DoesNotContain(칸(일별.Grd특기사항), Function(s) s.Contains("버린 기념일"))
 
         ' The day memo, then the month memo, each written in frmDayMemo and saved.
         For Each 메뉴 In {일별.Mnu일메모추가, 일별.Mnu월메모추가}
@@ -110,6 +112,38 @@ Public Class DailyViewsTests
             Assert.Contains(사흘, Function(s) s.StartsWith("▶") AndAlso s.Contains("아침 회의") AndAlso s.Contains(vbLf & "▶") AndAlso s.Contains("오후 점검") AndAlso Not s.Contains("목요 보고"))
             Assert.Contains(엿새, Function(s) s.StartsWith("▶") AndAlso s.Contains("목요 보고"))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub 떨어진_두_지난일정을_고르면_그_둘만_완료표시된다()
+        Dim id = Enumerable.Range(1, 3).Select(Function(i) 자료파일사본.일정추가("20300301", "090000", "090000", "지난일정" & i)).ToArray()
+        mdl1.db.ExecuteNonQuery("update T_Task set f_이후예고일 = '20300310' where f_년월일 = '20300301'")
+        mdl1.db.ExecuteNonQuery("update T_Option set f_첫화면 = '일별'")
+        m_시작.시작(m_파일)
+        Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
+        일별.MCalen.SetDate(New Date(2030, 3, 4))
+        Application.DoEvents()
+
+        Dim 행 = 일별.Grd특기사항.Rows.Cast(Of DataGridViewRow)().Where(Function(r) CStr(r.Cells(6).Value) = "Y").ToList()
+        Assert.Equal(3, 행.Count)
+        일별.Grd특기사항.ClearSelection()
+        행(0).Selected = True
+        행(2).Selected = True
+        일별.Mnu일정완료표시.PerformClick()
+        Assert.Equal({"1", "0", "1"}, id.Select(Function(x) If(CStr(mdl1.db.ExecuteScalar("select f_완료 from T_Task where f_id = " & x)) = "0", "0", "1")))
+    End Sub
+
+    <Fact>
+    Public Sub 일메모를_저장해도_휴지통의_그날_메모는_그대로다()
+        mdl1.db.ExecuteNonQuery("insert into T_Daymemo (f_년월일,f_일메모,f_입력일시,f_삭제여부) values ('20300304','버린 메모','20300301090000','20300302090000')")
+        mdl1.db.ExecuteNonQuery("insert into T_Daymemo (f_년월일,f_일메모,f_입력일시,f_삭제여부) values ('20300304','둔 메모','20300303090000','0')")
+        Dim f As New frmDayMemo
+        f.Show(Nothing, "일메모", New Date(2030, 3, 4))
+        Application.DoEvents()
+        f.txtMemo.Text = "고친 메모"
+        f.tbtn저장.PerformClick()
+        f.Dispose()
+        Assert.Equal("버린 메모", mdl1.db.ExecuteScalar("select f_일메모 from T_Daymemo where f_삭제여부 <> '0'"))
     End Sub
 
 End Class
