@@ -146,4 +146,17 @@ Public Class DailyViewsTests
         Assert.Equal("버린 메모", mdl1.db.ExecuteScalar("select f_일메모 from T_Daymemo where f_삭제여부 <> '0'"))
     End Sub
 
+    <Fact>
+    Public Sub 월메모를_31일에_열고_30일까지인_달을_고르면_그달_메모가_열린다()
+        mdl1.db.ExecuteNonQuery("insert into T_Monthmemo (f_년월,f_월메모,f_입력일시,f_삭제여부) values ('203004','사월 메모','20300410090000','0')")
+        Dim f As New frmDayMemo
+        f.Show(Nothing, "월메모", New Date(2030, 1, 31))
+        Application.DoEvents()
+        f.GrdGroup2.ClearSelection()
+        f.GrdGroup2.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value) = "203004").Selected = True
+        Application.DoEvents()
+        Assert.Equal("사월 메모", f.txtMemo.Text)
+        f.Dispose()
+    End Sub
+
 End Class
