@@ -15,8 +15,8 @@ Partial Public Class frmFind
         Return Replace(value, "'", "''")
     End Function
     Private Sub Grid추진조회()
+        Dim rs As OleDbDataReader = Nothing, rs2 As OleDbDataReader = Nothing
         Try
-            Dim rs, rs2 As OleDbDataReader
             Dim strDeviceTime As String
             Dim strYoil As String
             Dim strCategoriCode As String
@@ -189,11 +189,14 @@ Partial Public Class frmFind
             ' Any failure is reported in a message box. Rows already added before the failure stay
             ' in the grid.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
+        Finally
+            If rs2 IsNot Nothing AndAlso Not rs2.IsClosed Then rs2.Close()
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
         End Try
     End Sub
     Private Sub Grid일메모조회()
+        Dim mrs As OleDbDataReader = Nothing
         Try
-            Dim mrs As OleDbDataReader
             Dim DTNumString As String
             Dim strYoil As String
             Dim strMemo As String
@@ -244,11 +247,13 @@ Partial Public Class frmFind
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
+        Finally
+            If mrs IsNot Nothing AndAlso Not mrs.IsClosed Then mrs.Close()
         End Try
     End Sub
     Private Sub Grid월메모조회()
+        Dim mrs As OleDbDataReader = Nothing
         Try
-            Dim mrs As OleDbDataReader
             Dim DTNumString As String
             Dim strMemo As String
             Dim strFirstDate As String
@@ -295,6 +300,8 @@ Partial Public Class frmFind
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
+        Finally
+            If mrs IsNot Nothing AndAlso Not mrs.IsClosed Then mrs.Close()
         End Try
     End Sub
 
