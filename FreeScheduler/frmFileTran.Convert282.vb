@@ -814,7 +814,7 @@ Partial Public Class frmFileTran
 
                     v2 = IIf(IsDBNull(dr90("db그룹이름")) = True, "", Trim(dr90("db그룹이름")))
                     Try
-                        sql30 = "Select count(id) from T_Group where db그룹이름 = '" & v2 & "'"
+                        sql30 = "Select count(id) from T_Group where db그룹이름 = '" & v2.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -911,7 +911,7 @@ Partial Public Class frmFileTran
                     v8 = IIf(IsDBNull(dr90("db입력일자")) = True, "20080101", Trim(dr90("db입력일자")))
                     v2 = IIf(IsDBNull(dr90("db성명")) = True, "", Trim(dr90("db성명")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v2 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v2.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -922,7 +922,7 @@ Partial Public Class frmFileTran
 
                     v3 = IIf(IsDBNull(dr90("db직책")) = True, "", Trim(dr90("db직책")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v3 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v3.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -933,7 +933,7 @@ Partial Public Class frmFileTran
 
                     v4 = IIf(IsDBNull(dr90("db회사")) = True, "", Trim(dr90("db회사")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v4 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v4.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -943,7 +943,7 @@ Partial Public Class frmFileTran
                     End Try
                     v5 = IIf(IsDBNull(dr90("db회사전화")) = True, "", Trim(dr90("db회사전화")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v5 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v5.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -954,7 +954,7 @@ Partial Public Class frmFileTran
 
                     v6 = IIf(IsDBNull(dr90("db자택전화")) = True, "", Trim(dr90("db자택전화")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v6 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v6.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -965,7 +965,7 @@ Partial Public Class frmFileTran
 
                     v7 = IIf(IsDBNull(dr90("db휴대폰")) = True, "", Trim(dr90("db휴대폰")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v7 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v7.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -976,7 +976,7 @@ Partial Public Class frmFileTran
 
                     일요일 = IIf(IsDBNull(dr90("db팩스")) = True, "", Trim(dr90("db팩스")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & 일요일 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & 일요일.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -1022,7 +1022,7 @@ Partial Public Class frmFileTran
 
                     v16 = IIf(IsDBNull(dr90("db회사우편")) = True, "", Trim(dr90("db회사우편")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v16 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v16.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -1032,7 +1032,7 @@ Partial Public Class frmFileTran
 
                     v15 = IIf(IsDBNull(dr90("db회사주소")) = True, "", Trim(dr90("db회사주소")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v15 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v15.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -1043,7 +1043,7 @@ Partial Public Class frmFileTran
 
                     v14 = IIf(IsDBNull(dr90("db회사주소2")) = True, "", Trim(dr90("db회사주소2")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v14 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v14.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -1060,7 +1060,7 @@ Partial Public Class frmFileTran
 
                     v13 = IIf(IsDBNull(dr90("db자택우편")) = True, "", Trim(dr90("db자택우편")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v13 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v13.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -1071,7 +1071,7 @@ Partial Public Class frmFileTran
 
                     v12 = IIf(IsDBNull(dr90("db자택주소")) = True, "", Trim(dr90("db자택주소")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v12 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v12.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
@@ -1082,7 +1082,7 @@ Partial Public Class frmFileTran
 
                     v11 = IIf(IsDBNull(dr90("db자택주소2")) = True, "", Trim(dr90("db자택주소2")))
                     Try
-                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v11 & "'"
+                        sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v11.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
 
                     Catch ex As Exception
