@@ -116,6 +116,8 @@ Partial Public Class frmFileTran
                         rsRecord1.Close()
                         db원본Dbc.Close()
                         db원본 = False '클래스 열기,닫기 식별기호.
+                        db번역Dbc.Close() '클래스 닫기
+                        db번역 = False '클래스 열기,닫기 식별기호.
                         Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
@@ -128,6 +130,8 @@ Partial Public Class frmFileTran
                         rsRecord1.Close()
                         db원본Dbc.Close()
                         db원본 = False '클래스 열기,닫기 식별기호.
+                        db번역Dbc.Close() '클래스 닫기
+                        db번역 = False '클래스 열기,닫기 식별기호.
                         Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
@@ -141,6 +145,8 @@ Partial Public Class frmFileTran
                         rsRecord1.Close()
                         db원본Dbc.Close()
                         db원본 = False '클래스 열기,닫기 식별기호.
+                        db번역Dbc.Close() '클래스 닫기
+                        db번역 = False '클래스 열기,닫기 식별기호.
                         Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
@@ -165,6 +171,8 @@ Partial Public Class frmFileTran
                             rsRecord1.Close()
                             db원본Dbc.Close()
                             db원본 = False '클래스 열기,닫기 식별기호.
+                            db번역Dbc.Close() '클래스 닫기
+                            db번역 = False '클래스 열기,닫기 식별기호.
                             Me.Cursor = Cursors.Default
                             Exit Sub
                         End If
