@@ -61,4 +61,35 @@ Public Class FindTests
         찾기.Close()
     End Sub
 
+    <Fact>
+    Public Sub 선택한_줄_없이_삭제하면_알리고_끝난다()
+        m_답.주창()
+        Dim 찾기 As frmFind = FreeScheduler.My.MyProject.Forms.frmFind
+        찾기.Visible = True
+        찾기.chk일정.Checked = True
+        찾기.txtFind.Text = "워크숍"
+        찾기.btnFind.PerformClick()
+        찾기.GrdFind.ClearSelection()
+        m_답.글.Clear()
+        찾기.Mnu검색삭제.PerformClick()
+        Assert.Equal({"삭제할 선택된 일정이 없습니다."}, m_답.글.ToArray())
+        찾기.Close()
+    End Sub
+
+    <Fact>
+    Public Sub 추진만_골라도_추진을_찾는다()
+        m_답.주창()
+        mdl1.db.ExecuteNonQuery("insert into T_TodoTask (f_추진내용,f_카테고리,f_시작일시,f_상태,f_삭제여부) values ('워크숍 자료 정리','i0','20300110','0','0')")
+        Dim 찾기 As frmFind = FreeScheduler.My.MyProject.Forms.frmFind
+        찾기.Visible = True
+        찾기.chk일정.Checked = False
+        찾기.chk추진.Checked = True
+        찾기.chk일메모.Checked = False
+        찾기.chk월메모.Checked = False
+        찾기.txtFind.Text = "워크숍"
+        찾기.btnFind.PerformClick()
+        Assert.Equal({"추진|워크숍 자료 정리"}, 찾기.GrdFind.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & "|" & r.Cells(5).Value).ToArray())
+        찾기.Close()
+    End Sub
+
 End Class
