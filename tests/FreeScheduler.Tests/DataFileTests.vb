@@ -49,4 +49,26 @@ Public Class DataFileTests
         Assert.Equal("메모7", Scalar("select f_제목 from T_Memo"))
     End Sub
 
+    <Fact>
+    Public Sub RefusedOldFileLeavesTheDataFileOpen()
+        ' A 2.7 file (db수정일자 20060801) offered as 2.82 is refused after the data file was closed.
+        Dim 옛 As String = Path.Combine(m_자료.폴더, "schedule.mdb")
+        File.WriteAllBytes(옛, {})
+        Dim c As New clscdb("Data Source=" & 옛)
+        c.ExecuteNonQuery("create table T_Option (db수정일자 text)")
+        c.ExecuteNonQuery("insert into T_Option values ('20060801')")
+        c.Close()
+        Using 답 As New 대화응답
+            Dim f As New frmFileTran
+            f.Show()
+            f.txtFileName.Text = 옛
+            f.txtFileName2.Text = 옛
+            f.btn변환.PerformClick()
+            Assert.Equal(2, 답.메시지수)
+            ' Closing deletes the work copies.
+            f.Close()
+        End Using
+        Assert.True(mdl1.Db_Open_Plag)
+    End Sub
+
 End Class
