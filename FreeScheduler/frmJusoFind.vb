@@ -97,6 +97,7 @@ Partial Public Class frmJusoFind
                             Exit For
                         Else
                             TargetCol = TargetCol + 1
+                            j = -1
                         End If
                     End If
                 Next j
