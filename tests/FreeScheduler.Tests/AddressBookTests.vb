@@ -82,4 +82,13 @@ Public Class AddressBookTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub 그룹을_못찾은_연락처의_그룹칸은_빈칸()
+        mdl1.db.ExecuteNonQuery("update T_Juso set f_그룹 = 'j9' where f_성명 = '홍길동'")
+        Using f As New frmJusoMain
+            f.Show()
+            Assert.Equal({"일반", ""}, {CStr(f.GrdJuso.Item(4, 0).Value), CStr(f.GrdJuso.Item(4, 1).Value)})
+        End Using
+    End Sub
+
 End Class
