@@ -83,4 +83,21 @@ Public Class CategoryHolidayTests
         Assert.DoesNotContain(m_일별.Grd특기사항.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "창립 기념일")
     End Sub
 
+    <Fact>
+    Public Sub 주소록에서_만든_특기사항을_고쳐도_연결은_남는다()
+        mdl1.db.ExecuteNonQuery("insert into T_Holiday (f_년월일,f_시분초,f_특기내용,f_음력,f_반복,f_주순서,f_요일,f_카테고리,f_이전예고일,f_이후예고일,f_특기연결1,f_특기연결2,f_주년표시,f_알람구분,f_알람예고일,f_글자색,f_글자굵게,f_글자색여부,f_삭제여부) values ('19800102','000000','홍길동 생일','0','1','','9','t0','0','0','20240101120000','','0','0','9999','-16777216','0','0','0')")
+        대화응답.열리면(Of frmHoliday)(Sub(h)
+                                   h.Grd특기사항.CurrentCell = h.Grd특기사항.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = "홍길동 생일").Cells(1)
+                                   대화응답.열리면(Of frmHolidayadd)(Sub(f)
+                                                                 f.txt특기사항내용.Text = "길동 생일"
+                                                                 f.btn저장.PerformClick()
+                                                             End Sub)
+                                   h.btn수정.PerformClick()
+                                   h.btn닫기.PerformClick()
+                               End Sub)
+        m_일별.Mnu특기사항관리.PerformClick()
+
+        Assert.Equal("20240101120000", mdl1.db.ExecuteScalar("select f_특기연결1 from T_Holiday where f_특기내용 = '길동 생일'"))
+    End Sub
+
 End Class
