@@ -91,4 +91,18 @@ Public Class AddressBookTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub 날짜가_아닌_열글자_생일은_비우고_가져온다()
+        Using im As New frmJusoExcelim
+            im.Show()
+            im.GrdJuso.Rows.Add("박영수", "abcdefghij")
+            im.Cmb0.SelectedIndex = 2
+            im.Cmb1.SelectedIndex = 12
+            Dim 답 As New 대화응답
+            im.btn저장.PerformClick()
+            답.Dispose()
+        End Using
+        Assert.Equal("", mdl1.db.ExecuteScalar("select f_생일 from T_Juso where f_성명 = '박영수'"))
+    End Sub
+
 End Class
