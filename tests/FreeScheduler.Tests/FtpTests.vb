@@ -57,4 +57,24 @@ Public Class FtpTests
         FreeScheduler.My.MyProject.Forms.frmMonthly.Close()
     End Sub
 
+    <Fact>
+    Public Sub 올리기에_실패하면_자료파일사본을_닫는다()
+        Dim f As New frmFtp
+        Dim 열림 As Boolean
+        대화응답.보이면(Sub()
+                          f.btnOk.PerformClick()
+                          ' Still open, the copy would refuse the next try's delete under Windows.
+                          Try
+                              File.Open(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ftp_fsched.bck"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
+                          Catch ex As IOException
+                              열림 = True
+                          End Try
+                          f.Close()
+                      End Sub)
+        Dim 답 As New 대화응답
+        f.ShowDialog(Nothing, "전송", "", "", "127.0.0.1:" & m_server.포트, "fsched", "fsuser", "틀린비번")
+        답.Dispose()
+        Assert.False(열림)
+    End Sub
+
 End Class
