@@ -22,7 +22,11 @@ Partial Public Class frmJusoFind
     Public Sub Find양력일자검색()
         Dim Find주소록이름 As String = ""
         Dim Find주소록코드 As String
+        If Db_Open_Plag = False Then
+            DbOpen()
+        End If
         Dim rs As OleDbDataReader = db.ExecuteReader("Select f_코드 from T_Categori")
+        rs.Close()
         Dim rsNaeyong As OleDbDataReader
 
         Dim dt생일s, dt생일e, dt기념일s, dt기념일e As String
@@ -207,13 +211,14 @@ Partial Public Class frmJusoFind
 
 
         ' For each matching row, the group name is looked up while rs is still open and being
-        ' read. Find주소록이름 is not reset between rows. If a lookup finds nothing, the name from the
-        ' previous row stays, or "" for the first row.
+        ' read. If a lookup finds nothing, the name is left empty.
         Do While rs.Read = True
             rsNaeyong = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" & rs!f_그룹 & "'")
 
             If rsNaeyong.Read Then
                 Find주소록이름 = rsNaeyong!f_이름
+            Else
+                Find주소록이름 = ""
             End If
             rsNaeyong.Close()
 
