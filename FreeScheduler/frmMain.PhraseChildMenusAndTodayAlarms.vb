@@ -134,10 +134,9 @@ Partial Public Class frmMain
 
                                     MyReader2.TextFieldType = FileIO.FieldType.Delimited
                                     MyReader2.SetDelimiters("%%%%%%%")
-                                    ' Unlike the first pass, this parser drops "//" lines itself,
-                                    ' so they are not counted in int_Phrase_Cnt here and the
-                                    ' numbering in this pass can differ from the first.
-                                    MyReader2.CommentTokens = New String() {"//"}
+                                    ' As in the first pass, "//" lines are read and counted in
+                                    ' int_Phrase_Cnt, so the numbering matches the first pass.
+                                    MyReader2.CommentTokens = New String() {}
 
                                     While Not MyReader2.EndOfData
                                         Try
