@@ -266,7 +266,9 @@ Partial Public Class frmMain
         Dim frm As System.Windows.Forms.Form = Me.ActiveMdiChild
         Dim SelDay As Date
 
-        If frm.Name = "frmDaily" Then
+        If frm Is Nothing Then
+            SelDay = Now.Date
+        ElseIf frm.Name = "frmDaily" Then
             SelDay = frmDaily.MCalen.SelectionStart.Date
         ElseIf frm.Name = "frmMonthly" Then
             SelDay = frmMonthly.DtpMdate.Value
@@ -442,6 +444,7 @@ Partial Public Class frmMain
 
     Private Sub MnuD오늘이동_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuD오늘이동.Click
         Dim frm As System.Windows.Forms.Form = Me.ActiveMdiChild
+        If frm Is Nothing Then Exit Sub
 
         ' The search form has no calendar date, so date navigation does nothing there.
         If ActiveMdiChild.Name = "frmFind" Then
@@ -457,6 +460,7 @@ Partial Public Class frmMain
 
     Private Sub MnuD이전달이동_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuD이전달이동.Click
         Dim frm As System.Windows.Forms.Form = Me.ActiveMdiChild
+        If frm Is Nothing Then Exit Sub
 
         If ActiveMdiChild.Name = "frmFind" Then
             Exit Sub
@@ -473,6 +477,7 @@ Partial Public Class frmMain
 
     Private Sub MnuD다음달이동_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuD다음달이동.Click
         Dim frm As System.Windows.Forms.Form = Me.ActiveMdiChild
+        If frm Is Nothing Then Exit Sub
 
         If ActiveMdiChild.Name = "frmFind" Then
             Exit Sub
