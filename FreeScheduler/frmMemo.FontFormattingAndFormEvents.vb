@@ -90,9 +90,9 @@ Partial Public Class frmMemo
                 Dim s0 As Integer = rtxtMemo.SelectionStart ' Record the current selection, if any
                 Dim l0 As Integer = rtxtMemo.SelectionLength
 
-                ' Same toggle rule as bold: the character at the selection start plus one decides
+                ' Same toggle rule as bold: the first selected character decides
                 ' whether italic is added to or removed from every selected character.
-                rtxtMemo.SelectionStart = s0 + 1 '' Find the Font at the selection
+                rtxtMemo.SelectionStart = s0 '' Find the Font at the selection
 
                 rtxtMemo.SelectionLength = 1
 
@@ -161,7 +161,7 @@ Partial Public Class frmMemo
                 Dim l0 As Integer = rtxtMemo.SelectionLength
 
                 ' Same toggle rule as bold and italic, applied to underline.
-                rtxtMemo.SelectionStart = s0 + 1 '' Find the Font at the selection
+                rtxtMemo.SelectionStart = s0 '' Find the Font at the selection
 
                 rtxtMemo.SelectionLength = 1
 
