@@ -427,7 +427,8 @@ Partial Public Class frmMemo
     Private Sub btn일반모드_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn일반모드.Click
         Dim NewMsg As MsgBoxResult
         If BonmunChange = True And lbl보호중.Visible = False AndAlso TreeView1.Visible = False AndAlso GrdTitle.RowCount > 0 Then
-            Dim strChgMsg As String = "메모 : [" & Trim(GrdTitle.Item(2, GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value) & "]의 내용이 변경되었습니다." + vbCrLf + vbCrLf + "변경된 내용을 저장하시겠습니까?"
+            Dim selRow As Integer = GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            Dim strChgMsg As String = "메모 : [" & If(selRow >= 0, Trim(GrdTitle.Item(2, selRow).Value), "") & "]의 내용이 변경되었습니다." + vbCrLf + vbCrLf + "변경된 내용을 저장하시겠습니까?"
             NewMsg = MsgBox(strChgMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "저장")
             If NewMsg = MsgBoxResult.Yes Then
                 Call SaveMemo()
