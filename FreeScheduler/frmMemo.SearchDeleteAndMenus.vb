@@ -49,7 +49,8 @@ Partial Public Class frmMemo
             ' the tree is hidden, that is, in search mode.
             If BonmunChange And lbl보호중.Visible = False And TreeView1.Visible = False Then
                 If GrdTitle.RowCount > 0 Then
-                    strLogo = "메모 : [" & Trim(GrdTitle.Item(2, GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value)
+                    Dim selRow As Integer = GrdTitle.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+                    strLogo = "메모 : [" & If(selRow >= 0, Trim(GrdTitle.Item(2, selRow).Value), "")
                     sTitle = strLogo & "]의 내용이 변경되었습니다." & vbCrLf & vbCrLf & _
                              "변경된 내용을 저장하시겠습니까?"
                     Ans = MsgBox(sTitle, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "저장")
