@@ -39,6 +39,22 @@ Public Class StartOptionsTests
     End Sub
 
     <Fact>
+    Public Sub 자료파일2가_없으면_쓰던_파일이_남는다()
+        ' File 2 was there at the start (its menu enabled) and is gone when it is chosen.
+        Dim 파일2 As String = m_시작.자료파일("2", "둘째")
+        mdl1.WriteIni(mdl1.IniFileName, "fsched", "fsDbPath2", 파일2)
+        Dim 파일 As String = m_시작.자료파일("3", "셋째")
+        m_시작.시작(파일)
+        File.Delete(파일2)
+        Dim 메인 As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
+        메인.MMnu자료파일2.PerformClick()
+
+        Assert.Equal(파일, mdl1.DbFile_Path)
+        Assert.True(mdl1.Db_Open_Plag)
+        Assert.True(메인.EditMenu.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub 옵션에서_저장한_설정과_암호를_시작때_읽는다()
         Dim 파일 As String = m_시작.자료파일("1", "")
         m_시작.시작(파일)
