@@ -55,6 +55,15 @@ Public Class StartOptionsTests
     End Sub
 
     <Fact>
+    Public Sub 종료때_백업복사가_실패해도_종료작업이_끝난다()
+        ' A scheduler name too long for a file name makes the backup copy fail.
+        m_시작.시작(m_시작.자료파일("1", New String("x"c, 300)))
+        Dim 물음 As Integer = m_시작.답.메시지수
+        FreeScheduler.My.MyProject.Forms.frmMain.Main종료시실행()
+        Assert.Equal(물음 + 1, m_시작.답.메시지수)
+    End Sub
+
+    <Fact>
     Public Sub 옵션에서_저장한_설정과_암호를_시작때_읽는다()
         Dim 파일 As String = m_시작.자료파일("1", "")
         m_시작.시작(파일)
