@@ -34,6 +34,24 @@ Public Class DataFileTests
     End Sub
 
     <Fact>
+    Public Sub Upgrade20120701TurnsTheDoneFlagIntoADate()
+        ' A file from before 2012-07-01: none of the columns and tables that upgrade adds.
+        For Each t As String In {"T_Task", "T_TodoTask", "T_Holiday", "T_Juso", "T_Daymemo", "T_Memo", "T_MemoChul", "T_MonthMemo"}
+            mdl1.db.ExecuteNonQuery("ALTER TABLE " & t & " DROP COLUMN f_삭제여부")
+        Next
+        For Each c As String In {"T_Task DROP COLUMN f_인명참여여부", "T_Categori DROP COLUMN f_카테고리색", "T_Categori DROP COLUMN f_카테고리순서"}
+            mdl1.db.ExecuteNonQuery("ALTER TABLE " & c)
+        Next
+        mdl1.db.ExecuteNonQuery("DROP TABLE T_TaskJuso")
+        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_일정내용,f_완료) values ('2012070109','끝난 일','1')")
+        Using 답 As New 대화응답, f As New frmMain
+            GetType(frmMain).GetMethod("DbsuJung20120701", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+            Assert.Equal(0, 답.메시지수)
+        End Using
+        Assert.Equal("20120701", Scalar("select f_완료 from T_Task where f_일정내용 = '끝난 일'"))
+    End Sub
+
+    <Fact>
     Public Sub CompactionKeepsTheRows()
         For i As Integer = 1 To 30
             mdl1.db.ExecuteNonQuery("insert into T_Memo (f_제목,f_본문,f_삭제여부) values ('메모" & i & "','" & New String("x"c, 2000) & "','0')")
