@@ -4,7 +4,8 @@ Imports FreeScheduler
 ''' <summary>
 ''' Jobs that went wrong in Mono's event order, on a copy of the shipped data file: the month view
 ''' built before its Load (Activated comes first under Mono), the quick date move after the month
-''' view was activated again, and the symbol dialog reopened on its last cell.
+''' view was activated again, the symbol dialog reopened on its last cell, and a month past the
+''' lunar calendar's last year.
 ''' </summary>
 Public Class MonthViewSymbolTests
     Implements IDisposable
@@ -59,6 +60,18 @@ Public Class MonthViewSymbolTests
 
         Assert.Equal("월메모 (2020년7월)", 월별.lblMonthMe.Text)
         Assert.Contains("칠월 일정", 칸내용(월별))
+    End Sub
+
+    <Fact>
+    Public Sub 음력달력_범위밖의_달도_모든_날을_보인다()
+        Dim 월별 As frmMonthly = FreeScheduler.My.MyProject.Forms.frmMonthly
+        Using 응답 As New 대화응답
+            월별.MonthAck()
+            Call New frmDateMove().날짜이동(New Date(2051, 3, 15))
+            Assert.Equal(0, 응답.메시지수)
+            Assert.Contains("|31|", 칸내용(월별))
+            Assert.DoesNotContain("(/)", 칸내용(월별))
+        End Using
     End Sub
 
     <Fact>
