@@ -5,7 +5,7 @@ Imports FreeScheduler
 ''' <summary>
 ''' Jobs that Mono's event order and X server broke, on a copy of the shipped data file: the memo
 ''' search, the day memo's day list, the weekly view's day cells and the screen print of a
-''' maximized main window.
+''' maximized main window; and the schedule print of the "없음" category.
 ''' </summary>
 Public Class MemoWeeklyPrintTests
     Implements IDisposable
@@ -95,6 +95,19 @@ Public Class MemoWeeklyPrintTests
         Assert.Equal(2, 일정칸)
         w.Close()
         틀.Close()
+    End Sub
+
+    <Fact>
+    Public Sub 일정인쇄는_없음_카테고리의_일정을_고른다()
+        Dim f As New frmPrint
+        f.Show()
+        Application.DoEvents()
+        f.cmb일정카테고리.Text = "없음"
+        대화응답.열리면(Of frmReport)(Sub(r) r.Close())
+        f.btn출력.PerformClick()
+
+        Assert.Contains("f_카테고리 = 'i0'", mdl1.QUERY_STRING)
+        f.Close()
     End Sub
 
     <Fact>
