@@ -73,8 +73,8 @@ Partial Public Class frmRecycle
             ' Holidays tied to a trashed contact go too. A blank key is skipped so it cannot match
             ' every holiday whose key is blank.
             Do Until rs.Read = False
-                특기연결1 = Trim(rs("f_특기연결1"))
-                특기연결2 = Trim(rs("f_특기연결2"))
+                특기연결1 = Trim(rs("f_특기연결1").ToString())
+                특기연결2 = Trim(rs("f_특기연결2").ToString())
 
                 If 특기연결1 <> "" Then
                     ' Quotes are doubled so the key stays one SQL string literal.
