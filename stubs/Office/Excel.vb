@@ -35,6 +35,9 @@ Namespace Global.Microsoft.Office.Interop.Excel
         Public Sub Quit()
             m_Workbooks.CloseAll()
         End Sub
+
+        ''' <summary>Kept only to be set: the stand-in asks nothing when it quits.</summary>
+        Public Property DisplayAlerts As Boolean = True
     End Class
 
     <ProgId("excel.application"), ComVisible(True)>
