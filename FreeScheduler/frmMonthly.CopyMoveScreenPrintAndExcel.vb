@@ -239,15 +239,16 @@ Partial Public Class frmMonthly
 
 			Try
 				' Each export overwrites the last one. If the copy fails, the message is shown and
-				' whatever file is at Copydest is still opened.
+				' the export stops, so the earlier sheet is not reused.
 				System.IO.File.Copy(Copysrc, Copydest, True)
 			Catch ex As Exception
 				MsgBox(ex.ToString)
+				Exit Sub
 			End Try
 
-			Try
+			Dim xlapp, xlWb, xlColl, xlSh, xlSheets As Object
 
-				Dim xlapp, xlWb, xlColl, xlSh, xlSheets As Object
+			Try
 
 				xlapp = CreateObject("excel.application", "")
 
@@ -312,6 +313,10 @@ Partial Public Class frmMonthly
 
 			Catch ex As Exception
 				MsgBox(ex.ToString)
+				If xlapp IsNot Nothing Then
+					xlapp.DisplayAlerts = False
+					xlapp.Quit()
+				End If
 			End Try
 
 
