@@ -117,6 +117,7 @@ Partial Public Class frmMonthly
             chkMonthMemo.Checked = True
             chkTodo.Checked = True
             chkCategoryiLjung.Checked = True
+            check_count = 4
         End If
 
         Me.GrdTodoSet()
@@ -136,8 +137,7 @@ Partial Public Class frmMonthly
             spcMonth2.SplitterDistance = Val(mdl1.ReadIni(mdl1.IniFileName, "fsched", "spcMonth2_Height", "140"))
             ' The number of panels restored from settings decides how many inner splitters get a
             ' saved position. With one panel there is nothing to split. When the four defaults
-            ' were switched on because none was saved, check_count is still 0, so no case runs and
-            ' the splitters keep their designer positions.
+            ' were switched on because none was saved, check_count is 4.
             Select Case check_count
                 Case 1
 
