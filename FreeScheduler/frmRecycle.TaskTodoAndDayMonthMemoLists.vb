@@ -166,8 +166,8 @@ Partial Public Class frmRecycle
     ''' </summary>
     Private Sub Grid추진조회()
 
-        Dim rs As OleDbDataReader
-        Dim rs1 As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing
+        Dim rs1 As OleDbDataReader = Nothing
         Dim Gday_youil, Stime As String
         Dim Gday2_youil, Til_suffer, Til_gubun, Til_content, Til_percent, Til_repeat As String
         Dim From_Date, From_date2 As Date
@@ -266,6 +266,9 @@ Partial Public Class frmRecycle
 
         Catch Ex As Exception
             MsgBox(Ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        Finally
+            If rs1 IsNot Nothing AndAlso Not rs1.IsClosed Then rs1.Close()
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
         End Try
 
     End Sub
@@ -275,7 +278,7 @@ Partial Public Class frmRecycle
     ''' </summary>
     Private Sub Grid일메모조회()
 
-        Dim rs As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing
         Dim Gday_youil As String
         Dim Gday2_youil, s삭제일자, Til_content As String
         Dim From_Date, From_date2 As Date
@@ -321,6 +324,8 @@ Partial Public Class frmRecycle
 
         Catch Ex As Exception
             MsgBox(Ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        Finally
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
         End Try
     End Sub
 
@@ -330,7 +335,7 @@ Partial Public Class frmRecycle
     ''' </summary>
     Private Sub Grid월메모조회()
 
-        Dim rs As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing
         Dim Gday_youil As String
         Dim Gday2_youil, s삭제일자, Til_content As String
         Dim From_Date, From_date2 As Date
@@ -373,6 +378,8 @@ Partial Public Class frmRecycle
 
         Catch Ex As Exception
             MsgBox(Ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        Finally
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
         End Try
     End Sub
 End Class
