@@ -166,7 +166,7 @@ Partial Public Class frmRecycle
             S_To = Format(Now.Date, "yyyyMMdd")
             rs = db.ExecuteReader("Select f_id,f_메모철코드,f_제목,f_본문텍스트,f_삭제여부 from T_Memo where Mid(f_삭제여부,1,8) >= '" & S_from & "' and Mid(f_삭제여부,1,8) <= '" & S_To & "' order by f_메모철코드,f_제목")
         End If
-
+        Try
         Do While rs.Read = True
             ' Only the first 30 characters are kept, and line breaks become spaces so the preview
             ' fits one grid line.
@@ -176,7 +176,9 @@ Partial Public Class frmRecycle
             s삭제일자 = Mid(rs!f_삭제여부, 1, 4) & "." & Mid(rs!f_삭제여부, 5, 2) & "." & Mid(rs!f_삭제여부, 7, 2)
             Me.GrdRecycle.Rows.Add(rs!f_id, " ", "메모관리", s삭제일자, rs!f_제목, "", s내용, "", "", "")
         Loop
-        rs.Close()
+        Finally
+            rs.Close()
+        End Try
     End Sub
 
 End Class
