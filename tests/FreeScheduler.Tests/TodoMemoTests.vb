@@ -53,6 +53,21 @@ Public Class TodoMemoTests
     End Sub
 
     <Fact>
+    Public Sub 진행중_100으로_저장한_추진사항의_수정창이_열린다()
+        m_답.주창()
+        ' 진행 중 with 100 typed is saved as f_상태 '100' with no completion date.
+        mdl1.db.ExecuteNonQuery("insert into T_TodoTask (f_추진내용,f_카테고리,f_시작일시,f_예정일시,f_완료일시,f_완료,f_상태,f_우선순위,f_링크유무,f_글자굵게,f_글자색,f_글자색여부,f_입력일시,f_삭제여부) values ('다 된 일','i0','','','','0','100','9','0','0','-16777216','0','20300301090000','0')")
+        Dim 상태 As Integer = -1
+        대화응답.열리면(Of frmTodoadd)(Sub(f)
+                                  상태 = f.cmb상태.SelectedIndex
+                                  f.btn닫기.PerformClick()
+                              End Sub)
+        FreeScheduler.My.MyProject.Forms.frmTodoadd.ShowDialog(Nothing, True, CStr(mdl1.db.ExecuteScalar("select f_id from T_TodoTask where f_추진내용 = '다 된 일'")))
+        Assert.Equal(0, m_답.메시지수)
+        Assert.Equal(2, 상태) ' 완료됨
+    End Sub
+
+    <Fact>
     Public Sub 빈_추진사항은_저장되지_않는다()
         m_답.주창()
         Dim 일별 As frmDaily = FreeScheduler.My.MyProject.Forms.frmDaily
