@@ -42,6 +42,20 @@ Public Class RecycleLabelTests
     End Sub
 
     <Fact>
+    Public Sub 특기연결이_없는_주소록도_영구삭제됨()
+        ' f_특기연결1 and f_특기연결2 are left null.
+        mdl1.db.ExecuteNonQuery("insert into T_Juso (f_그룹,f_입력일,f_수정일,f_성명,f_직책,f_회사명,f_부서,f_회사전화,f_자택전화,f_휴대폰,f_팩스,f_홈페이지,f_이메일,f_생일,f_기념일,f_생일음력,f_기념일음력,f_라벨인쇄회사,f_라벨인쇄존칭,f_주소전환회사,f_회사우편,f_회사주소1,f_회사주소2,f_자택우편,f_자택주소1,f_자택주소2,f_사용자1,f_사용자2,f_사용자3,f_사용자4,f_사용자5,f_사용자6,f_메모,f_사진주소,f_삭제여부) values " &
+            "('j1','20240101','20240101','홍길동','','','','','','','','','','','','0','0','1','님','1','','','','','','','','','','','','','','','20240105120000')")
+        Using f As New frmRecycle
+            f.GrdRecycle조회()
+            행선택(f.GrdRecycle, 2, "주소록")
+            f.Sub삭제()
+        End Using
+        Assert.Equal(0, mdl1.db.ExecuteScalar("select count(f_id) from T_Juso"))
+        Assert.Equal(1, m_상자.메시지수)
+    End Sub
+
+    <Fact>
     Public Sub 라벨인쇄는_선택한_주소록을_라벨주소와_함께_보고서로_넘김()
         ' f_라벨인쇄회사 '1' labels the company address, '0' the home one.
         For Each c As String() In {New String() {"홍길동", "1"}, New String() {"김철수", "0"}, New String() {"이영희", "1"}}
