@@ -55,7 +55,8 @@ Public Class AlarmTests
         Dim 메인 As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
         Dim 때 As Date
         Dim f As New frmmailalarm
-        대화응답.보이면(Sub()
+        ' Filled once Load has read the alarms (Shown), not on a timer that Load may outlast.
+        AddHandler f.Shown, Sub() 대화응답.보이면(Sub()
                                때 = Now.AddSeconds(2)
                                f.chk사용1.Checked = True
                                f.txt내용1.Text = "약 먹기"
