@@ -78,4 +78,26 @@ Public Class AlarmTests
         Assert.Equal("매일의알람", a.grdAlarm.Item(5, 0).Value)
     End Sub
 
+    <Fact>
+    Public Sub 떨어진_두줄을_연기하면_사이의_알람은_그대로()
+        Dim a As frmAlarm = FreeScheduler.My.MyProject.Forms.frmAlarm
+        a.Show()
+        For Each 내용 As String In {"가", "나", "다"}
+            mdl1.db.ExecuteNonQuery("insert into T_Halalarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리) values (1,'20300101090000','0000','기본소리')")
+            a.grdAlarm.Rows.Add(mdl1.db.ExecuteScalar("select max(f_id) from T_Halalarm"), 내용, "", "20300101090000", "기본소리", "일정", "")
+        Next
+        ' 가 clicked, then 다 with Ctrl: 다 is the current row.
+        a.grdAlarm.CurrentCell = a.grdAlarm.Item(1, 2)
+        a.grdAlarm.ClearSelection()
+        a.grdAlarm.Rows(0).Selected = True
+        a.grdAlarm.Rows(2).Selected = True
+        a.cmbAlarmDelay.SelectedIndex = 0
+        a.btn연기확인.PerformClick()
+
+        Assert.Empty(m_상자.글)
+        Assert.Equal(1, a.grdAlarm.Rows.Count)
+        Assert.Equal("나", a.grdAlarm.Item(1, 0).Value)
+        Assert.Equal("20300101090000", mdl1.db.ExecuteScalar("select f_알람시간 from T_Halalarm where f_id = " & a.grdAlarm.Item(0, 0).Value))
+    End Sub
+
 End Class
