@@ -168,7 +168,7 @@ Partial Class PopupForm
 		'
 		Me.ToolStripMenuItemExit.Image = My.Resources.Resources.MenuExit
 		Me.ToolStripMenuItemExit.Name = "ToolStripMenuItemExit"
-		Me.ToolStripMenuItemExit.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+		Me.ToolStripMenuItemExit.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
 		Me.ToolStripMenuItemExit.Size = New System.Drawing.Size(190, 22)
 		Me.ToolStripMenuItemExit.Tag = "EXIT"
 		Me.ToolStripMenuItemExit.Text = "프로그램 종료"
