@@ -301,7 +301,7 @@ Partial Class MultiForm
         '
         Me.ToolStripMenuItemExit.Image = Global.Lanlaro.Windows.Forms.My.Resources.Resources.MenuExit
         Me.ToolStripMenuItemExit.Name = "ToolStripMenuItemExit"
-        Me.ToolStripMenuItemExit.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        Me.ToolStripMenuItemExit.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
         Me.ToolStripMenuItemExit.Size = New System.Drawing.Size(190, 22)
         Me.ToolStripMenuItemExit.Tag = "EXIT"
         Me.ToolStripMenuItemExit.Text = "프로그램 종료"
