@@ -75,7 +75,7 @@ Module Starter
                     Check_Update = True
                 End If
 
-                If Check_Update Then UpdateFileList.Add(OneFileInfo.Name, OneFileInfo)
+                If Check_Update Then UpdateFileList.Add(SetBackslash(OneFileInfo.Path) & OneFileInfo.Name, OneFileInfo)
             Next
 
 
