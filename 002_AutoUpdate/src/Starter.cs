@@ -88,7 +88,7 @@ namespace AutoUpdate
 
                     if (checkUpdate)
                     {
-                        UpdateFileList.Add(upFileInfo.Name, upFileInfo);
+                        UpdateFileList.Add(SetBackslash(upFileInfo.Path) + upFileInfo.Name, upFileInfo);
                     }
                 }
 
