@@ -72,7 +72,7 @@ Public Class HelpPhraseTests
     <Fact>
     Public Sub 후원안내는_서버의_안내를_받아_열린다()
         ' The update server, on its shipped site, answers for the homepage host as the proxy; the dialog
-        ' opens with its text once fshuwon.txt is served (a 404 would end it with a WebException).
+        ' opens with its text and asks it for fshuwon.txt.
         Dim 기록 As New List(Of String)
         m_server = New 로컬서버(Function(port) """" & Path.Combine(로컬서버.최상위(), "stubs", "updateserver", "updateserver.py") & """ --port " & port,
                                 Sub(줄)
@@ -96,6 +96,21 @@ Public Class HelpPhraseTests
         SyncLock 기록
             Assert.Contains(기록, Function(s) s IsNot Nothing AndAlso s.Contains("/fshuwon.txt HTTP/1.1"" 200"))
         End SyncLock
+    End Sub
+
+    <Fact>
+    Public Sub 후원안내는_서버가_없어도_열린다()
+        ' Nothing answers on port 9: the notice can't be fetched, and the dialog shows its own text.
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:9")
+        Dim 안내 As String = Nothing
+        Dim t As Timer = 대화응답.열리면(Of frmAbout)(Sub(f)
+                                                      안내 = f.txt안내.Text
+                                                      f.btn확인.PerformClick()
+                                                  End Sub)
+        m_main.Mnu후원안내.PerformClick()
+        t.Stop()
+
+        Assert.Contains("후원계좌", 안내)
     End Sub
 
 End Class
