@@ -10,7 +10,7 @@ Partial Public Class frmMonthly
         Dim SelectCategory_ForeColorYN As String = ""
         Dim okDB1 As Boolean
         Dim DrTodo As OleDbDataReader = Nothing
-        Dim DrOption As OleDbDataReader
+        Dim DrOption As OleDbDataReader = Nothing
         Dim LinkInfo As String = ""
         Dim StrState As String = ""
         Dim StrPercent As String = ""
@@ -240,6 +240,7 @@ Partial Public Class frmMonthly
             GrdTodo.ClearSelection()
         Catch ex As Exception
             ' On an error the message is shown, and any rows added before it stay in the grid.
+            If DrOption IsNot Nothing AndAlso Not DrOption.IsClosed Then DrOption.Close()
             If DrTodo IsNot Nothing AndAlso Not DrTodo.IsClosed Then DrTodo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
