@@ -262,15 +262,15 @@ Partial Public Class frmMonthly
                 While reader_sub.Read = True
                     tagNam = tagNam + 1
                     If tagNam = 1 Then
-                        il_ld_str링크1 = IIf(IsDBNull(reader_sub("f_링크")), "", Trim(reader_sub("f_링크")))
+                        il_ld_str링크1 = If(IsDBNull(reader_sub("f_링크")), "", Trim(reader_sub("f_링크")))
                     ElseIf tagNam = 2 Then
-                        il_ld_str링크2 = IIf(IsDBNull(reader_sub("f_링크")), "", Trim(reader_sub("f_링크")))
+                        il_ld_str링크2 = If(IsDBNull(reader_sub("f_링크")), "", Trim(reader_sub("f_링크")))
                     ElseIf tagNam = 3 Then
-                        il_ld_str링크3 = IIf(IsDBNull(reader_sub("f_링크")), "", Trim(reader_sub("f_링크")))
+                        il_ld_str링크3 = If(IsDBNull(reader_sub("f_링크")), "", Trim(reader_sub("f_링크")))
                     ElseIf tagNam = 4 Then
-                        il_ld_str링크4 = IIf(IsDBNull(reader_sub("f_링크")), "", Trim(reader_sub("f_링크")))
+                        il_ld_str링크4 = If(IsDBNull(reader_sub("f_링크")), "", Trim(reader_sub("f_링크")))
                     ElseIf tagNam = 5 Then
-                        il_ld_str링크5 = IIf(IsDBNull(reader_sub("f_링크")), "", Trim(reader_sub("f_링크")))
+                        il_ld_str링크5 = If(IsDBNull(reader_sub("f_링크")), "", Trim(reader_sub("f_링크")))
                     End If
                 End While
                 reader_sub.Close()
@@ -292,7 +292,7 @@ Partial Public Class frmMonthly
             Dim intTaskID As Integer
             Dim intHalID As Integer
 
-            If il_ld_str링크유무 = "1" Then
+            If Trim(il_ld_str링크유무) = "1" Then
                 ' The row just inserted is taken to have the highest f_id, so no other insert may
                 ' run in between.
                 strSQL_tmp = "select max(f_id) from T_Task"
