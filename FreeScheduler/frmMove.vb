@@ -241,15 +241,15 @@ Public Class frmMove
                 While dbrT.Read
                     i = i + 1
                     If i = 1 Then
-                        stri링크1 = IIf(IsDBNull(dbrT.Item("f_링크")), "", Trim(dbrT.Item("f_링크")))
+                        stri링크1 = If(IsDBNull(dbrT.Item("f_링크")), "", Trim(dbrT.Item("f_링크")))
                     ElseIf i = 2 Then
-                        stri링크2 = IIf(IsDBNull(dbrT.Item("f_링크")), "", Trim(dbrT.Item("f_링크")))
+                        stri링크2 = If(IsDBNull(dbrT.Item("f_링크")), "", Trim(dbrT.Item("f_링크")))
                     ElseIf i = 3 Then
-                        stri링크3 = IIf(IsDBNull(dbrT.Item("f_링크")), "", Trim(dbrT.Item("f_링크")))
+                        stri링크3 = If(IsDBNull(dbrT.Item("f_링크")), "", Trim(dbrT.Item("f_링크")))
                     ElseIf i = 4 Then
-                        stri링크4 = IIf(IsDBNull(dbrT.Item("f_링크")), "", Trim(dbrT.Item("f_링크")))
+                        stri링크4 = If(IsDBNull(dbrT.Item("f_링크")), "", Trim(dbrT.Item("f_링크")))
                     ElseIf i = 5 Then
-                        stri링크5 = IIf(IsDBNull(dbrT.Item("f_링크")), "", Trim(dbrT.Item("f_링크")))
+                        stri링크5 = If(IsDBNull(dbrT.Item("f_링크")), "", Trim(dbrT.Item("f_링크")))
                     End If
                 End While
                 dbrT.Close()
@@ -275,7 +275,7 @@ Public Class frmMove
 
             ' The new entry's id is taken as max(f_id) right after the insert. This relies on no
             ' other T_Task insert happening in between.
-            If stri링크유무 = "1" Then
+            If Trim(stri링크유무) = "1" Then
                 stri = "select max(f_id) from T_Task"
                 maxid = db.ExecuteScalar(stri)
 
