@@ -405,7 +405,8 @@ Partial Public Class frmMonthly
             Dim dial As MsgBoxResult
 
             msgstr = "월메모를 휴지통에 버리겠습니까?"
-            ' The month key is yyyyMM only, so the UPDATE hits every row for that month.
+            ' The month key is yyyyMM only, so the UPDATE hits every row for that month not yet
+            ' in the bin.
             p_day = Format(DtpMdate.Value.Year, "0000") & _
                     Format(DtpMdate.Value.Month, "00")
 
@@ -419,7 +420,7 @@ Partial Public Class frmMonthly
                 ' the memo queries.
                 Dim my_day As String = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
                 Strsql = "Update T_Monthmemo set f_삭제여부 = '" & my_day & "'" & _
-                         "where f_년월 = '" & p_day & "'"
+                         "where f_년월 = '" & p_day & "' and f_삭제여부 = '0'"
 
                 Update_check = db.ExecuteNonQuery(Strsql)
 
@@ -458,7 +459,7 @@ Partial Public Class frmMonthly
                 Dim my_day As String = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
 
                 Strsql = "Update T_Daymemo set f_삭제여부 = '" & my_day & "'" & _
-                         "where f_년월일 = '" & p_day & "'"
+                         "where f_년월일 = '" & p_day & "' and f_삭제여부 = '0'"
 
                 Update_check = db.ExecuteNonQuery(Strsql)
 
