@@ -165,37 +165,37 @@ Partial Public Class frmMonthly
             ' If no row is found the fields stay "", and the date conversion below throws. The
             ' message box is shown and nothing is inserted.
             Try
-            If reader_sub.Read = True Then
-                ' Apart from the two columns checked with IsDBNull, a null column here throws.
-                il_ld_str일정내용 = reader_sub("f_일정내용")
-                il_ld_str년월일 = reader_sub("f_년월일")
-                il_ld_str시분초 = reader_sub("f_시분초")
-                il_ld_str이전예고일 = reader_sub("f_이전예고일")
-                il_ld_str이후예고일 = reader_sub("f_이후예고일")
-                il_ld_str알람유무 = reader_sub("f_알람유무")
-                il_ld_str연결문자 = reader_sub("f_연결문자")
-                il_ld_str카테고리 = reader_sub("f_카테고리")
-                il_ld_str입력일시 = reader_sub("f_입력일시")
-                il_ld_str글자굵게 = reader_sub("f_글자굵게")
-                il_ld_str글자색 = reader_sub("f_글자색")
-                If IsDBNull(reader_sub("f_글자색여부")) Then
-                    il_ld_str글자색여부 = "0"
-                Else
-                    il_ld_str글자색여부 = Trim(reader_sub("f_글자색여부"))
+                If reader_sub.Read = True Then
+                    ' Apart from the two columns checked with IsDBNull, a null column here throws.
+                    il_ld_str일정내용 = reader_sub("f_일정내용")
+                    il_ld_str년월일 = reader_sub("f_년월일")
+                    il_ld_str시분초 = reader_sub("f_시분초")
+                    il_ld_str이전예고일 = reader_sub("f_이전예고일")
+                    il_ld_str이후예고일 = reader_sub("f_이후예고일")
+                    il_ld_str알람유무 = reader_sub("f_알람유무")
+                    il_ld_str연결문자 = reader_sub("f_연결문자")
+                    il_ld_str카테고리 = reader_sub("f_카테고리")
+                    il_ld_str입력일시 = reader_sub("f_입력일시")
+                    il_ld_str글자굵게 = reader_sub("f_글자굵게")
+                    il_ld_str글자색 = reader_sub("f_글자색")
+                    If IsDBNull(reader_sub("f_글자색여부")) Then
+                        il_ld_str글자색여부 = "0"
+                    Else
+                        il_ld_str글자색여부 = Trim(reader_sub("f_글자색여부"))
+                    End If
+                    il_ld_str우선순위 = reader_sub("f_우선순위")
+                    il_ld_str완료 = reader_sub("f_완료")
+                    il_ld_str종료시간 = reader_sub("f_종료시간")
+                    il_ld_str하루종일 = reader_sub("f_하루종일")
+                    il_ld_str링크유무 = reader_sub("f_링크유무")
+                    If IsDBNull(reader_sub("f_인명참여여부")) Then
+                        il_ld_str인명참여여부 = "0"
+                    Else
+                        il_ld_str인명참여여부 = Trim(reader_sub("f_인명참여여부"))
+                    End If
                 End If
-                il_ld_str우선순위 = reader_sub("f_우선순위")
-                il_ld_str완료 = reader_sub("f_완료")
-                il_ld_str종료시간 = reader_sub("f_종료시간")
-                il_ld_str하루종일 = reader_sub("f_하루종일")
-                il_ld_str링크유무 = reader_sub("f_링크유무")
-                If IsDBNull(reader_sub("f_인명참여여부")) Then
-                    il_ld_str인명참여여부 = "0"
-                Else
-                    il_ld_str인명참여여부 = Trim(reader_sub("f_인명참여여부"))
-                End If
-            End If
             Finally
-            reader_sub.Close()
+                reader_sub.Close()
             End Try
 
             Dim strTarget As String = Mid(TargetGrid(5, 0).Value, 1, 4) & Mid(TargetGrid(5, 0).Value, 5, 2) & Mid(TargetGrid(5, 0).Value, 7, 2)
@@ -235,22 +235,22 @@ Partial Public Class frmMonthly
                 ' and a single alarm row is written below.
                 reader_sub = db.ExecuteReader("Select * from T_Halalarm where str(f_일정코드) = '" & Str(il_ld_str속성) & "'")
                 Try
-                While reader_sub.Read = True
-                    If reader_sub("f_알람몇분전") <> "000n" Then
-                        Check_Date = CDate(Mid(strTarget, 1, 4) & "-" & Mid(strTarget, 5, 2) & "-" & Mid(strTarget, 7, 2))
-                        strFirstTargetDate = CDate(Mid(il_ld_str년월일, 1, 4) & "-" & Mid(il_ld_str년월일, 5, 2) & "-" & Mid(il_ld_str년월일, 7, 2))
-                        AddedDate = CDate(Mid(reader_sub("f_알람시간"), 1, 4) & "-" & Mid(reader_sub("f_알람시간"), 5, 2) & "-" & Mid(reader_sub("f_알람시간"), 7, 2))
-                        iElapsedDay = DateDiff(DateInterval.Day, strFirstTargetDate, Check_Date)
-                        AddedDate = DateAdd(DateInterval.Day, iElapsedDay, AddedDate)
-                        ' The alarm date is shifted like the reminders. Characters from position 9
-                        ' on (the time part) are kept as they were.
-                        il_ld_str알람시간 = Format(AddedDate.Year, "0000") & Format(AddedDate.Month, "00") & Format(AddedDate.Day, "00") & Mid(reader_sub("f_알람시간"), 9, 14)
-                        il_ld_str알람몇분전 = reader_sub("f_알람몇분전")
-                        il_ld_str알람소리 = reader_sub("f_알람소리")
-                    End If
-                End While
+                    While reader_sub.Read = True
+                        If reader_sub("f_알람몇분전") <> "000n" Then
+                            Check_Date = CDate(Mid(strTarget, 1, 4) & "-" & Mid(strTarget, 5, 2) & "-" & Mid(strTarget, 7, 2))
+                            strFirstTargetDate = CDate(Mid(il_ld_str년월일, 1, 4) & "-" & Mid(il_ld_str년월일, 5, 2) & "-" & Mid(il_ld_str년월일, 7, 2))
+                            AddedDate = CDate(Mid(reader_sub("f_알람시간"), 1, 4) & "-" & Mid(reader_sub("f_알람시간"), 5, 2) & "-" & Mid(reader_sub("f_알람시간"), 7, 2))
+                            iElapsedDay = DateDiff(DateInterval.Day, strFirstTargetDate, Check_Date)
+                            AddedDate = DateAdd(DateInterval.Day, iElapsedDay, AddedDate)
+                            ' The alarm date is shifted like the reminders. Characters from position 9
+                            ' on (the time part) are kept as they were.
+                            il_ld_str알람시간 = Format(AddedDate.Year, "0000") & Format(AddedDate.Month, "00") & Format(AddedDate.Day, "00") & Mid(reader_sub("f_알람시간"), 9, 14)
+                            il_ld_str알람몇분전 = reader_sub("f_알람몇분전")
+                            il_ld_str알람소리 = reader_sub("f_알람소리")
+                        End If
+                    End While
                 Finally
-                reader_sub.Close()
+                    reader_sub.Close()
                 End Try
             End If
 
