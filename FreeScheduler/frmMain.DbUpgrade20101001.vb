@@ -20,7 +20,7 @@ Partial Public Class frmMain
         Dim rs As System.Data.OleDb.OleDbDataReader
 
         Try
-            sConnstr3 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;" & _
+            sConnstr3 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path.Replace("'", "''") & "' ;" & _
                 "Jet OLEDB:Database Password=<db-password>; Mode=Share Deny None"
             ' The catalog opens its own connection to the same file. Share Deny None lets db open
             ' that file at the same time.

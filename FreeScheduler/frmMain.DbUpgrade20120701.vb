@@ -33,7 +33,7 @@ Partial Public Class frmMain
 
             ' Share Deny None lets other connections to the same file stay open while this catalog
             ' works on it, including the one behind db.
-            cnstr = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path & "' ;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER; Mode=Share Deny None"
+            cnstr = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & DbFile_Path.Replace("'", "''") & "' ;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER; Mode=Share Deny None"
 
             cat.ActiveConnection = cnstr
 

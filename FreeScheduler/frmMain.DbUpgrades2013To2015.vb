@@ -29,7 +29,7 @@ Partial Public Class frmMain
 
             Try
                 Dim TeMPcon As String = "Provider=Microsoft.Jet.OLEDB.4.0; " & _
-                                "Data Source= '" & DbFile_Path & "' ;" & _
+                                "Data Source= '" & DbFile_Path.Replace("'", "''") & "' ;" & _
                                 "Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
 
                 .ActiveConnection = TeMPcon
@@ -83,7 +83,7 @@ Partial Public Class frmMain
             Application.DoEvents()
 
             Dim TeMPcon As String = "Provider=Microsoft.Jet.OLEDB.4.0; " & _
-                            "Data Source= '" & DbFile_Path & "' ;" & _
+                            "Data Source= '" & DbFile_Path.Replace("'", "''") & "' ;" & _
                             "Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
 
             catNew.ActiveConnection = TeMPcon
@@ -173,7 +173,7 @@ Partial Public Class frmMain
             Cursor = Cursors.WaitCursor
 
             Dim TeMPcon As String = "Provider=Microsoft.Jet.OLEDB.4.0; " & _
-                            "Data Source= '" & DbFile_Path & "' ;" & _
+                            "Data Source= '" & DbFile_Path.Replace("'", "''") & "' ;" & _
                             "Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
 
             catNew.ActiveConnection = TeMPcon

@@ -33,10 +33,10 @@ Partial Public Class frmMain
                     Exit Sub
                 Else
                     m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" _
-                        & DbFile_Path & "' ;" _
+                        & DbFile_Path.Replace("'", "''") & "' ;" _
                        & "Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER; Mode=Share Deny None"
                     m_strConn2 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" _
-                        & DbFile_Path & "' ;" _
+                        & DbFile_Path.Replace("'", "''") & "' ;" _
                        & "Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER; Mode=Share Deny None"
 
 
@@ -55,10 +55,10 @@ Partial Public Class frmMain
 
 
                     m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" _
-                        & DbFile_Path & "' ;" _
+                        & DbFile_Path.Replace("'", "''") & "' ;" _
                        & "Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER; Mode=Share Deny None"
                     m_strConn2 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" _
-                        & DbFile_Path & "' ;" _
+                        & DbFile_Path.Replace("'", "''") & "' ;" _
                        & "Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER; Mode=Share Deny None"
 
                     Me.MMnu자료파일2.Checked = True
@@ -78,10 +78,10 @@ Partial Public Class frmMain
 
 
                     m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" _
-                        & DbFile_Path & "' ;" _
+                        & DbFile_Path.Replace("'", "''") & "' ;" _
                        & "Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER; Mode=Share Deny None"
                     m_strConn2 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" _
-                        & DbFile_Path & "' ;" _
+                        & DbFile_Path.Replace("'", "''") & "' ;" _
                        & "Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER; Mode=Share Deny None"
 
 

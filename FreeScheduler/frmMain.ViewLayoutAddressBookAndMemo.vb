@@ -575,11 +575,11 @@ Partial Public Class frmMain
             ' Share Deny None lets both connection strings, and other processes, open the same
             ' file at once.
             m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & _
-                    DbFile_Path & _
+                    DbFile_Path.Replace("'", "''") & _
                     "' ;Jet OLEDB:Database Password=" & "DB_PASSWORD_PLACEHOLDER" & "; Mode=Share Deny None"
 
             m_strConn2 = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & _
-                        DbFile_Path & _
+                        DbFile_Path.Replace("'", "''") & _
                         "' ;Jet OLEDB:Database Password=" & "DB_PASSWORD_PLACEHOLDER" & "; Mode=Share Deny None"
 
             ' Exactly one data file menu is checked, marking the file now in use.
