@@ -17,7 +17,7 @@ Public Class StartOptionsTests
 
     <Fact>
     Public Sub 자료파일2를_고르면_그파일로_열린다()
-        Dim 파일2 As String = m_시작.자료파일("2", "둘째")
+        Dim 파일2 As String = m_시작.자료파일("2'", "둘째") ' a quote in the path, doubled in Data Source
         m_시작.시작(m_시작.자료파일("3", "셋째"))
         Dim 메인 As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
         Assert.StartsWith("셋째프리스케줄러", 메인.Text)
