@@ -41,7 +41,7 @@ Namespace Global.System.Data.OleDb
             Next
             If src Is Nothing Then Throw New ArgumentException("Data Source is missing in the connection string.")
             If src.Length >= 2 AndAlso (src(0) = "'"c OrElse src(0) = """"c) AndAlso src(src.Length - 1) = src(0) Then
-                src = src.Substring(1, src.Length - 2).Trim()
+                src = src.Substring(1, src.Length - 2).Trim().Replace(src(0) & src(0), src(0))
             End If
             If src.StartsWith("|DataDirectory|", StringComparison.OrdinalIgnoreCase) Then
                 Dim dataDir As String = TryCast(AppDomain.CurrentDomain.GetData("DataDirectory"), String)
