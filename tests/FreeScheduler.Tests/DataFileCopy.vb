@@ -19,7 +19,7 @@ Friend NotInheritable Class 자료파일사본
     Public Shared Sub 열기(ByVal 파일 As String)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fsched.mdb"), 파일)
         mdl1.DbFile_Path = 파일
-        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & 파일 & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
+        mdl1.m_strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= '" & 파일.Replace("'", "''") & "' ;Jet OLEDB:Database Password=<DB_PASSWORD>; Mode=Share Deny None"
         mdl1.DbOpen()
     End Sub
 
