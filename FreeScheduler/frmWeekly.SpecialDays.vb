@@ -99,7 +99,7 @@ Partial Public Class frmWeekly
             boolYN = True
             ' Lunar conversion is done only for a start year strictly between 1000 and the last
             ' year KoreanLunisolarCalendar supports. Otherwise the lunar bounds become "1000" and
-            ' strHolidayYmd keeps its initial size.
+            ' strHolidayYmd gets the solar dates alone.
             If Val(Mid(strsqlYmd1, 1, 4)) > 1000 And Val(Mid(strsqlYmd1, 1, 4)) < KDate.MaxSupportedDateTime.Year.ToString Then
                 ' One column per displayed day, e.g. 14 columns for two weeks.
                 ReDim Preserve strHolidayYmd(2, cntindex - 1)
@@ -147,6 +147,10 @@ Partial Public Class frmWeekly
                     End If
                 Next
             Else
+                ReDim Preserve strHolidayYmd(2, cntindex - 1)
+                For i = 0 To cntindex - 1
+                    strHolidayYmd(1, i) = Format(DateAdd(DateInterval.Day, i, CDate(Mid(strsqlYmd1, 1, 4) & "-" & Mid(strsqlYmd1, 5, 2) & "-" & Mid(strsqlYmd1, 7, 2))), "yyyyMMdd")
+                Next
                 ' Stored as the string "1000", so the lunar one-time query matches only a key
                 ' equal to "1000".
                 strsqlYmdEn = 1000
@@ -512,7 +516,9 @@ Partial Public Class frmWeekly
                 ' With lunar view on, every header gets the lunar date; otherwise only the 1st,
                 ' 7th, 13th, 19th and 25th do. "##" drops leading zeros, so lunar 20240305 shows
                 ' "(3/5)".
-                If MnuLunarView.Checked Then
+                If strHolidayYmd(0, idx2) = "" Then
+                    ' Past the lunar calendar's last year there is no lunar date to show.
+                ElseIf MnuLunarView.Checked Then
                     '2014.11.07
                     If strHolidayYmd(2, idx2) = "1" Then
                         hDgv.Rows(0).Cells(1).Value = hDgv.Rows(0).Cells(1).Value & "    (윤)" & Microsoft.VisualBasic.Format(Val(Microsoft.VisualBasic.Mid(strHolidayYmd(0, idx2), 5, 2)), "##") & "/" & Microsoft.VisualBasic.Format(Val(Microsoft.VisualBasic.Mid(strHolidayYmd(0, idx2), 7, 2)), "##")
