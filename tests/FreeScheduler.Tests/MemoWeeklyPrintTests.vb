@@ -5,7 +5,8 @@ Imports FreeScheduler
 ''' <summary>
 ''' Jobs that Mono's event order and X server broke, on a copy of the shipped data file: the memo
 ''' search, the day memo's day list, the weekly view's day cells and the screen print of a
-''' maximized main window; and the schedule print of the "없음" category.
+''' maximized main window; and the schedule print of the "없음" category and the weekly view of a
+''' year past the lunar calendar.
 ''' </summary>
 Public Class MemoWeeklyPrintTests
     Implements IDisposable
@@ -93,6 +94,24 @@ Public Class MemoWeeklyPrintTests
             Next
         Next
         Assert.Equal(2, 일정칸)
+        w.Close()
+        틀.Close()
+    End Sub
+
+    <Fact>
+    Public Sub 주별보기는_음력달력_범위밖의_주도_모든_날을_보인다()
+        Dim 틀 As New Form With {.IsMdiContainer = True}
+        틀.Show()
+        Dim w As frmWeekly = FreeScheduler.My.MyProject.Forms.frmWeekly
+        w.MdiParent = 틀
+        Using 응답 As New 대화응답
+            w.Show()
+            w.WeekCalen.SetDate(New Date(2051, 3, 15))
+            Application.DoEvents()
+            Assert.Equal(0, 응답.메시지수)
+        End Using
+        Dim 머리 = Enumerable.Range(0, 7).Select(Function(i) CStr(CType(w.Controls.Find("GrdDay" & i, True)(0), DataGridView).Rows(0).Cells(1).Value)).ToList()
+        Assert.Equal({"12", "13", "14", "15", "16", "17", "18"}, 머리)
         w.Close()
         틀.Close()
     End Sub
