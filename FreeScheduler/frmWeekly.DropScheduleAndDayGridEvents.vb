@@ -67,6 +67,7 @@ Partial Public Class frmWeekly
             ' Str() on a positive number adds a leading space, and so does str(f_id) in the SQL,
             ' so the two text forms match.
             Reader_ID = db.ExecuteReader("Select * from T_Task where str(f_id) = '" & Str(tag_id) & "'")
+            Try
             If Reader_ID.Read Then
                 str내용 = Reader_ID.Item("f_일정내용")
                 str년월일 = Reader_ID.Item("f_년월일")
@@ -97,7 +98,9 @@ Partial Public Class frmWeekly
                     str인명참여여부 = Trim(Reader_ID.Item("f_인명참여여부"))
                 End If
             End If
+            Finally
             Reader_ID.Close()
+            End Try
 
             ' The target day comes from column 5 of the grid's first row. Its first eight
             ' characters are read as yyyymmdd, and this becomes the copy's f_년월일.
@@ -140,6 +143,7 @@ Partial Public Class frmWeekly
 
             Else
                 Reader_ID = db.ExecuteReader("Select * from T_Halalarm where str(f_일정코드) = '" & Str(tag_id) & "'")
+                Try
                 Do While Reader_ID.Read
                     ' Rows whose f_알람몇분전 is "000n" are skipped. Each other row overwrites the
                     ' previous values, so the copy receives one alarm built from the last
@@ -158,7 +162,9 @@ Partial Public Class frmWeekly
                         str알람소리 = Reader_ID.Item("f_알람소리")
                     End If
                 Loop
+                Finally
                 Reader_ID.Close()
+                End Try
 
             End If
             '----------------------링크유무
@@ -172,15 +178,15 @@ Partial Public Class frmWeekly
                 Do While Reader_ID.Read
                     코드 = 코드 + 1
                     If 코드 = 1 Then
-                        strLink1 = IIf(IsDBNull(Reader_ID.Item("f_링크")), "", Trim(Reader_ID.Item("f_링크")))
+                        strLink1 = If(IsDBNull(Reader_ID.Item("f_링크")), "", Trim(Reader_ID.Item("f_링크")))
                     ElseIf 코드 = 2 Then
-                        strLink2 = IIf(IsDBNull(Reader_ID.Item("f_링크")), "", Trim(Reader_ID.Item("f_링크")))
+                        strLink2 = If(IsDBNull(Reader_ID.Item("f_링크")), "", Trim(Reader_ID.Item("f_링크")))
                     ElseIf 코드 = 3 Then
-                        strLink3 = IIf(IsDBNull(Reader_ID.Item("f_링크")), "", Trim(Reader_ID.Item("f_링크")))
+                        strLink3 = If(IsDBNull(Reader_ID.Item("f_링크")), "", Trim(Reader_ID.Item("f_링크")))
                     ElseIf 코드 = 4 Then
-                        strLink4 = IIf(IsDBNull(Reader_ID.Item("f_링크")), "", Trim(Reader_ID.Item("f_링크")))
+                        strLink4 = If(IsDBNull(Reader_ID.Item("f_링크")), "", Trim(Reader_ID.Item("f_링크")))
                     ElseIf 코드 = 5 Then
-                        strLink5 = IIf(IsDBNull(Reader_ID.Item("f_링크")), "", Trim(Reader_ID.Item("f_링크")))
+                        strLink5 = If(IsDBNull(Reader_ID.Item("f_링크")), "", Trim(Reader_ID.Item("f_링크")))
                     End If
                 Loop
                 Reader_ID.Close()
