@@ -37,7 +37,7 @@ Partial Public Class frmWeekly
             ' lists that filter on f_삭제여부 = '0', and the stamp records when it was trashed.
             BackUpTime = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
             SQL = "Update T_Monthmemo" &
-                 " set f_삭제여부 = '" & BackUpTime & "'where f_년월 = '" & Replace(MyMemoYear, "'", "''") & "'"
+                 " set f_삭제여부 = '" & BackUpTime & "'where f_년월 = '" & Replace(MyMemoYear, "'", "''") & "' and f_삭제여부 = '0'"
             I = db.ExecuteNonQuery(SQL)
 
             MonthMemo조회()
@@ -89,7 +89,7 @@ Partial Public Class frmWeekly
 
             BackUpTime = Format(Now.Date, "yyyyMMdd") & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00")
             SQL = "Update T_Daymemo" &
-                 " set f_삭제여부 = '" & BackUpTime & "'where f_년월일 = '" & Replace(MyMemoDay, "'", "''") & "'"
+                 " set f_삭제여부 = '" & BackUpTime & "'where f_년월일 = '" & Replace(MyMemoDay, "'", "''") & "' and f_삭제여부 = '0'"
             I = db.ExecuteNonQuery(SQL)
 
             DayMemoQuery()
