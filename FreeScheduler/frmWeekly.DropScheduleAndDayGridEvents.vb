@@ -68,38 +68,38 @@ Partial Public Class frmWeekly
             ' so the two text forms match.
             Reader_ID = db.ExecuteReader("Select * from T_Task where str(f_id) = '" & Str(tag_id) & "'")
             Try
-            If Reader_ID.Read Then
-                str내용 = Reader_ID.Item("f_일정내용")
-                str년월일 = Reader_ID.Item("f_년월일")
-                str시분초 = Reader_ID.Item("f_시분초")
-                str이전예고일 = Reader_ID.Item("f_이전예고일")
-                str이후예고일 = Reader_ID.Item("f_이후예고일")
-                str알람유무 = Reader_ID.Item("f_알람유무")
-                str연결문자 = Reader_ID.Item("f_연결문자")
-                str카테고리 = Reader_ID.Item("f_카테고리")
-                str입력일시 = Reader_ID.Item("f_입력일시")
-                str글자굵게 = Reader_ID.Item("f_글자굵게")
-                str글자색 = Reader_ID.Item("f_글자색")
-                ' A null colour flag is read as "0", so the insert never receives a null here. The
-                ' participant flag below is handled the same way.
-                If IsDBNull(Reader_ID.Item("f_글자색여부")) Then
-                    str글자색여부 = "0"
-                Else
-                    str글자색여부 = Trim(Reader_ID.Item("f_글자색여부"))
+                If Reader_ID.Read Then
+                    str내용 = Reader_ID.Item("f_일정내용")
+                    str년월일 = Reader_ID.Item("f_년월일")
+                    str시분초 = Reader_ID.Item("f_시분초")
+                    str이전예고일 = Reader_ID.Item("f_이전예고일")
+                    str이후예고일 = Reader_ID.Item("f_이후예고일")
+                    str알람유무 = Reader_ID.Item("f_알람유무")
+                    str연결문자 = Reader_ID.Item("f_연결문자")
+                    str카테고리 = Reader_ID.Item("f_카테고리")
+                    str입력일시 = Reader_ID.Item("f_입력일시")
+                    str글자굵게 = Reader_ID.Item("f_글자굵게")
+                    str글자색 = Reader_ID.Item("f_글자색")
+                    ' A null colour flag is read as "0", so the insert never receives a null here. The
+                    ' participant flag below is handled the same way.
+                    If IsDBNull(Reader_ID.Item("f_글자색여부")) Then
+                        str글자색여부 = "0"
+                    Else
+                        str글자색여부 = Trim(Reader_ID.Item("f_글자색여부"))
+                    End If
+                    str우선순위 = Reader_ID.Item("f_우선순위")
+                    str완료 = Reader_ID.Item("f_완료")
+                    str종료시 = Reader_ID.Item("f_종료시간")
+                    str하루종일 = Reader_ID.Item("f_하루종일")
+                    str링크유무 = Reader_ID.Item("f_링크유무")
+                    If IsDBNull(Reader_ID.Item("f_인명참여여부")) Then
+                        str인명참여여부 = "0"
+                    Else
+                        str인명참여여부 = Trim(Reader_ID.Item("f_인명참여여부"))
+                    End If
                 End If
-                str우선순위 = Reader_ID.Item("f_우선순위")
-                str완료 = Reader_ID.Item("f_완료")
-                str종료시 = Reader_ID.Item("f_종료시간")
-                str하루종일 = Reader_ID.Item("f_하루종일")
-                str링크유무 = Reader_ID.Item("f_링크유무")
-                If IsDBNull(Reader_ID.Item("f_인명참여여부")) Then
-                    str인명참여여부 = "0"
-                Else
-                    str인명참여여부 = Trim(Reader_ID.Item("f_인명참여여부"))
-                End If
-            End If
             Finally
-            Reader_ID.Close()
+                Reader_ID.Close()
             End Try
 
             ' The target day comes from column 5 of the grid's first row. Its first eight
@@ -144,26 +144,26 @@ Partial Public Class frmWeekly
             Else
                 Reader_ID = db.ExecuteReader("Select * from T_Halalarm where str(f_일정코드) = '" & Str(tag_id) & "'")
                 Try
-                Do While Reader_ID.Read
-                    ' Rows whose f_알람몇분전 is "000n" are skipped. Each other row overwrites the
-                    ' previous values, so the copy receives one alarm built from the last
-                    ' qualifying row read.
-                    If Reader_ID.Item("f_알람몇분전") <> "000n" Then
-                        '년월일 변화량 구하기
-                        dtm대상날짜 = Mid(str대상년월일, 1, 4) & "-" & Mid(str대상년월일, 5, 2) & "-" & Mid(str대상년월일, 7, 2)
-                        dtm원본날짜 = Mid(str년월일, 1, 4) & "-" & Mid(str년월일, 5, 2) & "-" & Mid(str년월일, 7, 2)
-                        dtm이전이후원본 = Mid(Reader_ID.Item("f_알람시간"), 1, 4) & "-" & Mid(Reader_ID.Item("f_알람시간"), 5, 2) & "-" & Mid(Reader_ID.Item("f_알람시간"), 7, 2)
-                        intDiff = DateDiff(DateInterval.Day, dtm원본날짜, dtm대상날짜)
-                        dtm이전이후 = DateAdd(DateInterval.Day, intDiff, dtm이전이후원본)
-                        ' Only the first eight characters, the date, are shifted. Everything from
-                        ' the ninth character on is kept as it was.
-                        str알람시간 = Format(dtm이전이후.Year, "0000") & (Format(dtm이전이후.Month, "00")) & Format(dtm이전이후.Day, "00") & Mid(Reader_ID.Item("f_알람시간"), 9, 14)
-                        str알람몇분전 = Reader_ID.Item("f_알람몇분전")
-                        str알람소리 = Reader_ID.Item("f_알람소리")
-                    End If
-                Loop
+                    Do While Reader_ID.Read
+                        ' Rows whose f_알람몇분전 is "000n" are skipped. Each other row overwrites the
+                        ' previous values, so the copy receives one alarm built from the last
+                        ' qualifying row read.
+                        If Reader_ID.Item("f_알람몇분전") <> "000n" Then
+                            '년월일 변화량 구하기
+                            dtm대상날짜 = Mid(str대상년월일, 1, 4) & "-" & Mid(str대상년월일, 5, 2) & "-" & Mid(str대상년월일, 7, 2)
+                            dtm원본날짜 = Mid(str년월일, 1, 4) & "-" & Mid(str년월일, 5, 2) & "-" & Mid(str년월일, 7, 2)
+                            dtm이전이후원본 = Mid(Reader_ID.Item("f_알람시간"), 1, 4) & "-" & Mid(Reader_ID.Item("f_알람시간"), 5, 2) & "-" & Mid(Reader_ID.Item("f_알람시간"), 7, 2)
+                            intDiff = DateDiff(DateInterval.Day, dtm원본날짜, dtm대상날짜)
+                            dtm이전이후 = DateAdd(DateInterval.Day, intDiff, dtm이전이후원본)
+                            ' Only the first eight characters, the date, are shifted. Everything from
+                            ' the ninth character on is kept as it was.
+                            str알람시간 = Format(dtm이전이후.Year, "0000") & (Format(dtm이전이후.Month, "00")) & Format(dtm이전이후.Day, "00") & Mid(Reader_ID.Item("f_알람시간"), 9, 14)
+                            str알람몇분전 = Reader_ID.Item("f_알람몇분전")
+                            str알람소리 = Reader_ID.Item("f_알람소리")
+                        End If
+                    Loop
                 Finally
-                Reader_ID.Close()
+                    Reader_ID.Close()
                 End Try
 
             End If
