@@ -321,7 +321,11 @@ Partial Public Class frmFind
             Dim rst2 = db.ExecuteReader2("Select f_홀수줄배경색, f_홀수줄배경색여부 from T_Option")
             If rst2.Read Then
                 ' The stored integer is read as an ARGB value for the alternating row color.
-                GrdFind.AlternatingRowsDefaultCellStyle.BackColor = System.Drawing.Color.FromArgb(rst2("f_홀수줄배경색"))
+                If CBool(rst2("f_홀수줄배경색여부")) Then
+                    GrdFind.AlternatingRowsDefaultCellStyle.BackColor = System.Drawing.Color.FromArgb(rst2("f_홀수줄배경색"))
+                Else
+                    GrdFind.AlternatingRowsDefaultCellStyle.BackColor = System.Drawing.Color.Empty
+                End If
             End If
             rst2.Close()
 
