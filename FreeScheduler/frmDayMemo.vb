@@ -79,10 +79,10 @@ Public Class frmDayMemo
         End If
 
         Dim frm As Form
-        ' Refreshes the memo lists on whichever MDI child is active, so they reflect saves and
-        ' deletions made here.
+        ' Refreshes the memo lists on whichever MDI child is active, if any, so they reflect
+        ' saves and deletions made here.
         frm = frmMain.ActiveMdiChild
-        Select Case frm.Name
+        Select Case frm?.Name
             Case "frmDaily"
                 frmDaily.DayMemo조회()
                 frmDaily.MonthMemo조회()
