@@ -159,4 +159,19 @@ Public Class DailyViewsTests
         f.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub 보기가_없을때_메뉴로_연_일메모도_닫힌다()
+        m_시작.시작(m_파일)
+        Dim 메인 As frmMain = FreeScheduler.My.MyProject.Forms.frmMain
+        For Each f In 메인.MdiChildren
+            f.Close()
+        Next
+        Application.DoEvents()
+        메인.MMnu일메모.PerformClick()
+        Dim 메모 As frmDayMemo = FreeScheduler.My.MyProject.Forms.frmDayMemo
+        Application.DoEvents()
+        메모.Close()
+        Assert.True(메모.IsDisposed)
+    End Sub
+
 End Class
