@@ -108,12 +108,12 @@ Partial Public Class frmJusoMain
                 chk기념일음력.Checked = IIf(Trim(DR("f_기념일음력")) = "1", True, False)
                 ' HotPink marks that a linked schedule entry exists for the birthday. Otherwise
                 ' the button takes the normal button colour.
-                If Trim(DR("f_특기연결1")) = "" Then
+                If Trim(DR("f_특기연결1").ToString()) = "" Then
                     btn생일등록.BackColor = btnClose.BackColor
                 Else
                     btn생일등록.BackColor = Color.HotPink
                 End If
-                If Trim(DR("f_특기연결2")) = "" Then
+                If Trim(DR("f_특기연결2").ToString()) = "" Then
                     btn기념일등록.BackColor = btnClose.BackColor
                 Else
                     btn기념일등록.BackColor = Color.HotPink
