@@ -121,30 +121,30 @@ Partial Public Class frmRecycle
             rs = db.ExecuteReader("Select * from T_Juso where Mid(f_삭제여부,1,8) >= '" & S_from & "' and Mid(f_삭제여부,1,8) <= '" & S_To & "'" & w_orderby)
         End If
         Try
-        Do While rs.Read = True
-            ' Single quotes in the group code are doubled so the SQL literal stays intact.
-            rs주소록 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" & Replace(rs!f_그룹.ToString(), "'", "''") & "'")
+            Do While rs.Read = True
+                ' Single quotes in the group code are doubled so the SQL literal stays intact.
+                rs주소록 = db.ExecuteReader2("Select f_이름 from T_Categori where f_소속 = '주소록' and f_코드 = '" & Replace(rs!f_그룹.ToString(), "'", "''") & "'")
 
-            wk_name = ""
-            If rs주소록.Read = True Then
-                wk_name = rs주소록.Item("f_이름")
-            End If
-            rs주소록.Close()
+                wk_name = ""
+                If rs주소록.Read = True Then
+                    wk_name = rs주소록.Item("f_이름")
+                End If
+                rs주소록.Close()
 
-            If Trim(rs!f_생일) = "" Then
-                s생일 = ""
-            Else
-                ' A nonzero lunar flag is marked with "(-)" after the date.
-                s생일 = Mid(rs.Item("f_생일"), 1, 4) & "." & Mid(rs.Item("f_생일"), 5, 2) & "." & Mid(rs.Item("f_생일"), 7, 2) & IIf(rs!f_생일음력 = 0, "", "(-)")
-            End If
-            If Trim(rs!f_기념일) = "" Then
-                s기념일 = ""
-            Else
-                s기념일 = Mid(rs.Item("f_기념일"), 1, 4) & "." & Mid(rs.Item("f_기념일"), 5, 2) & "." & Mid(rs.Item("f_기념일"), 7, 2) & IIf(rs!f_기념일음력 = 0, "", "(-)")
-            End If
-            s삭제일자 = Mid(rs!f_삭제여부, 1, 4) & "." & Mid(rs!f_삭제여부, 5, 2) & "." & Mid(rs!f_삭제여부, 7, 2)
-            Me.GrdRecycle.Rows.Add(rs.Item("f_id"), " ", "주소록", s삭제일자, wk_name, "", rs.Item("f_성명"), rs.Item("f_휴대폰"), rs.Item("f_회사명"), rs.Item("f_직책"))
-        Loop
+                If Trim(rs!f_생일) = "" Then
+                    s생일 = ""
+                Else
+                    ' A nonzero lunar flag is marked with "(-)" after the date.
+                    s생일 = Mid(rs.Item("f_생일"), 1, 4) & "." & Mid(rs.Item("f_생일"), 5, 2) & "." & Mid(rs.Item("f_생일"), 7, 2) & IIf(rs!f_생일음력 = 0, "", "(-)")
+                End If
+                If Trim(rs!f_기념일) = "" Then
+                    s기념일 = ""
+                Else
+                    s기념일 = Mid(rs.Item("f_기념일"), 1, 4) & "." & Mid(rs.Item("f_기념일"), 5, 2) & "." & Mid(rs.Item("f_기념일"), 7, 2) & IIf(rs!f_기념일음력 = 0, "", "(-)")
+                End If
+                s삭제일자 = Mid(rs!f_삭제여부, 1, 4) & "." & Mid(rs!f_삭제여부, 5, 2) & "." & Mid(rs!f_삭제여부, 7, 2)
+                Me.GrdRecycle.Rows.Add(rs.Item("f_id"), " ", "주소록", s삭제일자, wk_name, "", rs.Item("f_성명"), rs.Item("f_휴대폰"), rs.Item("f_회사명"), rs.Item("f_직책"))
+            Loop
         Finally
             rs.Close()
         End Try
@@ -167,15 +167,15 @@ Partial Public Class frmRecycle
             rs = db.ExecuteReader("Select f_id,f_메모철코드,f_제목,f_본문텍스트,f_삭제여부 from T_Memo where Mid(f_삭제여부,1,8) >= '" & S_from & "' and Mid(f_삭제여부,1,8) <= '" & S_To & "' order by f_메모철코드,f_제목")
         End If
         Try
-        Do While rs.Read = True
-            ' Only the first 30 characters are kept, and line breaks become spaces so the preview
-            ' fits one grid line.
-            s내용 = Mid(rs!f_본문텍스트, 1, 30)
-            s내용 = Replace(s내용, Chr(13), " ")
-            s내용 = Replace(s내용, Chr(10), " ")
-            s삭제일자 = Mid(rs!f_삭제여부, 1, 4) & "." & Mid(rs!f_삭제여부, 5, 2) & "." & Mid(rs!f_삭제여부, 7, 2)
-            Me.GrdRecycle.Rows.Add(rs!f_id, " ", "메모관리", s삭제일자, rs!f_제목, "", s내용, "", "", "")
-        Loop
+            Do While rs.Read = True
+                ' Only the first 30 characters are kept, and line breaks become spaces so the preview
+                ' fits one grid line.
+                s내용 = Mid(rs!f_본문텍스트, 1, 30)
+                s내용 = Replace(s내용, Chr(13), " ")
+                s내용 = Replace(s내용, Chr(10), " ")
+                s삭제일자 = Mid(rs!f_삭제여부, 1, 4) & "." & Mid(rs!f_삭제여부, 5, 2) & "." & Mid(rs!f_삭제여부, 7, 2)
+                Me.GrdRecycle.Rows.Add(rs!f_id, " ", "메모관리", s삭제일자, rs!f_제목, "", s내용, "", "", "")
+            Loop
         Finally
             rs.Close()
         End Try

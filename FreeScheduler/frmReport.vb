@@ -30,40 +30,40 @@ Public Class frmReport
         strSql = strQuery
         sqlcon = New OleDb.OleDbConnection(m_strConn)
         Try
-        sqlcon.Open()
-        sqlcmd = New OleDb.OleDbCommand
-        sqlcmd.CommandText = strSql
-        sqlcmd.Connection = sqlcon
+            sqlcon.Open()
+            sqlcmd = New OleDb.OleDbCommand
+            sqlcmd.CommandText = strSql
+            sqlcmd.Connection = sqlcon
 
 
-        Dim s_date As String
-        s_date = Format(Now, "yyyy/MM/dd")
+            Dim s_date As String
+            s_date = Format(Now, "yyyy/MM/dd")
 
-        adp.SelectCommand = sqlcmd
-        adp.Fill(DS)
-        ' Reset drops the previous data sources, so running the report again does not add a second
-        ' "DataSet1".
-        ReportViewer1.Reset()   'If Replace Report    Then add
-        ReportViewer1.ProcessingMode = Microsoft.Reporting.WinForms.ProcessingMode.Local
-        ReportViewer1.LocalReport.ReportPath = Application.StartupPath & "\" & RepName   '불러올 rdlc 파일의 전체경로+파일명
-        ' "DataSet1" must match the dataset name in the rdlc file; only the first result table is
-        ' used.
-        ReportViewer1.LocalReport.DataSources.Add(New Microsoft.Reporting.WinForms.ReportDataSource("DataSet1", DS.Tables(0)))
+            adp.SelectCommand = sqlcmd
+            adp.Fill(DS)
+            ' Reset drops the previous data sources, so running the report again does not add a second
+            ' "DataSet1".
+            ReportViewer1.Reset()   'If Replace Report    Then add
+            ReportViewer1.ProcessingMode = Microsoft.Reporting.WinForms.ProcessingMode.Local
+            ReportViewer1.LocalReport.ReportPath = Application.StartupPath & "\" & RepName   '불러올 rdlc 파일의 전체경로+파일명
+            ' "DataSet1" must match the dataset name in the rdlc file; only the first result table is
+            ' used.
+            ReportViewer1.LocalReport.DataSources.Add(New Microsoft.Reporting.WinForms.ReportDataSource("DataSet1", DS.Tables(0)))
 
-        ' RptLabel1.rdlc gets no parameters; every other report file must declare juTitle, buTitle
-        ' and PrintDate.
-        If RepName <> "RptLabel1.rdlc" Then
-            Dim rptParams(2) As Microsoft.Reporting.WinForms.ReportParameter       'This is the Leading Information
-            rptParams(0) = New Microsoft.Reporting.WinForms.ReportParameter("juTitle", txtTitle1.Text, False)
-            rptParams(1) = New Microsoft.Reporting.WinForms.ReportParameter("buTitle", txtTitle2.Text, False)
-            rptParams(2) = New Microsoft.Reporting.WinForms.ReportParameter("PrintDate", "출력일자 : " & s_date, False)
-            ReportViewer1.LocalReport.SetParameters(rptParams)
-        End If
-        ReportViewer1.RefreshReport()
+            ' RptLabel1.rdlc gets no parameters; every other report file must declare juTitle, buTitle
+            ' and PrintDate.
+            If RepName <> "RptLabel1.rdlc" Then
+                Dim rptParams(2) As Microsoft.Reporting.WinForms.ReportParameter       'This is the Leading Information
+                rptParams(0) = New Microsoft.Reporting.WinForms.ReportParameter("juTitle", txtTitle1.Text, False)
+                rptParams(1) = New Microsoft.Reporting.WinForms.ReportParameter("buTitle", txtTitle2.Text, False)
+                rptParams(2) = New Microsoft.Reporting.WinForms.ReportParameter("PrintDate", "출력일자 : " & s_date, False)
+                ReportViewer1.LocalReport.SetParameters(rptParams)
+            End If
+            ReportViewer1.RefreshReport()
         Finally
-        If sqlcmd IsNot Nothing Then sqlcmd.Dispose()
-        sqlcon.Close()
-        adp.Dispose()
+            If sqlcmd IsNot Nothing Then sqlcmd.Dispose()
+            sqlcon.Close()
+            adp.Dispose()
         End Try
     End Sub
 
