@@ -87,8 +87,8 @@ Partial Public Class frmJusoMain
                 ' these variables back.
                 Rs = db.ExecuteReader("Select f_특기연결1,f_특기연결2 from T_Juso where str(f_id) = '" & Str(txtiMiD.Text) & "'")
                 If Rs.Read Then
-                    str_특기연결1 = Rs("f_특기연결1")
-                    str_특기연결2 = Rs("f_특기연결2")
+                    str_특기연결1 = Rs("f_특기연결1").ToString()
+                    str_특기연결2 = Rs("f_특기연결2").ToString()
                 End If
                 Rs.Close()
                 ' A cleared birthday removes its linked holiday rows and blanks the key. This must
