@@ -291,7 +291,7 @@ Public Class frmJusoExcelEx
             obj_sheet = obj_worksheets.Item(1)  'worksheets object 만들기
 
             ' Excel stays hidden while cells are filled and is shown at the end. The workbook is
-            ' left open and unsaved for the user; this routine never closes it.
+            ' left open and unsaved for the user; only a failure below quits Excel.
             obj_excel.Visible = False '목록을 숨기는 옵션 설정
 
             obj_sheet.Cells(1, 1) = "명함관리/주소록"

@@ -321,7 +321,7 @@ Partial Public Class frmJusoMain
         txtControl.Text = Trim(txtControl.Text)
         ' Example: after typing "1990", the fifth key makes it "1990." before the key lands,
         ' giving "1990.0". At "1990.01" the next key gives "1990.01.1". Text reaching these
-        ' lengths by paste or deletion gets no dot until a key is pressed.
+        ' lengths by paste or deletion gets no dot until a key other than Backspace is pressed.
         If (Len(txtControl.Text) = 4 Or Len(txtControl.Text) = 7) And e.KeyChar <> ControlChars.Back Then
             txtControl.Text = txtControl.Text & "."
             ' Setting Text moves the caret, so it is put back at the end for the pending character

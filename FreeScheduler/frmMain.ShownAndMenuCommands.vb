@@ -157,8 +157,8 @@ Partial Public Class frmMain
                 End If
                 Dr.Close()
 
-                ' Mode "1" plays the sound once. Any other value, including none when T_Option has
-                ' no row, loops it until Audio.Stop runs after the message box closes.
+                ' No sound plays when its file is missing, as when T_Option has no row. Mode "1" plays
+                ' it once; any other value loops it until Audio.Stop runs after the message box closes.
                 If 알람소리 = "" OrElse Not My.Computer.FileSystem.FileExists(알람소리) Then
                 ElseIf 알람울림모드 = "1" Then
                     My.Computer.Audio.Play(알람소리, AudioPlayMode.Background)

@@ -81,7 +81,8 @@ Partial Public Class frmMonthly
             mark = True
 
             ' Lunar dates are filled in only for start years above 1000 and below the last year
-            ' KoreanLunisolarCalendar supports. Otherwise firstday and endday are set to "1000".
+            ' KoreanLunisolarCalendar supports. Otherwise only the solar dates are filled in, and
+            ' firstday and endday are set to "1000".
             If Val(Mid(strsqlYmd1, 1, 4)) > 1000 And Val(Mid(strsqlYmd1, 1, 4)) < calendar.MaxSupportedDateTime.Year.ToString Then
                 ' Preserve can only resize the last dimension, which is why the cell index is the
                 ' second subscript of AA.
