@@ -360,7 +360,7 @@ Partial Public Class frmFileTran
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_Daymemo order by db년월일")
                 Do While rsRecord1.Read()
 
-                    str순서 = IIf(IsDBNull(rsRecord1("db일메모")), "", Trim(rsRecord1("db일메모").ToString()))
+                    str순서 = If(IsDBNull(rsRecord1("db일메모")), "", Trim(rsRecord1("db일메모")))
 
                     str사용 = IIf(IsDBNull(rsRecord1("db년월일")), "", Trim(rsRecord1("db년월일")))
 
@@ -433,10 +433,10 @@ Partial Public Class frmFileTran
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_Task order by db연결문자")
                 Do While rsRecord1.Read()
 
-                    str순서 = IIf(IsDBNull(rsRecord1("db년월일")), "20080101", Trim(rsRecord1("db년월일").ToString()))
-                    str시간 = IIf(IsDBNull(rsRecord1("db시분초")), "000000", Trim(rsRecord1("db시분초").ToString()))
-                    str사용 = IIf(IsDBNull(rsRecord1("db일정내용")), "", Trim(rsRecord1("db일정내용").ToString()))
-                    str연결문접 = IIf(IsDBNull(rsRecord1("db연결문자")), "", Trim(rsRecord1("db연결문자").ToString()))
+                    str순서 = If(IsDBNull(rsRecord1("db년월일")), "20080101", Trim(rsRecord1("db년월일")))
+                    str시간 = If(IsDBNull(rsRecord1("db시분초")), "000000", Trim(rsRecord1("db시분초")))
+                    str사용 = If(IsDBNull(rsRecord1("db일정내용")), "", Trim(rsRecord1("db일정내용")))
+                    str연결문접 = If(IsDBNull(rsRecord1("db연결문자")), "", Trim(rsRecord1("db연결문자")))
 
                     If str연결문접 = str마지막일자 Then
                         str일 = str마지막연결문자

@@ -519,26 +519,10 @@ Partial Public Class frmFileTran
 
                     ' Null fields fall back to "20080101", "000000" and "내용없음", so every task row
                     ' gets a date, a time and some text.
-                    If IsDBNull(dr90("db년월일")) = True Then
-                        v8 = "20080101"
-                    Else
-                        v8 = Trim(dr90("db년월일"))
-                    End If
-                    If IsDBNull(dr90("db시분초")) = True Then
-                        v5 = "000000"
-                    Else
-                        v5 = Trim(dr90("db시분초"))
-                    End If
-                    If IsDBNull(dr90("db일정내용")) = True Then
-                        v2 = "내용없음"
-                    Else
-                        v2 = Trim(dr90("db일정내용"))
-                    End If
-                    If IsDBNull(dr90("db연결문자")) = True Then
-                        현재문자 = ""
-                    Else
-                        현재문자 = Trim(dr90("db연결문자"))
-                    End If
+                    v8 = If(IsDBNull(dr90("db년월일")) = True, "20080101", Trim(dr90("db년월일")))
+                    v5 = If(IsDBNull(dr90("db시분초")) = True, "000000", Trim(dr90("db시분초")))
+                    v2 = If(IsDBNull(dr90("db일정내용")) = True, "내용없음", Trim(dr90("db일정내용")))
+                    현재문자 = If(IsDBNull(dr90("db연결문자")) = True, "", Trim(dr90("db연결문자")))
 
                     If 현재문자 = 이전문자 Then
                         v3 = 임시문자
