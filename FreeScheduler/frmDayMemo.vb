@@ -687,7 +687,8 @@ Public Class frmDayMemo
                 ' or its placeholder row if day 1 has no memo.
                 DtpDayMemo.Value = New Date(Val(Mid(CStr(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value), 1, 4)), Val(Mid(CStr(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value), 5, 2)), 1)
             Else
-                ' Month mode keeps the picker's month and day and changes only the year.
+                ' Month mode keeps the picker's month and day and changes only the year; 29 February
+                ' becomes the 28th in a common year.
                 dtpMonthMemo.Value = dtpMonthMemo.Value.AddYears(Val(Mid(CStr(GrdGroup1(0, GrdGroup1.Rows.GetFirstRow(DataGridViewElementStates.Selected)).Value), 1, 4)) - dtpMonthMemo.Value.Year)
             End If
             bln그룹변경중 = False
