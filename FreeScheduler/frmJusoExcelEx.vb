@@ -274,11 +274,11 @@ Public Class frmJusoExcelEx
         filename = My.Application.Info.DirectoryPath & "\report\주소록출력.xls"
         Try
             ' The template is copied over the report file on every export, overwriting the
-            ' previous output. If the copy fails, the message is shown and the export goes on to
-            ' open whatever file is already at that path.
+            ' previous output. If the copy fails, the message is shown and the export stops.
             System.IO.File.Copy(rptfile, filename, True)
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Exit Sub
         End Try
 
         Try
@@ -534,6 +534,7 @@ Public Class frmJusoExcelEx
             System.IO.File.Copy(rptfile, filename, True)
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Exit Sub
         End Try
 
         Try
