@@ -209,7 +209,7 @@ Partial Public Class frmFileTran
                         Exit Do
                     End If
 
-                    str순서 = IIf(IsDBNull(rsRecord1("db순서")), "", Trim(Str(Val(rsRecord1("db순서")) + 1)))
+                    str순서 = If(IsDBNull(rsRecord1("db순서")), "", Trim(Str(Val(rsRecord1("db순서")) + 1)))
 
                     If IsDBNull(rsRecord1("db사용")) Then
                         str사용 = "0"
@@ -217,7 +217,7 @@ Partial Public Class frmFileTran
                         str사용 = IIf(Trim(rsRecord1("db사용")) = "", "0", Trim(rsRecord1("db사용")))
                     End If
 
-                    str설명 = IIf(IsDBNull(rsRecord1("db설명")), "", Trim(rsRecord1("db설명")))
+                    str설명 = If(IsDBNull(rsRecord1("db설명")), "", Trim(rsRecord1("db설명")))
 
                     Lbl진행.Text = "잠시 기다려주세요....    매일의 알람 작업중 : " + str설명
                     Application.DoEvents()
@@ -266,7 +266,7 @@ Partial Public Class frmFileTran
 
                     str소리 = "기본소리"
 
-                    str시분초1 = IIf(IsDBNull(rsRecord1("db시분초")) Or Trim(rsRecord1("db시분초")) = "000000", "00000n", Trim(rsRecord1("db시분초")))
+                    str시분초1 = If(IsDBNull(rsRecord1("db시분초")) OrElse Trim(rsRecord1("db시분초")) = "000000", "00000n", Trim(rsRecord1("db시분초")))
                     str시분초2 = "00000n"
                     str시분초3 = "00000n"
                     str시분초4 = "00000n"
@@ -304,10 +304,10 @@ Partial Public Class frmFileTran
 
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_Categori order by dbCode")
                 Do While rsRecord1.Read()
-                    str순서 = IIf(IsDBNull(rsRecord1("db소속")), "", Trim(rsRecord1("db소속")))
-                    str사용 = IIf(IsDBNull(rsRecord1("dbCode")), "t1", Trim(rsRecord1("dbCode")))
+                    str순서 = If(IsDBNull(rsRecord1("db소속")), "", Trim(rsRecord1("db소속")))
+                    str사용 = If(IsDBNull(rsRecord1("dbCode")), "t1", Trim(rsRecord1("dbCode")))
                     str사용 = LCase(str사용)
-                    str일 = IIf(IsDBNull(rsRecord1("db이름")), "", Trim(rsRecord1("db이름")))
+                    str일 = If(IsDBNull(rsRecord1("db이름")), "", Trim(rsRecord1("db이름")))
                     str설명 = "1"
                     Lbl진행.Text = "잠시 기다려주세요....    카테고리 작업중 : " + str일
                     Application.DoEvents()
@@ -362,7 +362,7 @@ Partial Public Class frmFileTran
 
                     str순서 = If(IsDBNull(rsRecord1("db일메모")), "", Trim(rsRecord1("db일메모")))
 
-                    str사용 = IIf(IsDBNull(rsRecord1("db년월일")), "", Trim(rsRecord1("db년월일")))
+                    str사용 = If(IsDBNull(rsRecord1("db년월일")), "", Trim(rsRecord1("db년월일")))
 
                     str일 = str사용 & "000000"
 
@@ -391,9 +391,9 @@ Partial Public Class frmFileTran
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_Monmemo order by db년월")
                 Do While rsRecord1.Read()
 
-                    str순서 = IIf(IsDBNull(rsRecord1("db메모")), "", Trim(rsRecord1("db메모")))
+                    str순서 = If(IsDBNull(rsRecord1("db메모")), "", Trim(rsRecord1("db메모")))
 
-                    str사용 = IIf(IsDBNull(rsRecord1("db년월")), "", Trim(rsRecord1("db년월")))
+                    str사용 = If(IsDBNull(rsRecord1("db년월")), "", Trim(rsRecord1("db년월")))
 
                     str일 = str사용 & "01000000"
 
@@ -548,21 +548,21 @@ Partial Public Class frmFileTran
 
                         If str할일 = "1" Then
 
-                            str순서 = IIf(IsDBNull(rsRecord1("db링크")), "", Trim(rsRecord1("db링크")))
+                            str순서 = If(IsDBNull(rsRecord1("db링크")), "", Trim(rsRecord1("db링크")))
 
                             If str순서 <> "" Then
                                 strItemRs = "insert into T_Link (f_링크,f_코드,f_순서,f_구분)values ('" & str순서.Replace("'", "''") & "','" & str할일순서 & "','" & "1" & "','" & "일정" & "')"
                                 int연산 = db번역Dbc.ExecuteNonQuery(strItemRs)
                             End If
 
-                            str사용 = IIf(IsDBNull(rsRecord1("db링크2")), "", Trim(rsRecord1("db링크2")))
+                            str사용 = If(IsDBNull(rsRecord1("db링크2")), "", Trim(rsRecord1("db링크2")))
 
                             If str사용 <> "" Then
                                 strItemRs = "insert into T_Link (f_링크,f_코드,f_순서,f_구분)values ('" & str사용.Replace("'", "''") & "','" & str할일순서 & "','" & "2" & "','" & "일정" & "')"
                                 int연산 = db번역Dbc.ExecuteNonQuery(strItemRs)
                             End If
 
-                            str설명 = IIf(IsDBNull(rsRecord1("db링크3")), "", Trim(rsRecord1("db링크3")))
+                            str설명 = If(IsDBNull(rsRecord1("db링크3")), "", Trim(rsRecord1("db링크3")))
 
                             If str설명 <> "" Then
                                 strItemRs = "insert into T_Link (f_링크,f_코드,f_순서,f_구분)values ('" & str설명.Replace("'", "''") & "','" & str할일순서 & "','" & "3" & "','" & "일정" & "')"
@@ -573,10 +573,10 @@ Partial Public Class frmFileTran
 
                         If Trim(str금) = "1" Then
 
-                            str설명 = IIf(IsDBNull(rsRecord1("db알람시간")), "", Trim(rsRecord1("db알람시간")))
+                            str설명 = If(IsDBNull(rsRecord1("db알람시간")), "", Trim(rsRecord1("db알람시간")))
 
                             If str설명 <> "" Then
-                                str사용 = IIf(IsDBNull(rsRecord1("db알람몇분전")), "", Trim(rsRecord1("db알람몇분전")))
+                                str사용 = If(IsDBNull(rsRecord1("db알람몇분전")), "", Trim(rsRecord1("db알람몇분전")))
                                 str일 = "기본소리"
                                 strItemRs = "insert into T_HalAlarm (f_일정코드,f_알람시간,f_알람몇분전,f_알람소리)values ('" & str할일순서 & "','" & str설명.Replace("'", "''") & "','" & str사용.Replace("'", "''") & "','" & str일 & "')"
                                 int연산 = db번역Dbc.ExecuteNonQuery(strItemRs)
@@ -594,15 +594,15 @@ Partial Public Class frmFileTran
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_TodoTask")
                 Do While rsRecord1.Read()
 
-                    str순서 = IIf(IsDBNull(rsRecord1("db내용")), "", Trim(rsRecord1("db내용")))
+                    str순서 = If(IsDBNull(rsRecord1("db내용")), "", Trim(rsRecord1("db내용")))
 
-                    str사용 = IIf(IsDBNull(rsRecord1("db완료")), "0", Trim(rsRecord1("db완료")))
+                    str사용 = If(IsDBNull(rsRecord1("db완료")), "0", Trim(rsRecord1("db완료")))
 
-                    str일 = IIf(IsDBNull(rsRecord1("db항목강조")), "0", Trim(rsRecord1("db항목강조")))
+                    str일 = If(IsDBNull(rsRecord1("db항목강조")), "0", Trim(rsRecord1("db항목강조")))
 
-                    str월 = IIf(IsDBNull(rsRecord1("db링크")), "", Trim(rsRecord1("db링크")))
-                    str화 = IIf(IsDBNull(rsRecord1("db링크2")), "", Trim(rsRecord1("db링크2")))
-                    str수 = IIf(IsDBNull(rsRecord1("db링크3")), "", Trim(rsRecord1("db링크3")))
+                    str월 = If(IsDBNull(rsRecord1("db링크")), "", Trim(rsRecord1("db링크")))
+                    str화 = If(IsDBNull(rsRecord1("db링크2")), "", Trim(rsRecord1("db링크2")))
+                    str수 = If(IsDBNull(rsRecord1("db링크3")), "", Trim(rsRecord1("db링크3")))
 
                     If str사용 = "1" Then
                         str시간 = Format(Now.Date.Year, "0000") + Format(Now.Date.Month, "00") + Format(Now.Date.Day, "00") + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
@@ -657,11 +657,11 @@ Partial Public Class frmFileTran
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_Holiday order by db년월일")
                 Do While rsRecord1.Read()
 
-                    str순서 = IIf(IsDBNull(rsRecord1("db년월일")), "", Trim(rsRecord1("db년월일")))
+                    str순서 = If(IsDBNull(rsRecord1("db년월일")), "", Trim(rsRecord1("db년월일")))
 
                     str사용 = "000000"
 
-                    str일 = IIf(IsDBNull(rsRecord1("db기념일제목")), "", Trim(rsRecord1("db기념일제목")))
+                    str일 = If(IsDBNull(rsRecord1("db기념일제목")), "", Trim(rsRecord1("db기념일제목")))
 
                     Try
                         strItemRs = "Select count(id) from T_Holiday where db기념일제목 = '" + str일.Replace("'", "''") + "'"
@@ -670,14 +670,14 @@ Partial Public Class frmFileTran
                         str일 = Strings.Left(str일, Len(str일) - 1)
                     End Try
 
-                    str설명 = IIf(IsDBNull(rsRecord1("db음력")), "", Trim(rsRecord1("db음력")))
-                    str할일 = IIf(IsDBNull(rsRecord1("db반복")), "", Trim(rsRecord1("db반복")))
-                    str월 = IIf(IsDBNull(rsRecord1("db주순서")), "", Trim(rsRecord1("db주순서")))
-                    str화 = IIf(IsDBNull(rsRecord1("db요일")), "", Trim(rsRecord1("db요일")))
+                    str설명 = If(IsDBNull(rsRecord1("db음력")), "", Trim(rsRecord1("db음력")))
+                    str할일 = If(IsDBNull(rsRecord1("db반복")), "", Trim(rsRecord1("db반복")))
+                    str월 = If(IsDBNull(rsRecord1("db주순서")), "", Trim(rsRecord1("db주순서")))
+                    str화 = If(IsDBNull(rsRecord1("db요일")), "", Trim(rsRecord1("db요일")))
 
-                    str수 = IIf(IsDBNull(rsRecord1("db종류")), "", Trim(rsRecord1("db종류")))
+                    str수 = If(IsDBNull(rsRecord1("db종류")), "", Trim(rsRecord1("db종류")))
                     str수 = "t" + str수
-                    str목 = IIf(IsDBNull(rsRecord1("db예고일")), "", Trim(rsRecord1("db예고일")))
+                    str목 = If(IsDBNull(rsRecord1("db예고일")), "", Trim(rsRecord1("db예고일")))
 
                     str금 = "0"
 
@@ -812,11 +812,11 @@ Partial Public Class frmFileTran
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_Juso order by db입력일자")
                 Do While rsRecord1.Read()
 
-                    str사용 = IIf(IsDBNull(rsRecord1("db그룹코드")), "j1", Trim(rsRecord1("db그룹코드")))
+                    str사용 = If(IsDBNull(rsRecord1("db그룹코드")), "j1", Trim(rsRecord1("db그룹코드")))
 
-                    str순서 = IIf(IsDBNull(rsRecord1("db입력일자")), "20080101", Trim(rsRecord1("db입력일자")))
+                    str순서 = If(IsDBNull(rsRecord1("db입력일자")), "20080101", Trim(rsRecord1("db입력일자")))
 
-                    str일 = IIf(IsDBNull(rsRecord1("db성명")), "", Trim(rsRecord1("db성명")))
+                    str일 = If(IsDBNull(rsRecord1("db성명")), "", Trim(rsRecord1("db성명")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str일.Replace("'", "''") + "'"
@@ -825,7 +825,7 @@ Partial Public Class frmFileTran
                         str일 = Strings.Left(str일, Len(str일) - 1)
                     End Try
 
-                    str월 = IIf(IsDBNull(rsRecord1("db직책")), "", Trim(rsRecord1("db직책")))
+                    str월 = If(IsDBNull(rsRecord1("db직책")), "", Trim(rsRecord1("db직책")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str월.Replace("'", "''") + "'"
@@ -834,7 +834,7 @@ Partial Public Class frmFileTran
                         str월 = Strings.Left(str월, Len(str월) - 1)
                     End Try
 
-                    str화 = IIf(IsDBNull(rsRecord1("db회사")), "", Trim(rsRecord1("db회사")))
+                    str화 = If(IsDBNull(rsRecord1("db회사")), "", Trim(rsRecord1("db회사")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str화.Replace("'", "''") + "'"
@@ -843,7 +843,7 @@ Partial Public Class frmFileTran
                         str화 = Strings.Left(str화, Len(str화) - 1)
                     End Try
 
-                    str수 = IIf(IsDBNull(rsRecord1("db회사전화")), "", Trim(rsRecord1("db회사전화")))
+                    str수 = If(IsDBNull(rsRecord1("db회사전화")), "", Trim(rsRecord1("db회사전화")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str수.Replace("'", "''") + "'"
@@ -852,7 +852,7 @@ Partial Public Class frmFileTran
                         str수 = Strings.Left(str수, Len(str수) - 1)
                     End Try
 
-                    str목 = IIf(IsDBNull(rsRecord1("db자택전화")), "", Trim(rsRecord1("db자택전화")))
+                    str목 = If(IsDBNull(rsRecord1("db자택전화")), "", Trim(rsRecord1("db자택전화")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str목.Replace("'", "''") + "'"
@@ -861,7 +861,7 @@ Partial Public Class frmFileTran
                         str목 = Strings.Left(str목, Len(str목) - 1)
                     End Try
 
-                    str금 = IIf(IsDBNull(rsRecord1("db휴대폰")), "", Trim(rsRecord1("db휴대폰")))
+                    str금 = If(IsDBNull(rsRecord1("db휴대폰")), "", Trim(rsRecord1("db휴대폰")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str금.Replace("'", "''") + "'"
@@ -870,7 +870,7 @@ Partial Public Class frmFileTran
                         str금 = Strings.Left(str금, Len(str금) - 1)
                     End Try
 
-                    str토 = IIf(IsDBNull(rsRecord1("db팩스")), "", Trim(rsRecord1("db팩스")))
+                    str토 = If(IsDBNull(rsRecord1("db팩스")), "", Trim(rsRecord1("db팩스")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str토.Replace("'", "''") + "'"
@@ -879,12 +879,12 @@ Partial Public Class frmFileTran
                         str토 = Strings.Left(str토, Len(str토) - 1)
                     End Try
 
-                    str홈페이지 = IIf(IsDBNull(rsRecord1("db홈페이지")), "", Trim(rsRecord1("db홈페이지")))
-                    str이메일 = IIf(IsDBNull(rsRecord1("db이메일")), "", Trim(rsRecord1("db이메일")))
-                    str생일 = IIf(IsDBNull(rsRecord1("db생일")), "", Trim(rsRecord1("db생일")))
-                    str기념일 = IIf(IsDBNull(rsRecord1("db기념일")), "", Trim(rsRecord1("db기념일")))
-                    str생일음력 = IIf(IsDBNull(rsRecord1("db생일음력")), "0", Trim(rsRecord1("db생일음력")))
-                    str기념일음력 = IIf(IsDBNull(rsRecord1("db기념일음력")), "0", Trim(rsRecord1("db기념일음력")))
+                    str홈페이지 = If(IsDBNull(rsRecord1("db홈페이지")), "", Trim(rsRecord1("db홈페이지")))
+                    str이메일 = If(IsDBNull(rsRecord1("db이메일")), "", Trim(rsRecord1("db이메일")))
+                    str생일 = If(IsDBNull(rsRecord1("db생일")), "", Trim(rsRecord1("db생일")))
+                    str기념일 = If(IsDBNull(rsRecord1("db기념일")), "", Trim(rsRecord1("db기념일")))
+                    str생일음력 = If(IsDBNull(rsRecord1("db생일음력")), "0", Trim(rsRecord1("db생일음력")))
+                    str기념일음력 = If(IsDBNull(rsRecord1("db기념일음력")), "0", Trim(rsRecord1("db기념일음력")))
 
                     If IsDBNull(rsRecord1("db우편라벨위치")) Then
                         str라벨위치 = "0"
@@ -902,7 +902,7 @@ Partial Public Class frmFileTran
                         str호칭 = Trim(rsRecord1("db호칭"))
                     End If
 
-                    str회사우편 = IIf(IsDBNull(rsRecord1("db회사우편")), "", Trim(rsRecord1("db회사우편")))
+                    str회사우편 = If(IsDBNull(rsRecord1("db회사우편")), "", Trim(rsRecord1("db회사우편")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str회사우편.Replace("'", "''") + "'"
@@ -911,7 +911,7 @@ Partial Public Class frmFileTran
                         str회사우편 = Strings.Left(str회사우편, Len(str회사우편) - 1)
                     End Try
 
-                    str회사주소1 = IIf(IsDBNull(rsRecord1("db회사주소")), "", Trim(rsRecord1("db회사주소")))
+                    str회사주소1 = If(IsDBNull(rsRecord1("db회사주소")), "", Trim(rsRecord1("db회사주소")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str회사주소1.Replace("'", "''") + "'"
@@ -920,7 +920,7 @@ Partial Public Class frmFileTran
                         str회사주소1 = Strings.Left(str회사주소1, Len(str회사주소1) - 1)
                     End Try
 
-                    str회사주소2 = IIf(IsDBNull(rsRecord1("db회사주소2")), "", Trim(rsRecord1("db회사주소2")))
+                    str회사주소2 = If(IsDBNull(rsRecord1("db회사주소2")), "", Trim(rsRecord1("db회사주소2")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str회사주소2.Replace("'", "''") + "'"
@@ -934,7 +934,7 @@ Partial Public Class frmFileTran
                         str회사주소1 = Strings.Left(str회사주소1, 80)
                     End If
 
-                    str자택우편 = IIf(IsDBNull(rsRecord1("db자택우편")), "", Trim(rsRecord1("db자택우편")))
+                    str자택우편 = If(IsDBNull(rsRecord1("db자택우편")), "", Trim(rsRecord1("db자택우편")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str자택우편.Replace("'", "''") + "'"
@@ -943,7 +943,7 @@ Partial Public Class frmFileTran
                         str자택우편 = Strings.Left(str자택우편, Len(str자택우편) - 1)
                     End Try
 
-                    str자택주소1 = IIf(IsDBNull(rsRecord1("db자택주소")), "", Trim(rsRecord1("db자택주소")))
+                    str자택주소1 = If(IsDBNull(rsRecord1("db자택주소")), "", Trim(rsRecord1("db자택주소")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str자택주소1.Replace("'", "''") + "'"
@@ -952,7 +952,7 @@ Partial Public Class frmFileTran
                         str자택주소1 = Strings.Left(str자택주소1, Len(str자택주소1) - 1)
                     End Try
 
-                    str자택주소2 = IIf(IsDBNull(rsRecord1("db자택주소2")), "", Trim(rsRecord1("db자택주소2")))
+                    str자택주소2 = If(IsDBNull(rsRecord1("db자택주소2")), "", Trim(rsRecord1("db자택주소2")))
 
                     Try
                         strItemRs = "Select count(id) from T_Juso where db회사주소 = '" + str자택주소2.Replace("'", "''") + "'"
@@ -1033,18 +1033,18 @@ Partial Public Class frmFileTran
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_Memochul")
                 Do While rsRecord1.Read()
 
-                    str순서 = IIf(IsDBNull(rsRecord1("dbMemochulCode")), "", Trim(rsRecord1("dbMemochulCode")))
+                    str순서 = If(IsDBNull(rsRecord1("dbMemochulCode")), "", Trim(rsRecord1("dbMemochulCode")))
 
-                    str사용 = IIf(IsDBNull(rsRecord1("dbMemochulTitle")), "t1", Trim(rsRecord1("dbMemochulTitle")))
+                    str사용 = If(IsDBNull(rsRecord1("dbMemochulTitle")), "t1", Trim(rsRecord1("dbMemochulTitle")))
 
                     Try
-                        str할일 = IIf(IsDBNull(rsRecord1("db상위그룹")), "", Trim(rsRecord1("db상위그룹")))
+                        str할일 = If(IsDBNull(rsRecord1("db상위그룹")), "", Trim(rsRecord1("db상위그룹")))
                     Catch ex As Exception
                         str할일 = "0"
                     End Try
 
                     Try
-                        str이전예고 = IIf(IsDBNull(rsRecord1("dbmemochulbonmun")), "", Trim(rsRecord1("dbmemochulbonmun")))
+                        str이전예고 = If(IsDBNull(rsRecord1("dbmemochulbonmun")), "", Trim(rsRecord1("dbmemochulbonmun")))
                     Catch ex As Exception
                         str이전예고 = ""
                     End Try
@@ -1083,18 +1083,18 @@ Partial Public Class frmFileTran
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_Memochul")
                 Do While rsRecord1.Read()
 
-                    str순서 = IIf(IsDBNull(rsRecord1("dbMemochulCode")), "", Trim(rsRecord1("dbMemochulCode")))
+                    str순서 = If(IsDBNull(rsRecord1("dbMemochulCode")), "", Trim(rsRecord1("dbMemochulCode")))
 
-                    str사용 = IIf(IsDBNull(rsRecord1("dbMemochulTitle")), "t1", Trim(rsRecord1("dbMemochulTitle")))
+                    str사용 = If(IsDBNull(rsRecord1("dbMemochulTitle")), "t1", Trim(rsRecord1("dbMemochulTitle")))
 
                     Try
-                        str할일 = IIf(IsDBNull(rsRecord1("db상위그룹")), "", Trim(rsRecord1("db상위그룹")))
+                        str할일 = If(IsDBNull(rsRecord1("db상위그룹")), "", Trim(rsRecord1("db상위그룹")))
                     Catch ex As Exception
                         str할일 = "0"
                     End Try
 
                     Try
-                        str이전예고 = IIf(IsDBNull(rsRecord1("dbmemochulbonmun")), "", Trim(rsRecord1("dbmemochulbonmun")))
+                        str이전예고 = If(IsDBNull(rsRecord1("dbmemochulbonmun")), "", Trim(rsRecord1("dbmemochulbonmun")))
                     Catch ex As Exception
                         str이전예고 = ""
                     End Try
@@ -1114,17 +1114,17 @@ Partial Public Class frmFileTran
                 rsRecord1 = db원본Dbc.ExecuteReader("Select * from T_Memo")
                 Do While rsRecord1.Read()
 
-                    str순서 = IIf(IsDBNull(rsRecord1("dbTitle")), "", Trim(rsRecord1("dbTitle")))
-                    str사용 = IIf(IsDBNull(rsRecord1("dbMemochulcode")), "", Trim(rsRecord1("dbMemochulcode")))
+                    str순서 = If(IsDBNull(rsRecord1("dbTitle")), "", Trim(rsRecord1("dbTitle")))
+                    str사용 = If(IsDBNull(rsRecord1("dbMemochulcode")), "", Trim(rsRecord1("dbMemochulcode")))
                     Try
-                        str할일 = IIf(IsDBNull(rsRecord1("dbrtf")), "0", Trim(rsRecord1("dbrtf")))
+                        str할일 = If(IsDBNull(rsRecord1("dbrtf")), "0", Trim(rsRecord1("dbrtf")))
                         If str할일 = "1" Then
-                            rtxtMemo.Rtf = IIf(IsDBNull(rsRecord1("dbbonmun")), "", Trim(rsRecord1("dbbonmun")))
+                            rtxtMemo.Rtf = If(IsDBNull(rsRecord1("dbbonmun")), "", Trim(rsRecord1("dbbonmun")))
                         Else
-                            rtxtMemo.Text = IIf(IsDBNull(rsRecord1("dbbonmun")), "", Trim(rsRecord1("dbbonmun")))
+                            rtxtMemo.Text = If(IsDBNull(rsRecord1("dbbonmun")), "", Trim(rsRecord1("dbbonmun")))
                         End If
                     Catch ex As Exception
-                        rtxtMemo.Text = IIf(IsDBNull(rsRecord1("dbbonmun")), "", Trim(rsRecord1("dbbonmun")))
+                        rtxtMemo.Text = If(IsDBNull(rsRecord1("dbbonmun")), "", Trim(rsRecord1("dbbonmun")))
                     End Try
 
                     str일 = Format(Now.Date.Year, "0000") + Format(Now.Date.Month, "00") + Format(Now.Date.Day, "00") + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")

@@ -242,7 +242,7 @@ Partial Public Class frmFileTran
                         Exit While
                     End If
 
-                    코드 = IIf(IsDBNull(dr90("db순서")) = True, "", Trim(Str(Val(dr90("db순서")) + 1)))
+                    코드 = If(IsDBNull(dr90("db순서")) = True, "", Trim(Str(Val(dr90("db순서")) + 1)))
 
                     If IsDBNull(dr90("db사용")) = True Then
                         카테고리 = "0"
@@ -250,7 +250,7 @@ Partial Public Class frmFileTran
                         카테고리 = IIf(Trim(dr90("db사용")) = "", "0", Trim(dr90("db사용")))
                     End If
 
-                    v2 = IIf(IsDBNull(dr90("db설명")) = True, "", Trim(dr90("db설명")))
+                    v2 = If(IsDBNull(dr90("db설명")) = True, "", Trim(dr90("db설명")))
 
                     Me.Lbl진행.Text = "잠시 기다려주세요....    매일의 알람 작업중 : " & v2
                     System.Windows.Forms.Application.DoEvents()
@@ -301,15 +301,15 @@ Partial Public Class frmFileTran
 
                     소리 = "기본소리"
 
-                    시분초 = IIf(IsDBNull(dr90("db시분초")) = True, "00000n", Trim(dr90("db시분초")))
+                    시분초 = If(IsDBNull(dr90("db시분초")) = True, "00000n", Trim(dr90("db시분초")))
 
-                    시분초2 = IIf(IsDBNull(dr90("db시분초2")) = True, "00000n", Trim(dr90("db시분초2")))
+                    시분초2 = If(IsDBNull(dr90("db시분초2")) = True, "00000n", Trim(dr90("db시분초2")))
 
-                    시분초3 = IIf(IsDBNull(dr90("db시분초3")) = True, "00000n", Trim(dr90("db시분초3")))
+                    시분초3 = If(IsDBNull(dr90("db시분초3")) = True, "00000n", Trim(dr90("db시분초3")))
 
-                    시분초4 = IIf(IsDBNull(dr90("db시분초4")) = True, "00000n", Trim(dr90("db시분초4")))
+                    시분초4 = If(IsDBNull(dr90("db시분초4")) = True, "00000n", Trim(dr90("db시분초4")))
 
-                    시분초5 = IIf(IsDBNull(dr90("db시분초5")) = True, "00000n", Trim(dr90("db시분초5")))
+                    시분초5 = If(IsDBNull(dr90("db시분초5")) = True, "00000n", Trim(dr90("db시분초5")))
 
 
                     ' This is an update only, so T_Mailalarm must already hold rows with f_순서 "1"
@@ -352,10 +352,10 @@ Partial Public Class frmFileTran
                 '프리 ver 3.0 자료 만들기 쿼리문
                 While dr90.Read
 
-                    코드 = IIf(IsDBNull(dr90("db소속")) = True, "", Trim(dr90("db소속")))
-                    카테고리 = IIf(IsDBNull(dr90("dbCode")) = True, "t1", Trim(dr90("dbCode")))
+                    코드 = If(IsDBNull(dr90("db소속")) = True, "", Trim(dr90("db소속")))
+                    카테고리 = If(IsDBNull(dr90("dbCode")) = True, "t1", Trim(dr90("dbCode")))
                     카테고리 = LCase(카테고리)
-                    v2 = IIf(IsDBNull(dr90("db이름")) = True, "", Trim(dr90("db이름")))
+                    v2 = If(IsDBNull(dr90("db이름")) = True, "", Trim(dr90("db이름")))
                     v3 = "1"
 
                     Me.Lbl진행.Text = "잠시 기다려주세요....    카테고리 작업중 : " & v2
@@ -435,8 +435,8 @@ Partial Public Class frmFileTran
                 '프리 ver 3.0 자료 만들기 쿼리문
                 While dr90.Read
 
-                    코드 = IIf(IsDBNull(dr90("db일메모")) = True, "", Trim(dr90("db일메모")))
-                    카테고리 = IIf(IsDBNull(dr90("db년월일")) = True, "", Trim(dr90("db년월일")))
+                    코드 = If(IsDBNull(dr90("db일메모")) = True, "", Trim(dr90("db일메모")))
+                    카테고리 = If(IsDBNull(dr90("db년월일")) = True, "", Trim(dr90("db년월일")))
                     ' The day memo's entry time is its date at midnight. Example: "20070315"
                     ' becomes "20070315000000". A memo is updated if that date already exists,
                     ' otherwise it is inserted.
@@ -466,8 +466,8 @@ Partial Public Class frmFileTran
                 '프리 ver 3.0 자료 만들기 쿼리문
                 While dr90.Read
 
-                    코드 = IIf(IsDBNull(dr90("db메모")) = True, "", Trim(dr90("db메모")))
-                    카테고리 = IIf(IsDBNull(dr90("db년월")) = True, "", Trim(dr90("db년월")))
+                    코드 = If(IsDBNull(dr90("db메모")) = True, "", Trim(dr90("db메모")))
+                    카테고리 = If(IsDBNull(dr90("db년월")) = True, "", Trim(dr90("db년월")))
                     ' Month memos are stamped at the first of the month. Example: "200703" becomes
                     ' "20070301000000".
                     v2 = 카테고리 & "01000000"
@@ -553,13 +553,13 @@ Partial Public Class frmFileTran
                         임시문자 = v3
                     End If
 전환:
-                    v9 = IIf(IsDBNull(dr90("db완료")) = True, "0", Trim(dr90("db완료")))
-                    연결문자01 = IIf(IsDBNull(dr90("db이전예고일")) = True, "0", Trim(dr90("db이전예고일")))
-                    v0 = IIf(IsDBNull(dr90("db이후예고일")) = True, "0", Trim(dr90("db이후예고일")))
-                    v1 = IIf(IsDBNull(dr90("db항목강조")) = True, "0", Trim(dr90("db항목강조")))
-                    v6 = IIf(IsDBNull(dr90("db알람")) = True, "0", Trim(dr90("db알람")))
-                    v4 = IIf(IsDBNull(dr90("db링크유무")) = True, "0", Trim(dr90("db링크유무")))
-                    이전일정코드 = IIf(IsDBNull(dr90("db일정코드")) = True, "", Trim(dr90("db일정코드")))
+                    v9 = If(IsDBNull(dr90("db완료")) = True, "0", Trim(dr90("db완료")))
+                    연결문자01 = If(IsDBNull(dr90("db이전예고일")) = True, "0", Trim(dr90("db이전예고일")))
+                    v0 = If(IsDBNull(dr90("db이후예고일")) = True, "0", Trim(dr90("db이후예고일")))
+                    v1 = If(IsDBNull(dr90("db항목강조")) = True, "0", Trim(dr90("db항목강조")))
+                    v6 = If(IsDBNull(dr90("db알람")) = True, "0", Trim(dr90("db알람")))
+                    v4 = If(IsDBNull(dr90("db링크유무")) = True, "0", Trim(dr90("db링크유무")))
+                    이전일정코드 = If(IsDBNull(dr90("db일정코드")) = True, "", Trim(dr90("db일정코드")))
 
                     Me.Lbl진행.Text = "잠시 기다려주세요....    일정테이블 작업중 " & Strings.Left(v2, 10)
                     System.Windows.Forms.Application.DoEvents()
@@ -585,7 +585,7 @@ Partial Public Class frmFileTran
 
                             If dr30.Read Then
 
-                                소리 = IIf(IsDBNull(dr30("db링크1")) = True, "", Trim(dr30("db링크1")))
+                                소리 = If(IsDBNull(dr30("db링크1")) = True, "", Trim(dr30("db링크1")))
                                 ' 소리, 시분초 and 시분초2 are reused here as plain holders for link text.
                                 ' Empty links are skipped, but each kept link keeps its source
                                 ' slot number (1 to 3) as f_순서.
@@ -594,13 +594,13 @@ Partial Public Class frmFileTran
                                     i5 = objCDb30.ExecuteNonQuery(sql30)
                                 End If
 
-                                시분초 = IIf(IsDBNull(dr30("db링크2")) = True, "", Trim(dr30("db링크2")))
+                                시분초 = If(IsDBNull(dr30("db링크2")) = True, "", Trim(dr30("db링크2")))
                                 If 시분초 <> "" Then
                                     sql30 = "insert into T_Link (f_링크,f_코드,f_순서,f_구분)values ('" & 시분초.Replace("'", "''") & "','" & 일정코드 & "','2','일정')"
                                     i5 = objCDb30.ExecuteNonQuery(sql30)
                                 End If
 
-                                시분초2 = IIf(IsDBNull(dr30("db링크3")) = True, "", Trim(dr30("db링크3")))
+                                시분초2 = If(IsDBNull(dr30("db링크3")) = True, "", Trim(dr30("db링크3")))
                                 If 시분초2 <> "" Then
                                     sql30 = "insert into T_Link (f_링크,f_코드,f_순서,f_구분)values ('" & 시분초2.Replace("'", "''") & "','" & 일정코드 & "','3','일정')"
                                     i5 = objCDb30.ExecuteNonQuery(sql30)
@@ -617,10 +617,10 @@ Partial Public Class frmFileTran
 
                             If dr30.Read Then
 
-                                시분초2 = IIf(IsDBNull(dr30("db알람시간1")) = True, "", Trim(dr30("db알람시간1")))
+                                시분초2 = If(IsDBNull(dr30("db알람시간1")) = True, "", Trim(dr30("db알람시간1")))
                                 If 시분초2 <> "" Then
 
-                                    시분초3 = IIf(IsDBNull(dr30("db알람몇분전1")) = True, "", Trim(dr30("db알람몇분전1")))
+                                    시분초3 = If(IsDBNull(dr30("db알람몇분전1")) = True, "", Trim(dr30("db알람몇분전1")))
 
                                     시분초4 = "기본소리"
 
@@ -642,12 +642,12 @@ Partial Public Class frmFileTran
                 '프리 ver 3.0 자료 만들기 쿼리문
                 While dr90.Read
 
-                    v2 = IIf(IsDBNull(dr90("db내용")) = True, "", Trim(dr90("db내용")))
-                    v9 = IIf(IsDBNull(dr90("db완료")) = True, "0", Trim(dr90("db완료")))
-                    v1 = IIf(IsDBNull(dr90("db항목강조")) = True, "0", Trim(dr90("db항목강조")))
-                    v3 = IIf(IsDBNull(dr90("db링크")) = True, "", Trim(dr90("db링크")))
-                    v4 = IIf(IsDBNull(dr90("db링크2")) = True, "", Trim(dr90("db링크2")))
-                    v5 = IIf(IsDBNull(dr90("db링크3")) = True, "", Trim(dr90("db링크3")))
+                    v2 = If(IsDBNull(dr90("db내용")) = True, "", Trim(dr90("db내용")))
+                    v9 = If(IsDBNull(dr90("db완료")) = True, "0", Trim(dr90("db완료")))
+                    v1 = If(IsDBNull(dr90("db항목강조")) = True, "0", Trim(dr90("db항목강조")))
+                    v3 = If(IsDBNull(dr90("db링크")) = True, "", Trim(dr90("db링크")))
+                    v4 = If(IsDBNull(dr90("db링크2")) = True, "", Trim(dr90("db링크2")))
+                    v5 = If(IsDBNull(dr90("db링크3")) = True, "", Trim(dr90("db링크3")))
 
                     'v6
                     If v9 = "1" Then
@@ -713,9 +713,9 @@ Partial Public Class frmFileTran
                 While dr90.Read
 
 
-                    v8 = IIf(IsDBNull(dr90("db년월일")) = True, "", Trim(dr90("db년월일")))
+                    v8 = If(IsDBNull(dr90("db년월일")) = True, "", Trim(dr90("db년월일")))
                     v5 = "000000"
-                    v2 = IIf(IsDBNull(dr90("db기념일제목")) = True, "", Trim(dr90("db기념일제목")))
+                    v2 = If(IsDBNull(dr90("db기념일제목")) = True, "", Trim(dr90("db기념일제목")))
                     ' If the count query built from the title throws, the title is stored one
                     ' character shorter. The same probe-and-trim is applied to the address-book
                     ' group name and to most contact fields below.
@@ -726,15 +726,15 @@ Partial Public Class frmFileTran
                         v2 = Strings.Left(v2, Len(v2) - 1)
                     End Try
 
-                    v3 = IIf(IsDBNull(dr90("db음력")) = True, "", Trim(dr90("db음력")))
-                    v4 = IIf(IsDBNull(dr90("db반복")) = True, "", Trim(dr90("db반복")))
-                    v9 = IIf(IsDBNull(dr90("db주순서")) = True, "", Trim(dr90("db주순서")))
-                    연결문자01 = IIf(IsDBNull(dr90("db요일")) = True, "", Trim(dr90("db요일")))
-                    v0 = IIf(IsDBNull(dr90("db종류")) = True, "", Trim(dr90("db종류")))
+                    v3 = If(IsDBNull(dr90("db음력")) = True, "", Trim(dr90("db음력")))
+                    v4 = If(IsDBNull(dr90("db반복")) = True, "", Trim(dr90("db반복")))
+                    v9 = If(IsDBNull(dr90("db주순서")) = True, "", Trim(dr90("db주순서")))
+                    연결문자01 = If(IsDBNull(dr90("db요일")) = True, "", Trim(dr90("db요일")))
+                    v0 = If(IsDBNull(dr90("db종류")) = True, "", Trim(dr90("db종류")))
                     ' A row whose db종류 matched no category keeps its old text behind the prefix,
                     ' for example "T3" becomes "tT3". A null value gives just "t".
                     v0 = "t" & v0
-                    v1 = IIf(IsDBNull(dr90("db예고일")) = True, "", Trim(dr90("db예고일")))
+                    v1 = If(IsDBNull(dr90("db예고일")) = True, "", Trim(dr90("db예고일")))
                     v6 = "0"
 
                     If IsDBNull(dr90("db특기연결1")) = True Then
@@ -793,10 +793,10 @@ Partial Public Class frmFileTran
 
 
                     v3 = "주소록"
-                    v8 = IIf(IsDBNull(dr90("db그룹코드")) = True, "j1", Trim(dr90("db그룹코드")))
+                    v8 = If(IsDBNull(dr90("db그룹코드")) = True, "j1", Trim(dr90("db그룹코드")))
                     v8 = LCase(v8)
 
-                    v2 = IIf(IsDBNull(dr90("db그룹이름")) = True, "", Trim(dr90("db그룹이름")))
+                    v2 = If(IsDBNull(dr90("db그룹이름")) = True, "", Trim(dr90("db그룹이름")))
                     Try
                         sql30 = "Select count(id) from T_Group where db그룹이름 = '" & v2.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -891,9 +891,9 @@ Partial Public Class frmFileTran
                 '프리 ver 3.0 자료 만들기 쿼리문
                 While dr90.Read
 
-                    코드 = IIf(IsDBNull(dr90("db그룹코드")) = True, "j1", Trim(dr90("db그룹코드")))
-                    v8 = IIf(IsDBNull(dr90("db입력일자")) = True, "20080101", Trim(dr90("db입력일자")))
-                    v2 = IIf(IsDBNull(dr90("db성명")) = True, "", Trim(dr90("db성명")))
+                    코드 = If(IsDBNull(dr90("db그룹코드")) = True, "j1", Trim(dr90("db그룹코드")))
+                    v8 = If(IsDBNull(dr90("db입력일자")) = True, "20080101", Trim(dr90("db입력일자")))
+                    v2 = If(IsDBNull(dr90("db성명")) = True, "", Trim(dr90("db성명")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v2.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -904,7 +904,7 @@ Partial Public Class frmFileTran
 
                     End Try
 
-                    v3 = IIf(IsDBNull(dr90("db직책")) = True, "", Trim(dr90("db직책")))
+                    v3 = If(IsDBNull(dr90("db직책")) = True, "", Trim(dr90("db직책")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v3.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -915,7 +915,7 @@ Partial Public Class frmFileTran
 
                     End Try
 
-                    v4 = IIf(IsDBNull(dr90("db회사")) = True, "", Trim(dr90("db회사")))
+                    v4 = If(IsDBNull(dr90("db회사")) = True, "", Trim(dr90("db회사")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v4.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -925,7 +925,7 @@ Partial Public Class frmFileTran
                         v4 = Strings.Left(v4, Len(v4) - 1)
 
                     End Try
-                    v5 = IIf(IsDBNull(dr90("db회사전화")) = True, "", Trim(dr90("db회사전화")))
+                    v5 = If(IsDBNull(dr90("db회사전화")) = True, "", Trim(dr90("db회사전화")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v5.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -936,7 +936,7 @@ Partial Public Class frmFileTran
 
                     End Try
 
-                    v6 = IIf(IsDBNull(dr90("db자택전화")) = True, "", Trim(dr90("db자택전화")))
+                    v6 = If(IsDBNull(dr90("db자택전화")) = True, "", Trim(dr90("db자택전화")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v6.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -947,7 +947,7 @@ Partial Public Class frmFileTran
 
                     End Try
 
-                    v7 = IIf(IsDBNull(dr90("db휴대폰")) = True, "", Trim(dr90("db휴대폰")))
+                    v7 = If(IsDBNull(dr90("db휴대폰")) = True, "", Trim(dr90("db휴대폰")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v7.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -958,7 +958,7 @@ Partial Public Class frmFileTran
 
                     End Try
 
-                    일요일 = IIf(IsDBNull(dr90("db팩스")) = True, "", Trim(dr90("db팩스")))
+                    일요일 = If(IsDBNull(dr90("db팩스")) = True, "", Trim(dr90("db팩스")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & 일요일.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -969,12 +969,12 @@ Partial Public Class frmFileTran
 
                     End Try
 
-                    월요일 = IIf(IsDBNull(dr90("db홈페이지")) = True, "", Trim(dr90("db홈페이지")))
-                    화요일 = IIf(IsDBNull(dr90("db이메일")) = True, "", Trim(dr90("db이메일")))
-                    수요일 = IIf(IsDBNull(dr90("db생일")) = True, "", Trim(dr90("db생일")))
-                    목요일 = IIf(IsDBNull(dr90("db기념일")) = True, "", Trim(dr90("db기념일")))
-                    금요일 = IIf(IsDBNull(dr90("db생일음력")) = True, "0", Trim(dr90("db생일음력")))
-                    토요일 = IIf(IsDBNull(dr90("db기념일음력")) = True, "0", Trim(dr90("db기념일음력")))
+                    월요일 = If(IsDBNull(dr90("db홈페이지")) = True, "", Trim(dr90("db홈페이지")))
+                    화요일 = If(IsDBNull(dr90("db이메일")) = True, "", Trim(dr90("db이메일")))
+                    수요일 = If(IsDBNull(dr90("db생일")) = True, "", Trim(dr90("db생일")))
+                    목요일 = If(IsDBNull(dr90("db기념일")) = True, "", Trim(dr90("db기념일")))
+                    금요일 = If(IsDBNull(dr90("db생일음력")) = True, "0", Trim(dr90("db생일음력")))
+                    토요일 = If(IsDBNull(dr90("db기념일음력")) = True, "0", Trim(dr90("db기념일음력")))
                     'v18
                     Try
                         ' Any label position other than "1" becomes "0". The Try also covers older
@@ -1004,7 +1004,7 @@ Partial Public Class frmFileTran
                         v17 = ""
                     End Try
 
-                    v16 = IIf(IsDBNull(dr90("db회사우편")) = True, "", Trim(dr90("db회사우편")))
+                    v16 = If(IsDBNull(dr90("db회사우편")) = True, "", Trim(dr90("db회사우편")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v16.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -1014,7 +1014,7 @@ Partial Public Class frmFileTran
 
                     End Try
 
-                    v15 = IIf(IsDBNull(dr90("db회사주소")) = True, "", Trim(dr90("db회사주소")))
+                    v15 = If(IsDBNull(dr90("db회사주소")) = True, "", Trim(dr90("db회사주소")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v15.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -1025,7 +1025,7 @@ Partial Public Class frmFileTran
 
                     End Try
 
-                    v14 = IIf(IsDBNull(dr90("db회사주소2")) = True, "", Trim(dr90("db회사주소2")))
+                    v14 = If(IsDBNull(dr90("db회사주소2")) = True, "", Trim(dr90("db회사주소2")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v14.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -1042,7 +1042,7 @@ Partial Public Class frmFileTran
 
                     End If
 
-                    v13 = IIf(IsDBNull(dr90("db자택우편")) = True, "", Trim(dr90("db자택우편")))
+                    v13 = If(IsDBNull(dr90("db자택우편")) = True, "", Trim(dr90("db자택우편")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v13.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -1053,7 +1053,7 @@ Partial Public Class frmFileTran
 
                     End Try
 
-                    v12 = IIf(IsDBNull(dr90("db자택주소")) = True, "", Trim(dr90("db자택주소")))
+                    v12 = If(IsDBNull(dr90("db자택주소")) = True, "", Trim(dr90("db자택주소")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v12.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -1064,7 +1064,7 @@ Partial Public Class frmFileTran
 
                     End Try
 
-                    v11 = IIf(IsDBNull(dr90("db자택주소2")) = True, "", Trim(dr90("db자택주소2")))
+                    v11 = If(IsDBNull(dr90("db자택주소2")) = True, "", Trim(dr90("db자택주소2")))
                     Try
                         sql30 = "Select count(id) from T_Juso where db회사주소 = '" & v11.Replace("'", "''") & "'"
                         Dim t4 As Int32 = objCDb90.ExecuteScalar(sql30)
@@ -1149,18 +1149,18 @@ Partial Public Class frmFileTran
                 '프리 ver 3.0 자료 만들기 쿼리문
                 While dr90.Read
 
-                    코드 = IIf(IsDBNull(dr90("dbMemochulCode")) = True, "", Trim(dr90("dbMemochulCode")))
-                    제목 = IIf(IsDBNull(dr90("dbMemochulTitle")) = True, "t1", Trim(dr90("dbMemochulTitle")))
+                    코드 = If(IsDBNull(dr90("dbMemochulCode")) = True, "", Trim(dr90("dbMemochulCode")))
+                    제목 = If(IsDBNull(dr90("dbMemochulTitle")) = True, "t1", Trim(dr90("dbMemochulTitle")))
                     ' Files without db상위그룹 or dbmemochulbonmun fall back to "0" and "" instead of
                     ' failing.
                     Try
-                        v2 = IIf(IsDBNull(dr90("db상위그룹")) = True, "", Trim(dr90("db상위그룹")))
+                        v2 = If(IsDBNull(dr90("db상위그룹")) = True, "", Trim(dr90("db상위그룹")))
                     Catch ex As Exception
                         v2 = "0"
                     End Try
 
                     Try
-                        v3 = IIf(IsDBNull(dr90("dbmemochulbonmun")) = True, "", Trim(dr90("dbmemochulbonmun")))
+                        v3 = If(IsDBNull(dr90("dbmemochulbonmun")) = True, "", Trim(dr90("dbmemochulbonmun")))
                     Catch ex As Exception
                         v3 = ""
                     End Try
@@ -1203,16 +1203,16 @@ Partial Public Class frmFileTran
                 '프리 ver 3.0 자료 만들기 쿼리문
                 While dr90.Read
 
-                    코드 = IIf(IsDBNull(dr90("dbMemochulCode")) = True, "", Trim(dr90("dbMemochulCode")))
-                    제목 = IIf(IsDBNull(dr90("dbMemochulTitle")) = True, "t1", Trim(dr90("dbMemochulTitle")))
+                    코드 = If(IsDBNull(dr90("dbMemochulCode")) = True, "", Trim(dr90("dbMemochulCode")))
+                    제목 = If(IsDBNull(dr90("dbMemochulTitle")) = True, "t1", Trim(dr90("dbMemochulTitle")))
 
                     Try
-                        v2 = IIf(IsDBNull(dr90("db상위그룹")) = True, "", Trim(dr90("db상위그룹")))
+                        v2 = If(IsDBNull(dr90("db상위그룹")) = True, "", Trim(dr90("db상위그룹")))
                     Catch ex As Exception
                         v2 = "0"
                     End Try
                     Try
-                        v3 = IIf(IsDBNull(dr90("dbmemochulbonmun")) = True, "", Trim(dr90("dbmemochulbonmun")))
+                        v3 = If(IsDBNull(dr90("dbmemochulbonmun")) = True, "", Trim(dr90("dbmemochulbonmun")))
                     Catch ex As Exception
                         v3 = ""
                     End Try
@@ -1231,21 +1231,21 @@ Partial Public Class frmFileTran
                 '프리 ver 3.0 자료 만들기 쿼리문
                 While dr90.Read
 
-                    코드 = IIf(IsDBNull(dr90("dbTitle")) = True, "", Trim(dr90("dbTitle")))
-                    제목 = IIf(IsDBNull(dr90("dbMemochulcode")) = True, "", Trim(dr90("dbMemochulcode")))
+                    코드 = If(IsDBNull(dr90("dbTitle")) = True, "", Trim(dr90("dbTitle")))
+                    제목 = If(IsDBNull(dr90("dbMemochulcode")) = True, "", Trim(dr90("dbMemochulcode")))
                     ' rtxtMemo converts the body. RTF bodies load through .Rtf and plain ones
                     ' through .Text, and both forms are then read back. f_본문 therefore always gets
                     ' RTF and f_본문텍스트 always gets plain text. If the dbrtf column is missing or
                     ' the RTF is rejected, the body is loaded as plain text.
                     Try
-                        v3 = IIf(IsDBNull(dr90("dbrtf")) = True, "0", Trim(dr90("dbrtf")))
+                        v3 = If(IsDBNull(dr90("dbrtf")) = True, "0", Trim(dr90("dbrtf")))
                         If v3 = "1" Then
-                            rtxtMemo.Rtf = IIf(IsDBNull(dr90("dbbonmun")) = True, "", Trim(dr90("dbbonmun")))
+                            rtxtMemo.Rtf = If(IsDBNull(dr90("dbbonmun")) = True, "", Trim(dr90("dbbonmun")))
                         Else
-                            rtxtMemo.Text = IIf(IsDBNull(dr90("dbbonmun")) = True, "", Trim(dr90("dbbonmun")))
+                            rtxtMemo.Text = If(IsDBNull(dr90("dbbonmun")) = True, "", Trim(dr90("dbbonmun")))
                         End If
                     Catch ex As Exception
-                        rtxtMemo.Text = IIf(IsDBNull(dr90("dbbonmun")) = True, "", Trim(dr90("dbbonmun")))
+                        rtxtMemo.Text = If(IsDBNull(dr90("dbbonmun")) = True, "", Trim(dr90("dbbonmun")))
                     End Try
 
                     ' The same import timestamp is used for both the entry date and the modified
