@@ -23,9 +23,8 @@ Public Class frmDbCompact
 
             ' Works on a copy so the original stays intact until compaction succeeds.
             System.IO.File.Copy(source, dest1, True)
-            If System.IO.File.Exists(dest2) Then
-                System.IO.File.Delete(dest2)
-            End If
+            ' A compacted file left by an earlier failed run would block compaction.
+            System.IO.File.Delete(dest2)
 
             ' Compacts the copy into a second file; Engine Type 5 writes Jet 4.0 format. If this
             ' throws, the original file is never overwritten.
