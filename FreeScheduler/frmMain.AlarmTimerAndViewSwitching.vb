@@ -51,45 +51,46 @@ Partial Public Class frmMain
         End If
 
         ' The setting is compared as a number, so it must hold a numeric string. The default "0"
-        ' means no periodic refresh.
+        ' means no periodic refresh; 1 to 6 are the intervals frmOption's list offers, 10 seconds
+        ' to an hour.
         Select Case ReadIni(IniFileName, "fsched", "str자료갱신주기", "0")
             Case 0 '갱신주기 상관없음
-            Case 1 ' 10분
+            Case 1 ' 10초
                 If Val(Mid(sTime, 5, 2)) Mod 10 = 0 Then
                     If str타이머초단위체크2 <> sTime Then
                         str타이머초단위체크2 = sTime
                         DataReflash()
                     End If
                 End If
-            Case 2 ' 30분
+            Case 2 ' 30초
                 If Val(Mid(sTime, 5, 2)) Mod 30 = 0 Then
                     If str타이머초단위체크2 <> sTime Then
                         str타이머초단위체크2 = sTime
                         DataReflash()
                     End If
                 End If
-            Case 3 ' 1시간
+            Case 3 ' 1분
                 If Val(Mid(sTime, 3, 2)) Mod 1 = 0 And Mid(sTime, 5, 2) = "00" Then
                     If str타이머초단위체크2 <> sTime Then
                         str타이머초단위체크2 = sTime
                         DataReflash()
                     End If
                 End If
-            Case 4 ' 2시간
+            Case 4 ' 10분
                 If Val(Mid(sTime, 3, 2)) Mod 10 = 0 And Mid(sTime, 5, 2) = "00" Then
                     If str타이머초단위체크2 <> sTime Then
                         str타이머초단위체크2 = sTime
                         DataReflash()
                     End If
                 End If
-            Case 5 ' 30시간
+            Case 5 ' 30분
                 If Val(Mid(sTime, 3, 2)) Mod 30 = 0 And Mid(sTime, 5, 2) = "00" Then
                     If str타이머초단위체크2 <> sTime Then
                         str타이머초단위체크2 = sTime
                         DataReflash()
                     End If
                 End If
-            Case 6 '1일
+            Case 6 '1시간
                 If Val(Mid(sTime, 1, 2)) Mod 1 = 0 And Mid(sTime, 3, 2) = "00" And Mid(sTime, 5, 2) = "00" Then
                     If str타이머초단위체크2 <> sTime Then
                         str타이머초단위체크2 = sTime
@@ -106,7 +107,7 @@ Partial Public Class frmMain
                 If Me.WindowState = FormWindowState.Minimized Then
                 Else
                     Select Case ReadIni(IniFileName, "fsched", "str경구변경주기", "1")
-                        Case 0 ' 5분마다 
+                        Case 0 ' 5초마다 
                             If Val(Mid(sTime, 5, 2)) Mod 5 = 0 Then
                                 If str타이머초단위체크 <> sTime Then
 
@@ -114,42 +115,42 @@ Partial Public Class frmMain
                                     Call Sub_Phrase()
                                 End If
                             End If
-                        Case 1 ' 10분마다 
+                        Case 1 ' 10초마다 
                             If Val(Mid(sTime, 5, 2)) Mod 10 = 0 Then
                                 If str타이머초단위체크 <> sTime Then
                                     str타이머초단위체크 = sTime
                                     Call Sub_Phrase()
                                 End If
                             End If
-                        Case 2 ' 30분마다 
+                        Case 2 ' 30초마다 
                             If Val(Mid(sTime, 5, 2)) Mod 30 = 0 Then
                                 If str타이머초단위체크 <> sTime Then
                                     str타이머초단위체크 = sTime
                                     Call Sub_Phrase()
                                 End If
                             End If
-                        Case 3 ' 1시간마다 
+                        Case 3 ' 1분마다 
                             If Val(Mid(sTime, 3, 2)) Mod 1 = 0 And Mid(sTime, 5, 2) = "00" Then
                                 If str타이머초단위체크 <> sTime Then
                                     str타이머초단위체크 = sTime
                                     Call Sub_Phrase()
                                 End If
                             End If
-                        Case 4 ' 2시간마다 
+                        Case 4 ' 10분마다 
                             If Val(Mid(sTime, 3, 2)) Mod 10 = 0 And Mid(sTime, 5, 2) = "00" Then
                                 If str타이머초단위체크 <> sTime Then
                                     str타이머초단위체크 = sTime
                                     Call Sub_Phrase()
                                 End If
                             End If
-                        Case 5 ' 30시간마다 
+                        Case 5 ' 30분마다 
                             If Val(Mid(sTime, 3, 2)) Mod 30 = 0 And Mid(sTime, 5, 2) = "00" Then
                                 If str타이머초단위체크 <> sTime Then
                                     str타이머초단위체크 = sTime
                                     Call Sub_Phrase()
                                 End If
                             End If
-                        Case 6 ' 1일마다 
+                        Case 6 ' 1시간마다 
                             If Val(Mid(sTime, 1, 2)) Mod 1 = 0 And Mid(sTime, 3, 2) = "00" And Mid(sTime, 5, 2) = "00" Then
                                 If str타이머초단위체크 <> sTime Then
                                     str타이머초단위체크 = sTime
@@ -158,7 +159,7 @@ Partial Public Class frmMain
                             End If
                         ' This fires at both 120000 and 000000. Case 8 fires only at midnight, and
                         ' case 9 never changes the quote.
-                        Case 7 ' 프로그램 실행시
+                        Case 7 ' 12시간마다
                             If sTime = "120000" Then
                                 If str타이머초단위체크 <> sTime Then
                                     str타이머초단위체크 = sTime
