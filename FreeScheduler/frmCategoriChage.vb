@@ -140,6 +140,7 @@ Public Class frmCategoriChage
         Dim imsi As Integer
         Dim strYunGuan As String
         Dim strCate As String
+        Dim cmd As OleDb.OleDbCommand
 
         Dim strMid As String
         strMid = striMid
@@ -191,6 +192,12 @@ Public Class frmCategoriChage
             '그룹
             strSql = "Update T_Juso set f_그룹 = '" & Replace(Trim(GrdCategori.Item(1, GrdCategori.CurrentRow.Index).Value), "'", "''") & "'where str(f_id) = '" & Str(strMid) & "'"
             imsi = db.ExecuteNonQuery(strSql)
+        ElseIf strJong = "특기사항" Then
+            '종류
+            cmd = db.CreateCommand("Update T_Holiday set f_카테고리 = ? where f_id = ?")
+            cmd.Parameters.AddWithValue("@f_카테고리", Trim(GrdCategori.Item(1, GrdCategori.CurrentRow.Index).Value))
+            cmd.Parameters.AddWithValue("@f_id", CInt(Val(strMid)))
+            imsi = cmd.ExecuteNonQuery()
         End If
     End Sub
 End Class
