@@ -100,4 +100,19 @@ Public Class CategoryHolidayTests
         Assert.Equal("20240101120000", mdl1.db.ExecuteScalar("select f_특기연결1 from T_Holiday where f_특기내용 = '길동 생일'"))
     End Sub
 
+    <Fact>
+    Public Sub 특기사항_종류변경은_고른_종류를_저장한다()
+        mdl1.db.ExecuteNonQuery("insert into T_Holiday (f_년월일,f_시분초,f_특기내용,f_음력,f_반복,f_주순서,f_요일,f_카테고리,f_이전예고일,f_이후예고일,f_특기연결1,f_특기연결2,f_주년표시,f_알람구분,f_알람예고일,f_글자색,f_글자굵게,f_글자색여부,f_삭제여부) values ('20300315','000000','창립 기념일','0','0','','9','t1','0','0','','','0','0','9999','-16777216','0','0','0')")
+        ' Layout (field, item): row 0 holds the record id.
+        ReDim mdl1.strMoveidArr(1, 0)
+        mdl1.strMoveidArr(0, 0) = CStr(mdl1.db.ExecuteScalar("select f_id from T_Holiday where f_특기내용 = '창립 기념일'"))
+        대화응답.열리면(Of frmCategoriChage)(Sub(f)
+                                         f.GrdCategori.CurrentCell = f.GrdCategori.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = "t2").Cells(2)
+                                         f.btnOk.PerformClick()
+                                     End Sub)
+        Call New frmCategoriChage().ShowDialog(m_주창, "특기사항", 1)
+
+        Assert.Equal("t2", mdl1.db.ExecuteScalar("select f_카테고리 from T_Holiday where f_특기내용 = '창립 기념일'"))
+    End Sub
+
 End Class
