@@ -80,7 +80,9 @@ Partial Public Class frmJusoname
                     lbl사용자6.Text = rs("f_사용자6")
                     lbl사용자6.Text = rs("f_메모")
                     ' Only a value that is exactly "0" after trimming removes the borders. Any
-                    ' other value, including an empty string, gives FixedSingle.
+                    ' other value, including an empty string, gives FixedSingle, and the box that
+                    ' the save writes back shows the same.
+                    chk테두리.Checked = Trim(rs("f_테두리옵션")) <> "0"
                     If Trim(rs("f_테두리옵션")) = "0" Then
                         Lbl그룹.BorderStyle = BorderStyle.None
                         Lbl성명.BorderStyle = BorderStyle.None
