@@ -83,6 +83,16 @@ Public Class AddressBookTests
     End Sub
 
     <Fact>
+    Public Sub 항목이름을_고치지않고_확인해도_테두리선은_남는다()
+        Using f As New frmJusoMain
+            f.Show()
+            대화응답.열리면(Of frmJusoname)(Sub(n) n.btnSave.PerformClick())
+            f.Mnu항목이름변경.PerformClick()
+        End Using
+        Assert.Equal("1", mdl1.db.ExecuteScalar("select f_테두리옵션 from T_JusoName where f_구분 = '이름'"))
+    End Sub
+
+    <Fact>
     Public Sub 그룹을_못찾은_연락처의_그룹칸은_빈칸()
         mdl1.db.ExecuteNonQuery("update T_Juso set f_그룹 = 'j9' where f_성명 = '홍길동'")
         Using f As New frmJusoMain
