@@ -180,8 +180,8 @@ Partial Public Class frmJusoFind
                 ' and its anniversary both fall in their month-day ranges and both are marked
                 ' lunar. Every text filter is a LIKE '%text%' test. An empty box still requires
                 ' the column to be non-null, because NULL LIKE anything is not true. The phone
-                ' text may match any one of the four phone columns, while the company address text
-                ' must appear in both company address lines, and likewise for the home address.
+                ' text may match any one of the four phone columns, and the company address text
+                ' may match either company address line, and likewise for the home address.
                 ' Trim(Str(1)) yields "1", since Str puts a leading space before positive numbers.
                 ' Only rows whose f_삭제여부 is '0' are returned.
                 mrd = db.ExecuteReader("select * from T_Juso where f_성명 like '%" & Trim(Replace(txt성명.Text, "'", "''")) & "%" & _
@@ -199,12 +199,12 @@ Partial Public Class frmJusoFind
                                        "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                        "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                        "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                       "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                       "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                       "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                       "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                       "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                       "%' and ((mid(f_생일,5,4) >= '" & 생일1 & _
+                                       "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                       "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                       "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                       "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                       "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                       "%') and ((mid(f_생일,5,4) >= '" & 생일1 & _
                                        "' and mid(f_생일,5,4) <= '" & 생일2 & _
                                        "') or (mid(f_생일,5,4) >= '" & 생일3 & _
                                        "' and mid(f_생일,5,4) <= '" & 생일4 & _
@@ -236,12 +236,12 @@ Partial Public Class frmJusoFind
                                                "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                                "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                                "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                               "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                               "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_생일 >= '" & StartDate & _
+                                               "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                               "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%') and f_생일 >= '" & StartDate & _
                                                "' and f_생일 <= '" & FinishDate & _
                                                "' and f_기념일 >= '" & Start기념일 & _
                                                "' and f_기념일 <= '" & Finish기념일 & _
@@ -273,12 +273,12 @@ Partial Public Class frmJusoFind
                                                "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                                "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                                "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                               "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                               "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and ((mid(f_생일,5,4) >= '" & 생일1 & _
+                                               "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                               "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%') and ((mid(f_생일,5,4) >= '" & 생일1 & _
                                                "' and mid(f_생일,5,4) <= '" & 생일2 & _
                                                "') or (mid(f_생일,5,4) >= '" & 생일3 & _
                                                "' and mid(f_생일,5,4) <= '" & 생일4 & _
@@ -304,12 +304,12 @@ Partial Public Class frmJusoFind
                                                "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                                "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                                "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                               "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                               "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_생일 >= '" & StartDate & _
+                                               "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                               "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%') and f_생일 >= '" & StartDate & _
                                                "' and f_생일 <= '" & FinishDate & _
                                                "' and trim(f_생일음력) = '" & Trim(Str(1)) & _
                                                "' and f_자택우편 like '%" & Trim(Replace(txt자택우편.Text, "'", "''")) & _
@@ -337,12 +337,12 @@ Partial Public Class frmJusoFind
                                               "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                               "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                               "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                              "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                              "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                              "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                              "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                              "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and ((mid(f_생일,5,4) >= '" & 생일1 & _
+                                              "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                              "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                              "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                              "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                              "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%') and ((mid(f_생일,5,4) >= '" & 생일1 & _
                                                "' and mid(f_생일,5,4) <= '" & 생일2 & _
                                                "') or (mid(f_생일,5,4) >= '" & 생일3 & _
                                                "' and mid(f_생일,5,4) <= '" & 생일4 & _
@@ -375,12 +375,12 @@ Partial Public Class frmJusoFind
                                                "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                                "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                                "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                               "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                               "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_생일 >= '" & StartDate & _
+                                               "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                               "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%') and f_생일 >= '" & StartDate & _
                                                "' and f_생일 <= '" & FinishDate & _
                                                "' and f_기념일 >= '" & Start기념일 & _
                                                "' and f_기념일 <= '" & Finish기념일 & _
@@ -410,12 +410,12 @@ Partial Public Class frmJusoFind
                                              "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                              "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                              "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                             "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                             "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                             "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                             "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                             "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and ((mid(f_기념일,5,4) >= '" & 기념1 & _
+                                             "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                             "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                             "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                             "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                             "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%') and ((mid(f_기념일,5,4) >= '" & 기념1 & _
                                                "' and mid(f_기념일,5,4) <= '" & 기념2 & _
                                                "') or (mid(f_기념일,5,4) >= '" & 기념3 & _
                                                "' and mid(f_기념일,5,4) <= '" & 기념4 & _
@@ -441,12 +441,12 @@ Partial Public Class frmJusoFind
                                                "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                                "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                                "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                               "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                               "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_기념일 >= '" & Start기념일 & _
+                                               "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                               "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%') and f_기념일 >= '" & Start기념일 & _
                                                "' and f_기념일 <= '" & Finish기념일 & _
                                                "' and trim(f_기념일음력) = '" & Trim(Str(1)) & _
                                                "' and f_자택우편 like '%" & Trim(Replace(txt자택우편.Text, "'", "''")) & _
@@ -474,12 +474,12 @@ Partial Public Class frmJusoFind
                                                "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                                "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                                "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                               "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                               "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and ((mid(f_생일,5,4) >= '" & 생일1 & _
+                                               "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                               "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%') and ((mid(f_생일,5,4) >= '" & 생일1 & _
                                                "' and mid(f_생일,5,4) <= '" & 생일2 & _
                                                "') or (mid(f_생일,5,4) >= '" & 생일3 & _
                                                "' and mid(f_생일,5,4) <= '" & 생일4 & _
@@ -505,12 +505,12 @@ Partial Public Class frmJusoFind
                                                "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                                "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                                "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                               "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                               "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                               "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                               "%' and f_생일 >= '" & StartDate & _
+                                               "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                               "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                               "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                               "%') and f_생일 >= '" & StartDate & _
                                                "' and f_생일 <= '" & FinishDate & _
                                                "' and trim(f_생일음력) = '" & Trim(Str(1)) & _
                                                "' and f_자택우편 like '%" & Trim(Replace(txt자택우편.Text, "'", "''")) & _
@@ -538,12 +538,12 @@ Partial Public Class frmJusoFind
                                                                 "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                                                 "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                                                 "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                                                "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                                                "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                                                "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                                               "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                                               "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                                               "%' and ((mid(f_기념일,5,4) >= '" & 기념1 & _
+                                                                "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                                                "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                                                "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                                               "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                                               "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                                               "%') and ((mid(f_기념일,5,4) >= '" & 기념1 & _
                                                                "' and mid(f_기념일,5,4) <= '" & 기념2 & _
                                                                "') or (mid(f_기념일,5,4) >= '" & 기념3 & _
                                                                "' and mid(f_기념일,5,4) <= '" & 기념4 & _
@@ -569,12 +569,12 @@ Partial Public Class frmJusoFind
                                                                 "%' and f_사용자4 like '%" & Trim(Replace(txt사용자4.Text, "'", "''")) & _
                                                                 "%' and f_사용자5 like '%" & Trim(Replace(txt사용자5.Text, "'", "''")) & _
                                                                 "%' and f_사용자6 like '%" & Trim(Replace(txt사용자6.Text, "'", "''")) & _
-                                                                "%' and f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                                                "%' and f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
-                                                                "%' and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
-                                                               "%' and f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                                               "%' and f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
-                                                               "%' and f_기념일 >= '" & Start기념일 & _
+                                                                "%' and (f_회사주소1 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                                                "%' or f_회사주소2 like '%" & Trim(Replace(txt회사주소.Text, "'", "''")) & _
+                                                                "%') and f_회사우편 like '%" & Trim(Replace(txt회사우편.Text, "'", "''")) & _
+                                                               "%' and (f_자택주소1 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                                               "%' or f_자택주소2 like '%" & Trim(Replace(txt자택주소.Text, "'", "''")) & _
+                                                               "%') and f_기념일 >= '" & Start기념일 & _
                                                                "' and f_기념일 <= '" & Finish기념일 & _
                                                                "' and trim(f_기념일음력) = '" & Trim(Str(1)) & _
                                                                "' and f_자택우편 like '%" & Trim(Replace(txt자택우편.Text, "'", "''")) & _
