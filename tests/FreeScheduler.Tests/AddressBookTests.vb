@@ -115,4 +115,18 @@ Public Class AddressBookTests
         Assert.Equal("", mdl1.db.ExecuteScalar("select f_생일 from T_Juso where f_성명 = '박영수'"))
     End Sub
 
+    <Fact>
+    Public Sub 상세검색의_회사주소는_첫줄에만_든_글자로도_찾는다()
+        Using 주 As frmJusoMain = FreeScheduler.My.MyProject.Forms.frmJusoMain
+            주.Show()
+            Dim 찾기 As frmJusoFind = FreeScheduler.My.MyProject.Forms.frmJusoFind
+            찾기.Show()
+            찾기.txt회사주소.Text = "중구"
+            Dim 답 As New 대화응답
+            찾기.btnFind.PerformClick()
+            답.Dispose()
+            Assert.Equal({"홍길동"}, 주.GrdJuso.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+        End Using
+    End Sub
+
 End Class
