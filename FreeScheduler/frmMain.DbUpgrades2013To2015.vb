@@ -12,8 +12,8 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Running this twice swaps the columns back, so it must run only once per database. Any
-    ''' exception is swallowed, and renames that already succeeded stay applied.
+    ''' Running this twice swaps the columns back, so it must run only once per database. A
+    ''' failure shows its message, and renames that already succeeded stay applied.
     ''' </summary>
     Private Sub DbsuJung20130201() '2013-02-01일 부로 계획일정에 인명사용을 위해 f_이름과 f_그룹 필드명을 서로 바꿈
         Dim catNew As New ADOX.Catalog
@@ -51,6 +51,7 @@ Partial Public Class frmMain
                 col = Nothing
                 catNew = Nothing
             Catch Excep As Exception
+                MsgBox(Excep.Message, MsgBoxStyle.Exclamation, Text)
             End Try
         End With
     End Sub
@@ -292,9 +293,10 @@ Partial Public Class frmMain
             If IsDBNull((rs("f_삭제여부"))) Then : 수정사항있음 = True : 삭 = "0" : Else : 삭 = Trim((rs("f_삭제여부"))) : End If
             If IsDBNull((rs("f_인명참여여부"))) Then : 수정사항있음 = True : 인 = "0" : Else : 인 = Trim((rs("f_인명참여여부"))) : End If
             If IsDBNull((rs("f_글자색여부"))) Then : 수정사항있음 = True : 색 = "0" : Else : 색 = Trim((rs("f_글자색여부"))) : End If
-            ' A completion flag of "1" is replaced by the first 8 characters of f_년월일, and the row
-            ' is marked for update. Any other value is only trimmed and does not force an update.
-            If Trim((rs("f_완료"))) = "1" Then
+            ' A Null completion flag becomes '0' like the flags above. A flag of "1" is replaced by the
+            ' first 8 characters of f_년월일; both mark the row for update. Any other value is only
+            ' trimmed and does not force an update.
+            If IsDBNull((rs("f_완료"))) Then : 수정사항있음 = True : 완 = "0" : ElseIf Trim((rs("f_완료"))) = "1" Then
                 수정사항있음 = True
                 완 = Mid((rs("f_년월일")), 1, 8)
             Else
