@@ -52,6 +52,31 @@ Public Class DataFileTests
     End Sub
 
     <Fact>
+    Public Sub RepairAfter352TurnsANullDoneFlagIntoZero()
+        ' No view is open here (an earlier test may have left another's flag), so its closing DataReflash refreshes none.
+        mdl1.intActiveChild_Flag = 0
+        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_일정내용,f_연결문자,f_완료) values ('2013050109','완료 없음',' ',NULL)")
+        mdl1.db.ExecuteNonQuery("insert into T_Task (f_년월일,f_일정내용,f_연결문자,f_완료) values ('2013050210','끝난 일',' ','1')")
+        Using 답 As New 대화응답, f As New frmMain
+            ' Its question is answered Yes; "작업 완료" follows.
+            GetType(frmMain).GetMethod("Mnu352에서360업그레이드임시_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+            Assert.Equal(2, 답.메시지수)
+        End Using
+        Assert.Equal("0", Scalar("select f_완료 from T_Task where f_일정내용 = '완료 없음'"))
+        Assert.Equal("20130502", Scalar("select f_완료 from T_Task where f_일정내용 = '끝난 일'"))
+    End Sub
+
+    <Fact>
+    Public Sub Upgrade20130201ShowsAFailedRename()
+        ' T_TaskJuso without f_이름: the first rename can't be done.
+        mdl1.db.ExecuteNonQuery("ALTER TABLE T_TaskJuso DROP COLUMN f_이름")
+        Using 답 As New 대화응답, f As New frmMain
+            GetType(frmMain).GetMethod("DbsuJung20130201", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+            Assert.Equal(1, 답.메시지수)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CompactionKeepsTheRows()
         For i As Integer = 1 To 30
             mdl1.db.ExecuteNonQuery("insert into T_Memo (f_제목,f_본문,f_삭제여부) values ('메모" & i & "','" & New String("x"c, 2000) & "','0')")
